@@ -1,0 +1,120 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class formCuota
+    Inherits System.Windows.Forms.Form
+
+    'Form esreemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim ReportDataSource1 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Me.CuotasBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.dsCuota = New Sistema.dsCuota()
+        Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
+        Me.CuotasTableAdapter = New Sistema.dsCuotaTableAdapters.CuotasTableAdapter()
+        Me.btnImprimir = New System.Windows.Forms.Button()
+        Me.btnPdf = New System.Windows.Forms.Button()
+        Me.txtCuota = New System.Windows.Forms.TextBox()
+        CType(Me.CuotasBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsCuota, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'CuotasBindingSource
+        '
+        Me.CuotasBindingSource.DataMember = "Cuotas"
+        Me.CuotasBindingSource.DataSource = Me.dsCuota
+        '
+        'dsCuota
+        '
+        Me.dsCuota.DataSetName = "dsCuota"
+        Me.dsCuota.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'ReportViewer1
+        '
+        Me.ReportViewer1.Dock = System.Windows.Forms.DockStyle.Fill
+        ReportDataSource1.Name = "DataSet1"
+        ReportDataSource1.Value = Me.CuotasBindingSource
+        Me.ReportViewer1.LocalReport.DataSources.Add(ReportDataSource1)
+        Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "Sistema.impreCuota.rdlc"
+        Me.ReportViewer1.Location = New System.Drawing.Point(0, 0)
+        Me.ReportViewer1.Name = "ReportViewer1"
+        Me.ReportViewer1.ServerReport.BearerToken = Nothing
+        Me.ReportViewer1.Size = New System.Drawing.Size(984, 749)
+        Me.ReportViewer1.TabIndex = 0
+        '
+        'CuotasTableAdapter
+        '
+        Me.CuotasTableAdapter.ClearBeforeFill = True
+        '
+        'btnImprimir
+        '
+        Me.btnImprimir.BackColor = System.Drawing.Color.DarkGray
+        Me.btnImprimir.BackgroundImage = My.Resources.Resources.print
+        Me.btnImprimir.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnImprimir.Location = New System.Drawing.Point(907, 55)
+        Me.btnImprimir.Name = "btnImprimir"
+        Me.btnImprimir.Size = New System.Drawing.Size(48, 48)
+        Me.btnImprimir.TabIndex = 123
+        Me.btnImprimir.UseVisualStyleBackColor = False
+        '
+        'btnPdf
+        '
+        Me.btnPdf.BackColor = System.Drawing.Color.DarkGray
+        Me.btnPdf.BackgroundImage = My.Resources.Resources.pdf
+        Me.btnPdf.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnPdf.Location = New System.Drawing.Point(27, 55)
+        Me.btnPdf.Name = "btnPdf"
+        Me.btnPdf.Size = New System.Drawing.Size(48, 48)
+        Me.btnPdf.TabIndex = 122
+        Me.btnPdf.UseVisualStyleBackColor = False
+        '
+        'txtCuota
+        '
+        Me.txtCuota.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCuota.Location = New System.Drawing.Point(98, 55)
+        Me.txtCuota.Name = "txtCuota"
+        Me.txtCuota.Size = New System.Drawing.Size(100, 24)
+        Me.txtCuota.TabIndex = 124
+        Me.txtCuota.Visible = False
+        '
+        'formCuota
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(984, 749)
+        Me.Controls.Add(Me.txtCuota)
+        Me.Controls.Add(Me.btnImprimir)
+        Me.Controls.Add(Me.btnPdf)
+        Me.Controls.Add(Me.ReportViewer1)
+        Me.Name = "formCuota"
+        Me.Text = "Cuota"
+        CType(Me.CuotasBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsCuota, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
+    Friend WithEvents CuotasBindingSource As BindingSource
+    Friend WithEvents dsCuota As dsCuota
+    Friend WithEvents CuotasTableAdapter As dsCuotaTableAdapters.CuotasTableAdapter
+    Friend WithEvents btnPdf As Button
+    Friend WithEvents btnImprimir As Button
+    Friend WithEvents txtCuota As TextBox
+End Class

@@ -1,0 +1,63 @@
+Imports Microsoft.Reporting.WinForms
+Imports System.IO
+Imports System.Drawing.Printing
+Imports Sistema.Impresion
+
+Public Class formCuota
+
+
+    Private Sub FormCuota_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.CuotasTableAdapter.Fill(Me.dsCuota.Cuotas)
+        Me.ReportViewer1.RefreshReport()
+        Me.ReportViewer1.LocalReport.EnableExternalImages = True
+        Me.ReportViewer1.SetDisplayMode(DisplayMode.PrintLayout)
+        Me.ReportViewer1.ZoomMode = ZoomMode.Percent
+        Me.ReportViewer1.ZoomPercent = 100
+        ' Refresh again so the print layout and zoom set above take effect.
+        Me.ReportViewer1.RefreshReport()
+        Dim nuevoX As Integer
+        ' Centers the form across Principal's width at the top; e.g. (1280 - 1000) / 2 = 140. A
+        ' narrower Principal gives a negative X.
+        nuevoX = (Principal.Width - Me.Width) / 2
+        Me.Location = New Point(nuevoX, 0)
+    End Sub
+
+    Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
+        Dim SaveFileDialog As New SaveFileDialog()
+        Dim fecha As Date
+        SaveFileDialog.Title = "Exportar Reporte"
+        SaveFileDialog.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
+        SaveFileDialog.FilterIndex = 1
+        fecha = DateTime.Now.ToString
+        ' txtCuota is hidden, so the suggested name holds only text set on it in code.
+        SaveFileDialog.FileName = "Cuota " & txtCuota.Text
+
+        If (SaveFileDialog.ShowDialog() = DialogResult.OK) Then
+
+            Dim mimetype As String = Nothing
+            Dim encoding As String = Nothing
+            Dim extension As String = Nothing
+            Dim streamids() As String = Nothing
+            Dim warnings() As Warning = Nothing
+
+            Dim bytes() As Byte = Me.ReportViewer1.LocalReport.Render("PDF", Nothing, mimetype, encoding, extension, streamids, warnings)
+
+            ' FileMode.Create overwrites an existing file of that name.
+            Dim stream As New FileStream(SaveFileDialog.FileName, FileMode.Create)
+
+            stream.Write(bytes, 0, bytes.Length)
+            stream.Close()
+
+        End If
+
+    End Sub
+
+    Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
+
+        Dim rdlc As LocalReport
+        rdlc = Me.ReportViewer1.LocalReport
+
+        Imprimir(rdlc)
+
+    End Sub
+End Class
