@@ -1,0 +1,3 @@
+Public Class Principal
+
+End Class

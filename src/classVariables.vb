@@ -1,0 +1,13 @@
+''' <summary>
+''' Datos globales de la sesión: quién usa el programa y qué pantalla abrió cada búsqueda.
+''' </summary>
+Module classVariables
+    Public Usuario As String = ""
+    Public Jornada As String = ""
+    Public Admin As String = ""
+    Public dondeBuscaArticulo As String = ""
+    Public dondeBuscaCliente As String = ""
+    Public dondeBuscaProveedor As String = ""
+    Public dondeBuscaLaboratorio As String = ""
+    Public NumeroComprobante As String = ""
+End Module
