@@ -7,7 +7,7 @@ Public Class PrincipalTests
     Public Sub ElArranqueCreaPrincipalComoContenedorMdi()
         Dim app As New Sistema.My.MyApplication()
         GetType(Sistema.My.MyApplication).GetMethod("OnCreateMainForm", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(app, Nothing)
-        Dim principal As Form = app.MainForm
+        Dim principal As Form = GetType(Sistema.My.MyApplication).GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app)
         Assert.IsType(Of Principal)(principal)
         Assert.True(principal.IsMdiContainer)
         For Each boton As ToolStripButton In principal.Controls.OfType(Of ToolStrip)().First().Items.OfType(Of ToolStripButton)()
