@@ -116,10 +116,10 @@ Public Class CargaProvee
     Function CargoArticulos(ByVal busqueda As String) As DataTable
         conexart.Open()
         Dim rta As New DataTable
-        ' The filter is taken from TextBox11, not from the argument. When that box is empty the
-        ' pattern is "%%", which returns every article with a non-null description.
+        ' The pattern "%%" returns every article with a non-null description, as the other
+        ' screens do with their empty txtVacio; the argument is not used.
         Dim adaptadr As New OleDbDataAdapter("SELECT * FROM articulos WHERE descripcion LIKE @descripcion", conexart)
-        adaptadr.SelectCommand.Parameters.AddWithValue("@descripcion", "%" & Me.TextBox11.Text & "%")
+        adaptadr.SelectCommand.Parameters.AddWithValue("@descripcion", "%%")
         adaptadr.Fill(rta)
         conexart.Close()
         Return rta
@@ -129,7 +129,7 @@ Public Class CargaProvee
         conexpro.Open()
         Dim rta As New DataTable
         Dim adaptadr As New OleDbDataAdapter("SELECT * FROM clientes WHERE cod_client LIKE @cod_client", conexpro)
-        adaptadr.SelectCommand.Parameters.AddWithValue("@cod_client", "%" & Me.TextBox11.Text & "%")
+        adaptadr.SelectCommand.Parameters.AddWithValue("@cod_client", "%%")
         adaptadr.Fill(rta)
         conexpro.Close()
         Return rta
@@ -635,6 +635,50 @@ Public Class CargaProvee
 
     End Sub
 
+    ''' <summary>
+    ''' The reprint of a recalled load, drawn as the counter tickets are: number, date, the
+    ''' supplier boxes, then rows 0 to 49 of the grid (btnReImp pads it first) and the total.
+    ''' </summary>
+    Private Sub HojaImpresion_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles HojaImpresion.PrintPage
+        Dim fuente As New Font("Consolas", 8)
+        Dim fuente1 As New Font("Arial", 10, FontStyle.Bold)
+        Dim fuente3 As New Font("Arial", 12, FontStyle.Bold)
+        Dim y As Integer = 0
+        e.Graphics.DrawString("Carga Proveedor", fuente3, Brushes.Black, 10, y)
+        y = y + 20
+        e.Graphics.DrawString("Numero: " + txtRemito.Text, fuente, Brushes.Black, 10, y)
+        y = y + 15
+        e.Graphics.DrawString("Fecha: " + txtFecha.Text, fuente, Brushes.Black, 10, y)
+        y = y + 15
+        e.Graphics.DrawString("_____________________________________", fuente1, Brushes.Black, 0, y)
+        y = y + 20
+        e.Graphics.DrawString(TextBox11.Text, fuente, Brushes.Black, 10, y)
+        y = y + 15
+        e.Graphics.DrawString(TextBox12.Text, fuente, Brushes.Black, 10, y)
+        y = y + 15
+        e.Graphics.DrawString(ComboBox1.Text, fuente, Brushes.Black, 10, y)
+        y = y + 15
+        e.Graphics.DrawString(TextBox13.Text, fuente, Brushes.Black, 10, y)
+        y = y + 15
+        e.Graphics.DrawString(TextBox14.Text + " - " + TextBox15.Text, fuente, Brushes.Black, 10, y)
+        y = y + 15
+        e.Graphics.DrawString("_____________________________________", fuente1, Brushes.Black, 0, y)
+        y = y + 5
+        For i As Integer = 0 To 49
+            If DataGridView2.Rows(i).Cells(0).Value <> "" Then
+                y = y + 15
+                e.Graphics.DrawString(DataGridView2.Rows(i).Cells(2).Value & " x " & DataGridView2.Rows(i).Cells(3).Value & " = ", fuente, Brushes.Black, 0, y)
+                e.Graphics.DrawString(DataGridView2.Rows(i).Cells(4).Value, fuente, Brushes.Black, 240, y)
+                y = y + 15
+                e.Graphics.DrawString(DataGridView2.Rows(i).Cells(1).Value, fuente, Brushes.Black, 0, y)
+            End If
+        Next
+        y = y + 20
+        e.Graphics.DrawString("_____________________________________", fuente1, Brushes.Black, 0, y)
+        y = y + 30
+        e.Graphics.DrawString("TOTAL $ " + lblTotal.Text, fuente3, Brushes.Black, 60, y)
+    End Sub
+
 #End Region
 
     Private Sub btnBuscaRem_Click(sender As Object, e As EventArgs) Handles btnBuscaRem.Click
@@ -873,14 +917,14 @@ Public Class CargaProvee
         da.Fill(dt)
         If dt.Rows.Count <> 0 Then
             ' The reprint button appears only for loads whose tipocomp matches this value.
-            If dt.Rows(0)("tipocomp").ToString = "CargaPro" Then
+            If dt.Rows(0)("tipocomp").ToString = "CargaProv" Then
                 btnReImp.Visible = True
             End If
             TextBox10.Text = dt.Rows(0)("codcli").ToString
             TextBox11.Text = dt.Rows(0)("razonsoc").ToString
             TextBox12.Text = dt.Rows(0)("cuit").ToString
             TextBox13.Text = dt.Rows(0)("domicilio").ToString
-            TextBox14.Text = dt.Rows(0)("ciudad").ToString
+            TextBox14.Text = dt.Rows(0)("cuidad").ToString
             TextBox15.Text = dt.Rows(0)("provincia").ToString
             ComboBox1.Text = dt.Rows(0)("tipoiva").ToString
             txtFecha.Text = Format((dt.Rows(0)("fecha")), "dd/MM/yyyy")
