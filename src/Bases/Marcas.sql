@@ -1,0 +1,5 @@
+CREATE TABLE rubros (
+  id INTEGER PRIMARY KEY AUTOINCREMENT,
+  descripcion TEXT,
+  idtxt TEXT
+);

@@ -1,0 +1,102 @@
+' Stands in for System.Data.OleDb.OleDbCommand, OleDbParameterCollection and OleDbParameter (Jet 4.0 provider).
+' Parameters bind by position as in OLE DB: each ? or @name in the SQL takes the next parameter added, whatever its
+' name. Values are converted as Jet converts them for the column they meet: text to numbers and dates in the
+' current culture ("121,00", "14/12/2026"), numbers to text.
+Imports System.Globalization
+Imports System.Text.RegularExpressions
+Imports Mono.Data.Sqlite
+
+Namespace Global.System.Data.OleDb
+
+    Public Class OleDbParameter
+        Public ParameterName As String
+        Public Value As Object
+    End Class
+
+    Public Class OleDbParameterCollection
+        Inherits List(Of OleDbParameter)
+
+        Public Function AddWithValue(nombre As String, valor As Object) As OleDbParameter
+            Dim p As New OleDbParameter With {.ParameterName = nombre, .Value = valor}
+            Add(p)
+            Return p
+        End Function
+    End Class
+
+    Public Class OleDbCommand
+        Public CommandText As String
+        Public Connection As OleDbConnection
+        Public ReadOnly Parameters As New OleDbParameterCollection
+
+        Public Sub New(sql As String, conexion As OleDbConnection)
+            CommandText = sql
+            Connection = conexion
+        End Sub
+
+        Public Function ExecuteNonQuery() As Integer
+            Using cmd = Traducir()
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Function
+
+        Public Function ExecuteScalar() As Object
+            Using cmd = Traducir()
+                Return cmd.ExecuteScalar()
+            End Using
+        End Function
+
+        Public Function ExecuteReader() As OleDbDataReader
+            Return New OleDbDataReader(Traducir().ExecuteReader())
+        End Function
+
+        ' The SQL for SQLite: each placeholder outside quotes becomes @pN, bound to the N-th parameter.
+        Friend Function Traducir() As SqliteCommand
+            Dim cmd As New SqliteCommand(Connection.Sqlite)
+            Dim tabla = Regex.Match(CommandText, "\b(?:FROM|INTO|UPDATE)\s+\[?(\w+)", RegexOptions.IgnoreCase).Groups(1).Value
+            Dim tipos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            Using info As New SqliteCommand("PRAGMA table_info(" & tabla & ")", Connection.Sqlite)
+                Using r = info.ExecuteReader()
+                    While r.Read()
+                        tipos(r("name").ToString()) = r("type").ToString().ToUpperInvariant()
+                    End While
+                End Using
+            End Using
+            Dim insercion = Regex.Match(CommandText, "INSERT\s+INTO\s+\[?\w+\]?\s*\(([^)]*)\)", RegexOptions.IgnoreCase)
+            Dim columnas = insercion.Groups(1).Value.Split(","c)
+            Dim n = 0
+            cmd.CommandText = Regex.Replace(CommandText, "'[^']*'|\?|@\w+",
+                Function(m)
+                    If m.Value.StartsWith("'") Then Return m.Value
+                    Dim columna As String
+                    If insercion.Success Then
+                        columna = columnas(n).Trim(" "c, "["c, "]"c)
+                    Else
+                        columna = Regex.Match(CommandText.Substring(0, m.Index), "(\w+)\]?\s*(?:=|<>|<=|>=|<|>|\+|-|\bLIKE)\s*$", RegexOptions.IgnoreCase).Groups(1).Value
+                    End If
+                    Dim tipo As String = Nothing
+                    tipos.TryGetValue(columna, tipo)
+                    cmd.Parameters.AddWithValue("@p" & n, Convertir(Parameters(n).Value, tipo))
+                    n += 1
+                    Return "@p" & (n - 1)
+                End Function)
+            Return cmd
+        End Function
+
+        Private Shared Function Convertir(valor As Object, tipo As String) As Object
+            If valor Is Nothing OrElse TypeOf valor Is DBNull OrElse tipo Is Nothing Then Return valor
+            Dim numero As Double, fecha As Date
+            If TypeOf valor Is String Then
+                If Regex.IsMatch(tipo, "INT|REAL|DOUB|FLOA|NUM") AndAlso Double.TryParse(valor, NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, numero) Then
+                    valor = numero
+                ElseIf Regex.IsMatch(tipo, "DATE|TIME") AndAlso Date.TryParse(valor, CultureInfo.CurrentCulture, DateTimeStyles.None, fecha) Then
+                    Return fecha
+                End If
+            ElseIf tipo.Contains("TEXT") Then
+                Return Convert.ToString(valor, CultureInfo.CurrentCulture)
+            End If
+            If (TypeOf valor Is Double OrElse TypeOf valor Is Single OrElse TypeOf valor Is Decimal) AndAlso CDbl(valor) = Math.Truncate(CDbl(valor)) Then Return CLng(valor)
+            Return valor
+        End Function
+    End Class
+
+End Namespace
