@@ -26,4 +26,18 @@ Public Class OleDbTests
         Assert.Equal("0008", fila(0))
         Assert.Equal(1250.5, fila(1))
     End Sub
+
+    <Fact>
+    Public Sub MaxIdDaElUltimoNumeroDeLaTabla()
+        Bases.Nuevas()
+        Bases.Ejecutar("Varios", "INSERT INTO varios (id) VALUES (5),(41),(7)")
+        Dim con = Bases.OleDb("OleDbConnection", "Data Source=\\Servidor\VET.NET\Bases\Varios.mdb")
+        con.Open()
+        ' As FormularioVarios.2.vb reads the next voucher number.
+        Dim dr = Bases.OleDb("OleDbCommand", "SELECT MAX(ID)FROM varios", con).ExecuteReader()
+        Assert.True(dr.Read())
+        Assert.Equal("00000042", (dr.Item(0).ToString() + 1).ToString().PadLeft(8, "0"))
+        dr.Close()
+        con.Close()
+    End Sub
 End Class

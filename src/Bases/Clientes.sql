@@ -12,8 +12,8 @@ CREATE TABLE clientes (
   contacto TEXT,
   observa TEXT,
   fechaalta DATETIME,
-  limite REAL DEFAULT 0,
-  saldo REAL DEFAULT 0,
+  limite DOUBLE DEFAULT 0,
+  saldo DOUBLE DEFAULT 0,
   codigo INTEGER PRIMARY KEY AUTOINCREMENT,
   cod_client TEXT
 );

@@ -1,0 +1,3 @@
+Public Class Articulos
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Marcas
+
+End Class
