@@ -35,7 +35,7 @@ Module whatsapp
         jsonPayload.Add("messaging_product", "whatsapp")
 
         ' Realizar la solicitud POST
-        Dim response = client.PostAsync("https://graph.facebook.com/v16.0/" & numeroTel & "/messages", New StringContent(jsonPayload.ToString(), Encoding.UTF8, "application/json")).Result
+        Dim response = client.PostAsync(My.Settings.GraphAPI & numeroTel & "/messages", New StringContent(jsonPayload.ToString(), Encoding.UTF8, "application/json")).Result
 
         If response.IsSuccessStatusCode Then
             ' 64 is MsgBoxStyle.Information and 16 below is MsgBoxStyle.Critical.
