@@ -1,0 +1,3 @@
+Public Class formEtiquetas
+
+End Class
