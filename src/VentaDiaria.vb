@@ -1290,7 +1290,7 @@ Partial Public Class VentaDiaria
     ''' </summary>
     Private Sub btnReImp_Click(sender As Object, e As EventArgs) Handles btnReImp.Click
         Dim pd As New PrintDocument()
-        AddHandler pd.PrintPage, AddressOf CajaDiaria1.print_RemitoC
+        AddHandler pd.PrintPage, AddressOf My.Forms.CajaDiaria1.print_RemitoC
         pd.Print()
         Close()
     End Sub
@@ -1311,6 +1311,26 @@ Partial Public Class VentaDiaria
             TextBox20.Text = txtRedondo2.Text
             TextBox20.Select()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Queue a shelf label of the article just looked up: Etiquetas opens with its code
+    ''' (btnEtiqueta1) or its barcode (btnEtiqueta2) and the Enter runs its own lookup.
+    ''' </summary>
+    Private Sub btnEtiqueta1_Click(sender As Object, e As EventArgs) Handles btnEtiqueta1.Click
+        Etiquetas.MdiParent = Principal
+        Etiquetas.Show()
+        Etiquetas.TextBox1.Text = DataGridView1.CurrentRow.Cells(21).Value.ToString
+        Etiquetas.TextBox1.Select()
+        SendKeys.Send("{ENTER}")
+    End Sub
+
+    Private Sub btnEtiqueta2_Click(sender As Object, e As EventArgs) Handles btnEtiqueta2.Click
+        Etiquetas.MdiParent = Principal
+        Etiquetas.Show()
+        Etiquetas.TextBox9.Text = DataGridView1.CurrentRow.Cells(17).Value.ToString
+        Etiquetas.TextBox9.Select()
+        SendKeys.Send("{ENTER}")
     End Sub
 
     Private Sub txtRemito_Click(sender As Object, e As EventArgs) Handles txtRemito.Click

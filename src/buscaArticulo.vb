@@ -66,6 +66,12 @@ Public Class buscaArticulo
             SendKeys.Send("{ENTER}")
         End If
 
+        If dondeBuscaArticulo = "VentaDiaria" Then
+            VentaDiaria.TextBox18.Text = DataGridView1.Rows(fila).Cells(21).Value.ToString
+            VentaDiaria.TextBox18.Select()
+            SendKeys.Send("{ENTER}")
+        End If
+
         Me.Close()
     End Sub
 End Class
