@@ -114,7 +114,7 @@ Public Class Etiquetas
         End With
     End Function
 
-    Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
+    Friend Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
 
         ' dondeBuscaArticulo tells the search form which screen called it.
         If e.KeyCode = Keys.Escape Then

@@ -55,15 +55,15 @@ Public Class buscaArticulo
 
     ''' <summary>
     ''' Escribe el articulo elegido en la pantalla que abrio la busqueda (dondeBuscaArticulo) y
-    ''' cierra. La celda 21 es cod_art, por posicion en SELECT * de articulos.
+    ''' cierra. La celda 21 es cod_art, por posicion en SELECT * de articulos; despues corre la
+    ''' misma busqueda que Enter en el codigo de esa pantalla.
     ''' </summary>
     Private Sub PasarArticulo()
         Dim fila As Integer = DataGridView1.CurrentCellAddress.Y
 
         If dondeBuscaArticulo = "Etiquetas" Then
             Etiquetas.TextBox1.Text = DataGridView1.Rows(fila).Cells(21).Value.ToString
-            Etiquetas.TextBox1.Select()
-            SendKeys.Send("{ENTER}")
+            Etiquetas.TextBox1_KeyDown(Etiquetas.TextBox1, New KeyEventArgs(Keys.Enter))
         End If
 
         Me.Close()
