@@ -1,0 +1,104 @@
+Imports System.Reflection
+Imports Sistema
+
+' Etiquetas as a user drives it. The confirmations are real MsgBox dialogs: Contestar answers the one with the given
+' title from a WinForms timer, which runs inside the dialog's own modal loop.
+Public Class EtiquetasTests
+    Implements IDisposable
+
+    Private ReadOnly pantalla As Etiquetas
+
+    Public Sub New()
+        Bases.Nuevas()
+        For Each a In {({"TORNILLO 3MM", "7790001000011", "00007"}), ({"TUERCA 5MM", "7790001000028", "00012"}), ({"ARANDELA", "7790001000035", "00020"})}
+            Bases.Ejecutar("Articulos", "INSERT INTO articulos (descripcion, codbarra, cod_art) VALUES (?, ?, ?)", a(0), a(1), a(2))
+        Next
+        Bases.Ejecutar("Etiquetas", "INSERT INTO articulos (cod_art, descripcion, codbarra) VALUES ('00099', 'CLAVO', '779')")
+        pantalla = Sistema.My.MyProject.Forms.Etiquetas
+        pantalla.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        pantalla.Close()
+    End Sub
+
+    Private Shared Sub Tecla(formulario As Form, manejador As String, tecla As Keys)
+        formulario.GetType().GetMethod(manejador, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(formulario, {Nothing, New KeyEventArgs(tecla)})
+    End Sub
+
+    Private Shared Sub Contestar(titulo As String, respuesta As DialogResult)
+        Dim reloj As New Timer With {.Interval = 100}
+        AddHandler reloj.Tick, Sub()
+                                   For Each dialogo In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Text = titulo).ToList()
+                                       reloj.Dispose()
+                                       dialogo.DialogResult = respuesta
+                                   Next
+                               End Sub
+        reloj.Start()
+    End Sub
+
+    Private Function Cola() As List(Of String)
+        Return pantalla.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("descripcion").Value.ToString()).ToList()
+    End Function
+
+    <Fact>
+    Public Sub AlAbrirMuestraLaColaConDescripcionCodBarraYCodigo()
+        Assert.Equal({"CLAVO"}, Cola())
+        Dim columnas = pantalla.DataGridView2.Columns
+        Assert.Equal({"Descripcion", "Cod Barr", "Codigo"}, {"descripcion", "codbarra", "cod_art"}.Where(Function(c) columnas(c).Visible).Select(Function(c) columnas(c).HeaderText))
+        Assert.False(columnas("codigo").Visible)
+    End Sub
+
+    <Fact>
+    Public Sub IdentificaElArticuloPorCodigoYPorCodigoDeBarras()
+        pantalla.TextBox1.Text = "12"
+        Tecla(pantalla, "TextBox1_KeyDown", Keys.Enter)
+        Assert.Equal({"00012", "TUERCA 5MM", "7790001000028"}, {pantalla.TextBox1.Text, pantalla.TextBox2.Text, pantalla.TextBox9.Text})
+
+        pantalla.TextBox9.Text = "7790001000035"
+        Tecla(pantalla, "TextBox9_KeyDown", Keys.Enter)
+        Assert.Equal({"00020", "ARANDELA", "7790001000035"}, {pantalla.TextBox1.Text, pantalla.TextBox2.Text, pantalla.TextBox9.Text})
+    End Sub
+
+    <Fact>
+    Public Sub UnCodigoQueNoExisteDejaLasCajasComoEstaban()
+        pantalla.TextBox1.Text = "7"
+        Tecla(pantalla, "TextBox1_KeyDown", Keys.Enter)
+        pantalla.TextBox1.Text = "55"
+        Tecla(pantalla, "TextBox1_KeyDown", Keys.Enter)
+        Assert.Equal({"00055", "TORNILLO 3MM", "7790001000011"}, {pantalla.TextBox1.Text, pantalla.TextBox2.Text, pantalla.TextBox9.Text})
+    End Sub
+
+    <Fact>
+    Public Sub BuscaArticuloPorDescripcionLoPasaAEtiquetas()
+        pantalla.Button1.PerformClick()
+        Dim busqueda = Sistema.My.MyProject.Forms.buscaArticulo
+        Assert.Same(Sistema.My.MyProject.Forms.Principal, busqueda.MdiParent)
+        busqueda.TextBox1.Text = "TUER"
+        Tecla(busqueda, "TextBox1_KeyUp", Keys.Enter)
+        Assert.Equal(1, busqueda.DataGridView1.Rows.Count)
+        Tecla(busqueda, "DataGridView1_KeyDown", Keys.Enter)
+        Assert.True(busqueda.IsDisposed)
+        Assert.Equal({"00012", "TUERCA 5MM", "7790001000028"}, {pantalla.TextBox1.Text, pantalla.TextBox2.Text, pantalla.TextBox9.Text})
+    End Sub
+
+    <Fact>
+    Public Sub AgregarEtiquetaConfirmadaLaSumaALaCola()
+        pantalla.TextBox1.Text = "7"
+        Tecla(pantalla, "TextBox1_KeyDown", Keys.Enter)
+        Contestar("Agregar Etiqueta", DialogResult.Yes)
+        pantalla.Button7.PerformClick()
+        Dim fila = Bases.Consultar("Etiquetas", "SELECT cod_art, descripcion, codbarra FROM articulos WHERE cod_art = '00007'").Rows(0)
+        Assert.Equal({"00007", "TORNILLO 3MM", "7790001000011"}, fila.ItemArray)
+        Assert.Equal({"CLAVO", "TORNILLO 3MM"}, Cola())
+        Assert.Equal("", pantalla.TextBox2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EliminarEtiquetasConfirmadoVaciaLaCola()
+        Contestar("Eliminar Etiquetas", DialogResult.Yes)
+        pantalla.Button4.PerformClick()
+        Assert.Equal(0, Bases.Consultar("Etiquetas", "SELECT * FROM articulos").Rows.Count)
+        Assert.Empty(Cola())
+    End Sub
+End Class
