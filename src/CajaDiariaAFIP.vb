@@ -588,11 +588,11 @@ Public Class CajaDiariaAFIP
     ''' ends up as set by whichever handler ran last.
     ''' </summary>
     Private Sub testing_rb_CheckedChanged(sender As Object, e As EventArgs) Handles testing_rb.CheckedChanged
-        url = "https://wswhomo.afip.gov.ar/wsfev1/service.asmx?WSDL"
+        url = My.Settings.WSFETesting
     End Sub
 
     Private Sub produccion_rb_CheckedChanged(sender As Object, e As EventArgs) Handles produccion_rb.CheckedChanged
-        url = "https://servicios1.afip.gov.ar/wsfev1/service.asmx?WSDL"
+        url = My.Settings.WSFEProduccion
     End Sub
     ''' <summary>
     ''' Creates a service bound to the current url; callers add the client certificate themselves.
@@ -1210,7 +1210,7 @@ Public Class CajaDiariaAFIP
             y = y + 15
             e.Graphics.DrawString("_____________________________________", f_10B, Brushes.Black, 0, y)
             y = y + 20
-            e.Graphics.DrawString("Factura B (Codigo 11)", f_12B, Brushes.Black, 10, y)
+            e.Graphics.DrawString("Factura B (Codigo 06)", f_12B, Brushes.Black, 10, y)
             y = y + 20
             e.Graphics.DrawString("Numero: 0006 - " + VentaAFIP.txtRemito.Text, f_10, Brushes.Black, 10, y)
             y = y + 15

@@ -445,7 +445,7 @@ Public Class CajaDiariaAFIP1
             End If
 
             If Not resp2.Errors Is Nothing Then
-                For Each err In resp2.Errors
+                For Each err As WSFE.Err In resp2.Errors
                     res += String.Format("Er: {0}: {1}", err.Code, err.Msg) & vbCr & vbLf
                 Next
 
@@ -594,7 +594,7 @@ Public Class CajaDiariaAFIP1
             End If
 
             If Not resp2.Errors Is Nothing Then
-                For Each err In resp2.Errors
+                For Each err As WSFE.Err In resp2.Errors
                     res += String.Format("Er: {0}: {1}", err.Code, err.Msg) & vbCr & vbLf
                 Next
 
@@ -709,7 +709,7 @@ Public Class CajaDiariaAFIP1
 
 
         If Not r.Errors Is Nothing Then
-            For Each err In r.Errors
+            For Each err As WSFE.Err In r.Errors
                 res = (res + (vbCr & vbLf) + String.Format("Er: {0}: {1}", err.Code, err.Msg))
             Next
 
@@ -726,11 +726,11 @@ Public Class CajaDiariaAFIP1
 
     End Sub
     Private Sub testing_rb_CheckedChanged(sender As Object, e As EventArgs) Handles testing_rb.CheckedChanged
-        url = "https://wswhomo.afip.gov.ar/wsfev1/service.asmx?WSDL"
+        url = My.Settings.WSFETesting
     End Sub
 
     Private Sub produccion_rb_CheckedChanged(sender As Object, e As EventArgs) Handles produccion_rb.CheckedChanged
-        url = "https://servicios1.afip.gov.ar/wsfev1/service.asmx?WSDL"
+        url = My.Settings.WSFEProduccion
     End Sub
 
     ''' <summary>

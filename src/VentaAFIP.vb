@@ -522,7 +522,7 @@ Public Class VentaAFIP
         SumarGrilla()
     End Sub
 
-    Private Sub TextBox10_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox10.KeyDown
+    Friend Sub TextBox10_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox10.KeyDown
         If e.KeyCode = Keys.Escape Then
             dondeBuscaCliente = "VentaAFIP"
             buscaCliente.Show()
@@ -728,7 +728,7 @@ Public Class VentaAFIP
     ''' the first match is used; with none, the fields stay as they were. Enter on an empty box
     ''' moves on to Imprimir.
     ''' </summary>
-    Private Sub TextBox18_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox18.KeyDown
+    Friend Sub TextBox18_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox18.KeyDown
         If e.KeyCode = Keys.Escape Then
             dondeBuscaArticulo = "VentaAFIP"
             buscaArticulo.Show()
@@ -1027,6 +1027,18 @@ Public Class VentaAFIP
         esperePlis.Close()
     End Sub
 
+    ''' <summary>
+    ''' HojaImpresion (the "Imprimir" of CajaDiariaAFIP and CajaDiariaAFIP1) prints the invoice chosen as the
+    ''' reprint chooses it: A for "RESP. INSCRIPTO", B otherwise.
+    ''' </summary>
+    Private Sub HojaImpresion_PrintPage(sender As Object, e As PrintPageEventArgs) Handles HojaImpresion.PrintPage
+        If ComboBox1.Text = "RESP. INSCRIPTO" Then
+            print_FacturaA(sender, e)
+        Else
+            print_FacturaB(sender, e)
+        End If
+    End Sub
+
     Private Sub TextBox3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox3.KeyPress
         If e.KeyChar.ToString = "." Then
             e.KeyChar = ","
@@ -1062,7 +1074,7 @@ Public Class VentaAFIP
         esperePlis.Show()
         Const servicio As String = "wsfe"  ' Codigo para Factura Electronica de Afip (Identifica la Api que usaremos) https://www.afip.gob.ar/ws/WSASS/WSASS_manual.pdf
         Const rutaCertificado As String = "\\Servidor\AB.Net\certificado.pfx"  ' La ruta donde tenemos nuestro Certificado de Afip.
-        Const destino As String = "https://wsaa.afip.gov.ar/ws/services/LoginCms?wsdl" ' Url de Produccion de Afip.
+        Dim destino As String = My.Settings.WSAA ' Url de Produccion de Afip.
         Const contraseña As String = "CERT_PASSWORD"
         l = New LoginClass(servicio, destino, rutaCertificado, contraseña)
 
@@ -1089,7 +1101,7 @@ Public Class VentaAFIP
         esperePlis.Show()
         Const servicio As String = "wsfe"  ' Codigo para Factura Electronica de Afip (Identifica la Api que usaremos) https://www.afip.gob.ar/ws/WSASS/WSASS_manual.pdf
         Const rutaCertificado As String = "\\Servidor\AB.Net\certificado.pfx"  ' La ruta donde tenemos nuestro Certificado de Afip.
-        Const destino As String = "https://wsaa.afip.gov.ar/ws/services/LoginCms?wsdl" ' Url de Produccion de Afip.
+        Dim destino As String = My.Settings.WSAA ' Url de Produccion de Afip.
         Const contraseña As String = "CERT_PASSWORD"
         l = New LoginClass(servicio, destino, rutaCertificado, contraseña)
 
@@ -1234,7 +1246,7 @@ Public Class VentaAFIP
     ''' buttons are locked so a stored receipt can only be reprinted. With an empty box, the next
     ''' number is proposed instead.
     ''' </summary>
-    Private Sub txtRemito_KeyDown(sender As Object, e As KeyEventArgs) Handles txtRemito.KeyDown
+    Friend Sub txtRemito_KeyDown(sender As Object, e As KeyEventArgs) Handles txtRemito.KeyDown
         If e.KeyCode = Keys.Escape Then
             buscaFacturas.MdiParent = Principal
             buscaFacturas.Show()
@@ -1493,7 +1505,7 @@ Public Class VentaAFIP
 
             'IMPRIMO EN TICKET EL TIPO DE FACTURA
             Top = Top + 20
-            e.Graphics.DrawString("Factura B (Codigo 11)", printFont3, Brushes.Black, Left + 10, Top)
+            e.Graphics.DrawString("Factura B (Codigo 06)", printFont3, Brushes.Black, Left + 10, Top)
 
             'IMPRIMO EL NUMERO DE FACTURA
             Top = Top + 20

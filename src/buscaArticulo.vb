@@ -66,6 +66,11 @@ Public Class buscaArticulo
             Etiquetas.TextBox1_KeyDown(Etiquetas.TextBox1, New KeyEventArgs(Keys.Enter))
         End If
 
+        If dondeBuscaArticulo = "VentaAFIP" Then
+            VentaAFIP.TextBox18.Text = DataGridView1.Rows(fila).Cells(21).Value.ToString
+            VentaAFIP.TextBox18_KeyDown(VentaAFIP.TextBox18, New KeyEventArgs(Keys.Enter))
+        End If
+
         If dondeBuscaArticulo = "VentaDiaria" Then
             VentaDiaria.TextBox18.Text = DataGridView1.Rows(fila).Cells(21).Value.ToString
             VentaDiaria.TextBox18.Select()

@@ -60,6 +60,11 @@ Public Class buscaCliente
             SendKeys.Send("{ENTER}")
         End If
 
+        If dondeBuscaCliente = "VentaAFIP" Then
+            VentaAFIP.TextBox10.Text = DataGridView1.Rows(fila).Cells(16).Value.ToString
+            VentaAFIP.TextBox10_KeyDown(VentaAFIP.TextBox10, New KeyEventArgs(Keys.Enter))
+        End If
+
         Me.Close()
     End Sub
 End Class
