@@ -76,4 +76,191 @@ Public Class AfipTests
         Assert.Contains("Factura A (Codigo 01)", impreso)
         Assert.Contains(factura("cae").ToString(), impreso)
     End Sub
+
+    <Fact>
+    Public Sub FacturaBAUnConsumidorFinalConElNumeroSiguiente()
+        Vender("1", "1")
+        Dim caja = Facturar("0002")
+        Assert.Equal({"Factura B", "DNI", "1"}, {caja.TiposComprobantesCMB.Text, caja.TipoDocCMB.Text, caja.NroCbteTX.Text})
+        caja.btnAceptar.PerformClick()
+        AbrirVenta()
+        Vender("1", "1")
+        caja = Facturar("0002")
+        Assert.Equal("2", caja.NroCbteTX.Text)
+
+        Dim impreso = ServidorAfip.Impreso(Sub() caja.btnAceptar.PerformClick())
+
+        Assert.Equal({"1", "2"}, Bases.Consultar("Facturas", "SELECT nro FROM remitos WHERE tipocomp = 'Factura B' ORDER BY id").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
+        Assert.Contains("Factura B (Codigo 06)", impreso)
+        Assert.Contains("0006 - 00000002", impreso)
+    End Sub
+
+    <Fact>
+    Public Sub NotaDeCreditoContraLaFacturaA()
+        Vender("1", "1")
+        Facturar("0001").btnAceptar.PerformClick()
+        AbrirVenta()
+        Vender("1", "1")
+        ElegirCliente("0001")
+        venta.btnNotaCredito.PerformClick()
+        Dim nota = Sistema.My.MyProject.Forms.CajaDiariaAFIP1
+        Assert.Equal("Nota de Crédito A", nota.TiposComprobantesCMB.Text)
+        nota.txtNumFac.Text = "1"
+
+        Dim impreso = ServidorAfip.Impreso(Sub() nota.btnAceptar.PerformClick())
+
+        Dim fila = Bases.Consultar("NotasCredito", "SELECT nro, cae, tipocomp FROM remitos").Rows(0)
+        Assert.Equal({"1", "NotaCre A"}, {fila("nro"), fila("tipocomp")})
+        Assert.Matches("^7\d{13}$", fila("cae").ToString())
+        Assert.Contains("<CbteAsoc><Tipo>1</Tipo><PtoVta>4</PtoVta><Nro>1</Nro></CbteAsoc>", afip.Texto().Replace(" ", "").Replace(vbLf, ""))
+        Assert.Contains("Nota Credito A (Codigo 03)", impreso)
+    End Sub
+
+    <Fact>
+    Public Sub NotaDeCreditoSinNumeroDeFacturaMuestraElError()
+        Vender("1", "1")
+        ElegirCliente("0001")
+        venta.btnNotaCredito.PerformClick()
+        Dim nota = Sistema.My.MyProject.Forms.CajaDiariaAFIP1
+
+        Dim mensajes = ServidorAfip.Mensajes(Sub() nota.Button2.PerformClick())
+
+        Assert.Contains("Conversion from string """" to type 'Long' is not valid.", mensajes(0))
+        Assert.DoesNotContain("FECAESolicitar", afip.Texto())
+    End Sub
+
+    <Fact>
+    Public Sub UnaFacturaConTotalesQueNoSumanEsRechazadaConLosErroresDeAfip()
+        Vender("1", "1")
+        Dim caja = Facturar("0001")
+        venta.lblTotal.Text = "150"
+
+        caja.Button2.PerformClick()
+
+        Assert.Contains("Estado: R", caja.Resultado.Text)
+        Assert.Contains("(10048)", caja.Resultado.Text)
+        Assert.Equal("", caja.Label25.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RegistrarEnviaUnaLineaDeIvaPorAlicuota()
+        Vender("1", "1")
+        Vender("2", "1")
+        Dim caja = Facturar("0001")
+
+        caja.Button2.PerformClick()
+
+        Assert.Contains("Estado: A", caja.Resultado.Text)
+        Dim pedido = afip.Texto().Replace(" ", "").Replace(vbLf, "")
+        Assert.Contains("<AlicIva><Id>5</Id><BaseImp>100</BaseImp><Importe>21</Importe></AlicIva><AlicIva><Id>4</Id><BaseImp>200</BaseImp><Importe>21</Importe></AlicIva>", pedido)
+        Assert.Contains("<ImpTotal>342</ImpTotal><ImpTotConc>0</ImpTotConc><ImpNeto>300</ImpNeto><ImpOpEx>0</ImpOpEx><ImpTrib>0</ImpTrib><ImpIVA>42</ImpIVA>", pedido)
+    End Sub
+
+    <Fact>
+    Public Sub ElCodigoQrLlevaLosDatosDelComprobanteEnBase64()
+        Vender("1", "1")
+        Dim caja = Facturar("0001")
+        caja.Button2.PerformClick()
+
+        caja.Button10.PerformClick()
+
+        Dim datos = "{""Ver"":""1"",""Fecha"":""" & Now.ToString("yyyy-MM-dd") & """,""Cuit"":""20111111112"",""PtoVta"":""4"",""TipoCmp"":""1"",""NroCmp"":""1"",""Importe"":""" & venta.lblTotal.Text &
+                    """,""Moneda"":""PES"",""Ctz"":""1"",""TipoDocRec"":""80"",""NroDocRec"":""30712345679"",""TipoCodAut"":""E"",""CodAut"":""" & caja.Label25.Text & """}"
+        Dim esperado = New QRCoder.QRCode(New QRCoder.QRCodeGenerator().CreateQrCode("https://www.afip.gob.ar/fe/qr/?p=" & Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(datos)), QRCoder.QRCodeGenerator.ECCLevel.Q)).GetGraphic(1)
+        Using guardado As New Drawing.Bitmap(caja.Label33.Text)
+            Assert.Equal("\\SERVIDOR\AB.Net\codigoqr\qrfa\1.png", caja.Label33.Text)
+            Assert.Equal(esperado.Size, guardado.Size)
+            For x = 0 To esperado.Width - 1
+                For y = 0 To esperado.Height - 1
+                    Assert.Equal(esperado.GetPixel(x, y).ToArgb(), guardado.GetPixel(x, y).ToArgb())
+                Next
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UltimoTraeElUltimoComprobanteAutorizado()
+        Vender("1", "1")
+        Facturar("0001").btnAceptar.PerformClick()
+        AbrirVenta()
+        Vender("1", "1")
+        Dim caja = Facturar("0001")
+
+        caja.Button3.PerformClick()
+
+        Dim cae = Bases.Consultar("Facturas", "SELECT cae FROM remitos").Rows(0)(0)
+        Assert.Equal({"1", cae, "00000001"}, {caja.Label24.Text, caja.Label25.Text, venta.txtRemito.Text})
+        Assert.Contains("Total: 121", caja.Resultado.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CalcularSacaIvaYTotalDelNeto()
+        Vender("1", "1")
+        Dim caja = Facturar("0001")
+        caja.NetoRB.Checked = True
+        caja.NetoTX.Text = "100"
+
+        caja.CalcBtn.PerformClick()
+
+        Assert.Equal({"21", "121"}, {caja.ImpIvaTx.Text, caja.TotalTx.Text})
+    End Sub
+
+    <Fact>
+    Public Sub ElEntornoTestingPideElProximoNumeroAHomologacion()
+        Sistema.My.MySettings.Default("WSFETesting") = "http://127.0.0.1:" & afip.Puerto & "/homologacion/service.asmx?WSDL"
+        Vender("1", "1")
+        Dim caja = Facturar("0001")
+
+        caja.testing_rb.Checked = True
+        caja.TiposComprobantesCMB.SelectedIndex = 3
+
+        Assert.Contains("POST /homologacion/service.asmx?WSDL", afip.Texto())
+        Assert.Equal("1", caja.NroCbteTX.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ImprimirDeLaCajaImprimeLaFacturaDeLaVenta()
+        Vender("1", "1")
+        Dim caja = Facturar("0001")
+        caja.Button2.PerformClick()
+        caja.Button10.PerformClick()
+
+        Dim impreso = ServidorAfip.Impreso(Sub() caja.Button6.PerformClick())
+
+        Assert.Contains("Factura A (Codigo 01)", impreso)
+        Assert.Contains(caja.Label25.Text, impreso)
+    End Sub
+
+    <Fact>
+    Public Sub BuscaLaFacturaPorNombreLaRecuperaYLaReimprime()
+        Vender("1", "1")
+        Facturar("0001").btnAceptar.PerformClick()
+        AbrirVenta()
+
+        venta.btnBuscaRem.PerformClick()
+        Dim busqueda = Sistema.My.MyProject.Forms.buscaFacturas
+        busqueda.TextBox1.Text = "FERRE"
+        Tecla(busqueda, "TextBox1_KeyUp", Keys.Enter)
+        Tecla(busqueda, "DataGridView1_KeyDown", Keys.Enter)
+
+        Assert.Equal({"00000001", "FERRETERIA SA", "YERBA 1KG"}, {venta.txtRemito.Text, venta.TextBox11.Text, venta.DataGridView2.Rows(0).Cells(1).Value})
+        Assert.True(venta.btnReImp.Visible)
+        Dim impreso = ServidorAfip.Impreso(Sub() venta.btnReImp.PerformClick())
+        Assert.Contains("Factura A (Codigo 01)", impreso)
+        Assert.Contains(Bases.Consultar("Facturas", "SELECT cae FROM remitos").Rows(0)(0).ToString(), impreso)
+    End Sub
+
+    <Fact>
+    Public Sub FormFacturaMuestraLaFacturaDelNumeroGuardado()
+        Vender("1", "2")
+        Facturar("0001").btnAceptar.PerformClick()
+        AbrirVenta()
+
+        venta.Label8.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(venta.Label8, {EventArgs.Empty})
+
+        Dim grilla = Sistema.My.MyProject.Forms.formFactura.ReportViewer1.Grilla
+        Assert.Equal("", Sistema.My.MyProject.Forms.formFactura.ReportViewer1.Mensaje.Text)
+        Assert.Equal(1, grilla.Rows.Count)
+        Assert.Equal({"Factura A", "00000001", "YERBA 1KG", "2"}, {"tipocomp", "nroletra", "descripcion", "cantidad"}.Select(Function(c) grilla.Rows(0).Cells(c).Value.ToString()))
+    End Sub
 End Class
