@@ -58,13 +58,16 @@ Namespace dataCajaDiaria1TableAdapters
     Partial Public Class VariosTableAdapter
         Inherits Global.System.ComponentModel.Component
         
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
         Private _adapter As Global.System.Data.OleDb.OleDbDataAdapter
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT fecha, hora, descli, tipocomp, nrocomp, total, contado, transferencia, debito, credito, cheque, otros, usuario FROM varios", New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\CajaDiaria.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"))
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\CajaDiaria.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT fecha, hora, descli, tipocomp, nrocomp, total, contado, transferencia, debito, credito, cheque, otros, usuario FROM varios", Me._connection)
             Me.ClearBeforeFill = true
         End Sub
         
@@ -78,8 +81,13 @@ Namespace dataCajaDiaria1TableAdapters
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
-            Dim returnValue As Integer = Me._adapter.Fill(dataTable)
-            Return returnValue
+            Me._connection.Open
+            Try
+                Dim returnValue As Integer = Me._adapter.Fill(dataTable)
+                Return returnValue
+            Finally
+                Me._connection.Close
+            End Try
         End Function
     End Class
 End Namespace

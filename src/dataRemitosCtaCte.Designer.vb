@@ -78,13 +78,16 @@ Namespace dataRemitosCtaCteTableAdapters
     Partial Public Class RemitosCtaCteTableAdapter
         Inherits Global.System.ComponentModel.Component
         
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
         Private _adapter As Global.System.Data.OleDb.OleDbDataAdapter
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT fecha, nroletra, codcli, razonsoc, total FROM remitos WHERE tipocomp = 'VentCtaCte'", New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Remitos.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"))
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Remitos.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT fecha, nroletra, codcli, razonsoc, total FROM remitos WHERE tipocomp = 'VentCtaCte'", Me._connection)
             Me.ClearBeforeFill = true
         End Sub
         
@@ -98,8 +101,13 @@ Namespace dataRemitosCtaCteTableAdapters
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
-            Dim returnValue As Integer = Me._adapter.Fill(dataTable)
-            Return returnValue
+            Me._connection.Open
+            Try
+                Dim returnValue As Integer = Me._adapter.Fill(dataTable)
+                Return returnValue
+            Finally
+                Me._connection.Close
+            End Try
         End Function
     End Class
     
@@ -108,13 +116,16 @@ Namespace dataRemitosCtaCteTableAdapters
     Partial Public Class RemitosCtaCteUsuarioTableAdapter
         Inherits Global.System.ComponentModel.Component
         
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
         Private _adapter As Global.System.Data.OleDb.OleDbDataAdapter
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT usuario, jornada, fecha, nroletra, razonsoc, total FROM remitos WHERE tipocomp = 'VentCtaCte' ORDER BY usuario", New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Remitos.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"))
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Remitos.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT usuario, jornada, fecha, nroletra, razonsoc, total FROM remitos WHERE tipocomp = 'VentCtaCte' ORDER BY usuario", Me._connection)
             Me.ClearBeforeFill = true
         End Sub
         
@@ -128,8 +139,13 @@ Namespace dataRemitosCtaCteTableAdapters
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
-            Dim returnValue As Integer = Me._adapter.Fill(dataTable)
-            Return returnValue
+            Me._connection.Open
+            Try
+                Dim returnValue As Integer = Me._adapter.Fill(dataTable)
+                Return returnValue
+            Finally
+                Me._connection.Close
+            End Try
         End Function
     End Class
 End Namespace

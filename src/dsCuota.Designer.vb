@@ -104,13 +104,16 @@ Namespace dsCuotaTableAdapters
     Partial Public Class CuotasTableAdapter
         Inherits Global.System.ComponentModel.Component
         
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
         Private _adapter As Global.System.Data.OleDb.OleDbDataAdapter
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT id, codsocio, nombre, fecha, importe FROM cuotas", New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"))
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT id, codsocio, nombre, fecha, importe FROM cuotas", Me._connection)
             Me.ClearBeforeFill = true
         End Sub
         
@@ -124,8 +127,13 @@ Namespace dsCuotaTableAdapters
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
-            Dim returnValue As Integer = Me._adapter.Fill(dataTable)
-            Return returnValue
+            Me._connection.Open
+            Try
+                Dim returnValue As Integer = Me._adapter.Fill(dataTable)
+                Return returnValue
+            Finally
+                Me._connection.Close
+            End Try
         End Function
     End Class
     
@@ -134,13 +142,16 @@ Namespace dsCuotaTableAdapters
     Partial Public Class Cuotas1TableAdapter
         Inherits Global.System.ComponentModel.Component
         
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
         Private _adapter As Global.System.Data.OleDb.OleDbDataAdapter
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT id, codsocio, nombre, fecha, importe FROM cuotas ORDER BY codsocio, fecha", New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"))
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT id, codsocio, nombre, fecha, importe FROM cuotas ORDER BY codsocio, fecha", Me._connection)
             Me.ClearBeforeFill = true
         End Sub
         
@@ -154,8 +165,13 @@ Namespace dsCuotaTableAdapters
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
-            Dim returnValue As Integer = Me._adapter.Fill(dataTable)
-            Return returnValue
+            Me._connection.Open
+            Try
+                Dim returnValue As Integer = Me._adapter.Fill(dataTable)
+                Return returnValue
+            Finally
+                Me._connection.Close
+            End Try
         End Function
     End Class
     
@@ -164,13 +180,16 @@ Namespace dsCuotaTableAdapters
     Partial Public Class Cuotas2TableAdapter
         Inherits Global.System.ComponentModel.Component
         
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
         Private _adapter As Global.System.Data.OleDb.OleDbDataAdapter
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT id, codsocio, nombre, fecha, importe FROM cuotas ORDER BY fecha", New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"))
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT id, codsocio, nombre, fecha, importe FROM cuotas ORDER BY fecha", Me._connection)
             Me.ClearBeforeFill = true
         End Sub
         
@@ -184,8 +203,13 @@ Namespace dsCuotaTableAdapters
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
-            Dim returnValue As Integer = Me._adapter.Fill(dataTable)
-            Return returnValue
+            Me._connection.Open
+            Try
+                Dim returnValue As Integer = Me._adapter.Fill(dataTable)
+                Return returnValue
+            Finally
+                Me._connection.Close
+            End Try
         End Function
     End Class
 End Namespace

@@ -2693,6 +2693,8 @@ Namespace dsVariosTableAdapters
     Partial Public Class CtasCtesTableAdapter
         Inherits Global.System.ComponentModel.Component
         
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
         Private _adapter As Global.System.Data.OleDb.OleDbDataAdapter
         
         Private _clearBeforeFill As Boolean
@@ -2701,7 +2703,8 @@ Namespace dsVariosTableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT * FROM varios", New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"))
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT * FROM varios", Me._connection)
             Me.ClearBeforeFill = true
         End Sub
         
@@ -2722,8 +2725,13 @@ Namespace dsVariosTableAdapters
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
-            Dim returnValue As Integer = Me._adapter.Fill(dataTable)
-            Return returnValue
+            Me._connection.Open
+            Try
+                Dim returnValue As Integer = Me._adapter.Fill(dataTable)
+                Return returnValue
+            Finally
+                Me._connection.Close
+            End Try
         End Function
     End Class
 End Namespace

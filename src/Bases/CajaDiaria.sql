@@ -17,3 +17,10 @@ CREATE TABLE varios (
   usuario TEXT,
   jornada TEXT
 );
+
+CREATE TABLE gastos (
+  id INTEGER PRIMARY KEY AUTOINCREMENT,
+  fecha DATETIME,
+  descripcion TEXT,
+  importe REAL DEFAULT 0
+);

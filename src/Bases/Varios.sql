@@ -75,6 +75,21 @@ CREATE TABLE varios (
   CuoImporte REAL
 );
 
+CREATE TABLE cuotas (
+  id INTEGER PRIMARY KEY AUTOINCREMENT,
+  codsocio TEXT,
+  nombre TEXT,
+  fecha DATETIME,
+  importe REAL DEFAULT 0
+);
+
+CREATE TABLE socios (
+  codsocio TEXT,
+  nombre TEXT,
+  domicilio TEXT,
+  telefono TEXT
+);
+
 CREATE TABLE consultas (
   nro1 TEXT
 );
