@@ -45,6 +45,20 @@ Public Class ReportesTests
     End Sub
 
     <Fact>
+    Public Sub LosRemitosDeContadoYLosDeCuentaCorrienteVanEnListasAparte()
+        Bases.Nuevas()
+        Bases.Ejecutar("Remitos", "INSERT INTO remitos (nroletra, razonsoc, total, tipocomp) VALUES ('00000001', 'CONTADO SA', 10, 'VentaCdo'), ('00000002', 'CUENTA SRL', 20, 'VentCtaCte')")
+        Dim contado = Abrir("formListaRemitos")
+        Dim cuenta = Abrir("formListaRemitosCtaCte")
+        Assert.Contains("CONTADO SA", Filas(contado))
+        Assert.DoesNotContain("CUENTA SRL", Filas(contado))
+        Assert.Contains("CUENTA SRL", Filas(cuenta))
+        Assert.DoesNotContain("CONTADO SA", Filas(cuenta))
+        contado.Close()
+        cuenta.Close()
+    End Sub
+
+    <Fact>
     Public Sub PdfEscribeElInformeEnElArchivoElegido()
         Bases.Nuevas()
         Bases.Ejecutar("CajaDiaria", "INSERT INTO gastos (fecha, descripcion, importe) VALUES ('2024-03-05', 'LUZ DE MARZO', 1250.5)")
