@@ -14,12 +14,14 @@ Public Class EtiquetasTests
             Bases.Ejecutar("Articulos", "INSERT INTO articulos (descripcion, codbarra, cod_art) VALUES (?, ?, ?)", a(0), a(1), a(2))
         Next
         Bases.Ejecutar("Etiquetas", "INSERT INTO articulos (cod_art, descripcion, codbarra) VALUES ('00099', 'CLAVO', '779')")
+        Sistema.My.MyProject.Forms.Principal.Show()
         pantalla = Sistema.My.MyProject.Forms.Etiquetas
+        pantalla.MdiParent = Sistema.My.MyProject.Forms.Principal
         pantalla.Show()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        pantalla.Close()
+        Sistema.My.MyProject.Forms.Principal.Close()
     End Sub
 
     Private Shared Sub Tecla(formulario As Form, manejador As String, tecla As Keys)
@@ -100,5 +102,15 @@ Public Class EtiquetasTests
         pantalla.Button4.PerformClick()
         Assert.Equal(0, Bases.Consultar("Etiquetas", "SELECT * FROM articulos").Rows.Count)
         Assert.Empty(Cola())
+    End Sub
+
+    <Fact>
+    Public Sub ImprimirAbreFormEtiquetasConLaCola()
+        pantalla.btnNuevo.PerformClick()
+        Dim informe = Sistema.My.MyProject.Forms.formEtiquetas
+        Assert.Same(Sistema.My.MyProject.Forms.Principal, informe.MdiParent)
+        Dim grilla = informe.ReportViewer1.Grilla
+        Assert.Equal({"descripcion", "codbarra", "cod_art"}, grilla.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.Name))
+        Assert.Equal({"CLAVO", "779", "00099"}, grilla.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value))
     End Sub
 End Class
