@@ -8,6 +8,7 @@ Public Class buscaArticulo
         TextBox1.CharacterCasing = CharacterCasing.Upper
         DataGridView1.DataSource = Filtrar(TextBox1.Text)
         PonerNombreColumnas()
+        DataGridView1.Columns(0).Width = 300
     End Sub
 
     Public Function Filtrar(ByVal busqueda As String) As DataTable

@@ -47,7 +47,7 @@ Public Class EtiquetasTests
     Public Sub AlAbrirMuestraLaColaConDescripcionCodBarraYCodigo()
         Assert.Equal({"CLAVO"}, Cola())
         Dim columnas = pantalla.DataGridView2.Columns
-        Assert.Equal({"Descripcion", "Cod Barr", "Codigo"}, {"descripcion", "codbarra", "cod_art"}.Where(Function(c) columnas(c).Visible).Select(Function(c) columnas(c).HeaderText))
+        Assert.Equal({"Descripcion", "Cod Barr", "Codigo"}, {"descripcion", "codbarra", "cod_art"}.Select(Function(c) columnas(c).HeaderText))
         Assert.False(columnas("codigo").Visible)
     End Sub
 
@@ -102,6 +102,14 @@ Public Class EtiquetasTests
         pantalla.Button4.PerformClick()
         Assert.Equal(0, Bases.Consultar("Etiquetas", "SELECT * FROM articulos").Rows.Count)
         Assert.Empty(Cola())
+    End Sub
+
+    <Fact>
+    Public Sub EliminarEtiquetasRespondidoNoDejaLaCola()
+        Contestar("Eliminar Etiquetas", DialogResult.No)
+        pantalla.Button4.PerformClick()
+        Assert.Equal({"CLAVO"}, Cola())
+        Assert.Equal(1, Bases.Consultar("Etiquetas", "SELECT * FROM articulos").Rows.Count)
     End Sub
 
     <Fact>
