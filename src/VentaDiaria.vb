@@ -1380,9 +1380,9 @@ Partial Public Class VentaDiaria
             TextBox14.Text = dt.Rows(0)("cuidad").ToString
             TextBox15.Text = dt.Rows(0)("provincia").ToString
             ComboBox1.Text = dt.Rows(0)("tipoiva").ToString
-            txtFecha.Text = dt.Rows(0)("fecha").ToString
+            txtFecha.Text = Format(dt.Rows(0)("fecha"), "dd/MM/yyyy")
             For Each r As DataRow In dtArt.Rows
-                DataGridView2.Rows.Add(r("codigo").ToString, r("descripcion").ToString, r("cantidad").ToString, r("unitario").ToString, r("total").ToString, r("iva"), r("neto"), r("tasaiva"), r("totalneto"))
+                DataGridView2.Rows.Add(r("codigo").ToString, r("descripcion").ToString, Format(r("cantidad"), "0.00"), Format(r("unitario"), "0.00"), Format(r("total"), "0.00"), r("iva"), r("neto"), r("tasaiva"), r("totalneto"))
             Next
             lblTotal.Text = Format(dt.Rows(0)("total"), "0.00")
             GroupBox2.Visible = True
