@@ -52,6 +52,7 @@ Public Class VentaDiariaTests
         Assert.Equal(2, V.DataGridView1.Rows.Count)
         Assert.Equal(5, V.ComboBox1.Items.Count)
     End Sub
+
     <Fact>
     Public Sub ElCodigoCortoSeRellenaYElLargoSeBuscaComoCodigoDeBarras()
         Escribir(V.TextBox18, "2")
@@ -84,6 +85,7 @@ Public Class VentaDiariaTests
         Assert.Equal("108,60", V.txtNeto10.Text)
         Assert.Equal("11,40", V.txtIva10.Text)
     End Sub
+
     ' The newest PDF that CUPS-PDF writes in ~/PDF after desde, as text.
     Private Shared Function Impreso(desde As Date) As String
         Dim carpeta = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
