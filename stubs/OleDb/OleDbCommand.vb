@@ -67,14 +67,14 @@ Namespace Global.System.Data.OleDb
             cmd.CommandText = Regex.Replace(CommandText, "'[^']*'|\?|@\w+",
                 Function(m)
                     If m.Value.StartsWith("'") Then Return m.Value
+                    ' The column the value is written to or compared with (LIKE compares as text, as in Jet).
                     Dim columna As String
                     If insercion.Success Then
                         columna = columnas(n).Trim(" "c, "["c, "]"c)
                     Else
-                        columna = Regex.Match(CommandText.Substring(0, m.Index), "(\w+)\]?\s*(?:=|<>|<=|>=|<|>|\+|-|\bLIKE)\s*$", RegexOptions.IgnoreCase).Groups(1).Value
+                        columna = Regex.Match(CommandText.Substring(0, m.Index), "(\w+)\]?\s*(?:=|<>|<=|>=|<|>|\+|-)\s*$").Groups(1).Value
                     End If
-                    Dim tipo As String = Nothing
-                    tipos.TryGetValue(columna, tipo)
+                    Dim tipo = If(tipos.ContainsKey(columna), tipos(columna), "")
                     cmd.Parameters.AddWithValue("@p" & n, Convertir(Parameters(n).Value, tipo))
                     n += 1
                     Return "@p" & (n - 1)
@@ -83,7 +83,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Private Shared Function Convertir(valor As Object, tipo As String) As Object
-            If valor Is Nothing OrElse TypeOf valor Is DBNull OrElse tipo Is Nothing Then Return valor
+            If valor Is Nothing OrElse TypeOf valor Is DBNull Then Return valor
             Dim numero As Double, fecha As Date
             If TypeOf valor Is String Then
                 If Regex.IsMatch(tipo, "INT|REAL|DOUB|FLOA|NUM") AndAlso Double.TryParse(valor, NumberStyles.Float Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, numero) Then
