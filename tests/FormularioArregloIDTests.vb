@@ -4,7 +4,7 @@ Public Class FormularioArregloIDTests
     Public Sub ActualizarRenumeraCadaComprobanteDesdeSuId()
         Bases.Nuevas()
         For Each id In {3, 7, 12}
-            Bases.Ejecutar("Varios", "INSERT INTO varios (id,razonsoc,nro_let,letras,fecha,total) VALUES (?,'CLIENTE','1','',?,?)", id, New Date(2026, 12, 14), 121.5)
+            Bases.Ejecutar("Varios", "INSERT INTO varios (id,razonsoc,nro_let) VALUES (?,'CLIENTE','1')", id)
         Next
         Dim f As New Sistema.FormularioArregloID
         f.Show()

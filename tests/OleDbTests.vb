@@ -1,11 +1,9 @@
 Public Class OleDbTests
 
     <Fact>
-    Public Sub UnaBaseFaltanteSeCreaDesdeSuEsquema()
+    Public Sub UnaBaseFaltanteSeCreaDesdeSuEsquemaAlAbrirla()
         Bases.Nuevas()
-        Dim con = Bases.OleDb("OleDbConnection", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Varios.mdb;Jet OLEDB:Database Password=x")
-        con.Open()
-        con.Close()
+        Assert.Equal(0, New Sistema.FormularioArregloID().CargoVarios("").Rows.Count)
         Assert.Equal("0", Bases.Consultar("Varios", "SELECT nro1 FROM consultas").Rows(0)(0))
     End Sub
 
