@@ -93,10 +93,10 @@ Public Class CargaProvee
         Dim cmd As New OleDbCommand(buscaUltimoID, conexfac)
         Dim dr As OleDbDataReader = cmd.ExecuteReader()
         If dr.Read() Then
-            ' VB's + with a number converts the text to a number, so a maximum of 41 becomes 42.
-            ' The next line pads it to "00000042". This number is stored as nroletra on the header
-            ' and its lines.
-            resultado = dr(0).ToString() + 1
+            ' Val turns the maximum into a number (0 for an empty table), so a maximum of 41 becomes
+            ' 42. The next line pads it to "00000042". This number is stored as nroletra on the
+            ' header and its lines.
+            resultado = Val(dr(0).ToString()) + 1
         End If
         dr.Close()
         conexfac.Close()
@@ -294,7 +294,7 @@ Public Class CargaProvee
         SumarGrilla()
     End Sub
 
-    Private Sub TextBox10_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox10.KeyDown
+    Friend Sub TextBox10_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox10.KeyDown
         If e.KeyCode = Keys.Escape Then
             dondeBuscaProveedor = "CargaProvee"
             buscaProveedor.Show()
@@ -481,7 +481,7 @@ Public Class CargaProvee
         End If
     End Sub
 
-    Private Sub TextBox18_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox18.KeyDown
+    Friend Sub TextBox18_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox18.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             dondeBuscaArticulo = "CargaProvee"
@@ -974,11 +974,7 @@ Public Class CargaProvee
                     dt.Rows(i)("iva"),
                     dt.Rows(i)("neto"),
                     dt.Rows(i)("tasaiva"),
-                    dt.Rows(i)("totalneto"),
-                    dt.Rows(i)("tributototal"),
-                    dt.Rows(i)("tributo"),
-                    dt.Rows(i)("rubro"),
-                    dt.Rows(i)("codbarra"))
+                    dt.Rows(i)("totalneto"))
                 End If
 
             Next

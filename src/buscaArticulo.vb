@@ -72,6 +72,11 @@ Public Class buscaArticulo
             VentaAFIP.TextBox18_KeyDown(VentaAFIP.TextBox18, New KeyEventArgs(Keys.Enter))
         End If
 
+        If dondeBuscaArticulo = "CargaProvee" Then
+            CargaProvee.TextBox18.Text = DataGridView1.Rows(fila).Cells(21).Value.ToString
+            CargaProvee.TextBox18_KeyDown(CargaProvee.TextBox18, New KeyEventArgs(Keys.Enter))
+        End If
+
         If dondeBuscaArticulo = "VentaDiaria" Then
             VentaDiaria.TextBox18.Text = DataGridView1.Rows(fila).Cells(21).Value.ToString
             VentaDiaria.TextBox18.Select()

@@ -48,14 +48,13 @@ Public Class buscaProveedor
     End Sub
 
     Function ElegirProveedor()
-        Me.Close()
-        ' El codigo (celda 16, cod_client) va a la caja Codigo, y el Enter corre la misma busqueda
-        ' que al tipearlo, como hace "+Provee".
+        ' El codigo (celda 16, cod_client) va a la caja Codigo, y corre la misma busqueda que Enter
+        ' en esa caja.
         If dondeBuscaProveedor = "CargaProvee" Then
-            CargaProvee.TextBox10.Text = DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells(16).Value
-            CargaProvee.TextBox10.Select()
-            SendKeys.Send("{ENTER}")
+            CargaProvee.TextBox10.Text = DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells(16).Value.ToString
+            CargaProvee.TextBox10_KeyDown(CargaProvee.TextBox10, New KeyEventArgs(Keys.Enter))
         End If
+        Me.Close()
         Return Nothing
     End Function
 

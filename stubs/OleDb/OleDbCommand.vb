@@ -64,9 +64,15 @@ Namespace Global.System.Data.OleDb
             Dim insercion = Regex.Match(CommandText, "INSERT\s+INTO\s+\[?\w+\]?\s*\(([^)]*)\)", RegexOptions.IgnoreCase)
             Dim columnas = insercion.Groups(1).Value.Split(","c)
             Dim n = 0
+            ' With fewer values than placeholders, a name used again takes its first value, as Jet takes a repeated
+            ' name for one parameter (UPDATE ... SET codbarra = @codbarra ... WHERE codbarra = @codbarra, 4 values).
+            Dim marcas = Regex.Matches(CommandText, "'[^']*'|\?|@\w+").Cast(Of Match)().Count(Function(x) Not x.Value.StartsWith("'"))
+            Dim primeros As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
             cmd.CommandText = Regex.Replace(CommandText, "'[^']*'|\?|@\w+",
                 Function(m)
                     If m.Value.StartsWith("'") Then Return m.Value
+                    If Parameters.Count < marcas AndAlso primeros.ContainsKey(m.Value) Then Return "@p" & primeros(m.Value)
+                    primeros(m.Value) = n
                     ' The column the value is written to or compared with (LIKE compares as text, as in Jet).
                     Dim columna As String
                     If insercion.Success Then
