@@ -4,16 +4,16 @@ CREATE TABLE varios (
   hora DATETIME,
   codcli TEXT,
   descli TEXT,
-  total REAL DEFAULT 0,
+  total DOUBLE DEFAULT 0,
   nrocomp TEXT,
   tipocomp TEXT,
   estado TEXT,
-  contado REAL DEFAULT 0,
-  transferencia REAL DEFAULT 0,
-  debito REAL DEFAULT 0,
-  credito REAL DEFAULT 0,
-  cheque REAL DEFAULT 0,
-  otros REAL DEFAULT 0,
+  contado DOUBLE DEFAULT 0,
+  transferencia DOUBLE DEFAULT 0,
+  debito DOUBLE DEFAULT 0,
+  credito DOUBLE DEFAULT 0,
+  cheque DOUBLE DEFAULT 0,
+  otros DOUBLE DEFAULT 0,
   usuario TEXT,
   jornada TEXT
 );
@@ -22,5 +22,5 @@ CREATE TABLE gastos (
   id INTEGER PRIMARY KEY AUTOINCREMENT,
   fecha DATETIME,
   descripcion TEXT,
-  importe REAL DEFAULT 0
+  importe DOUBLE DEFAULT 0
 );
