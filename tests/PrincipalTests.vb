@@ -5,12 +5,17 @@ Public Class PrincipalTests
 
     <Fact>
     Public Sub ElArranqueCreaPrincipalComoContenedorMdi()
+        Bases.Nuevas()
         Dim app As New Sistema.My.MyApplication()
         GetType(Sistema.My.MyApplication).GetMethod("OnCreateMainForm", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(app, Nothing)
         Dim principal As Form = GetType(Sistema.My.MyApplication).GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app)
         Assert.IsType(Of Principal)(principal)
         Assert.True(principal.IsMdiContainer)
-        For Each boton As ToolStripButton In principal.Controls.OfType(Of ToolStrip)().First().Items.OfType(Of ToolStripButton)()
+        Dim barra = principal.Controls.OfType(Of ToolStrip)().First()
+        Dim botones = barra.Items.OfType(Of ToolStripButton)().Cast(Of ToolStripItem)().Concat(
+            barra.Items.OfType(Of ToolStripDropDownButton)().SelectMany(Function(d) d.DropDownItems.OfType(Of ToolStripMenuItem)()))
+        Assert.NotEmpty(botones)
+        For Each boton As ToolStripItem In botones
             Dim antes = principal.MdiChildren.Length
             boton.PerformClick()
             Assert.True(principal.MdiChildren.Length > antes, boton.Name)
