@@ -114,7 +114,7 @@ Public Class Etiquetas
         End With
     End Function
 
-    Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
+    Friend Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
 
         ' dondeBuscaArticulo tells the search form which screen called it.
         If e.KeyCode = Keys.Escape Then
@@ -143,7 +143,7 @@ Public Class Etiquetas
         End If
     End Sub
 
-    Private Sub TextBox9_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox9.KeyDown
+    Friend Sub TextBox9_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox9.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             dondeBuscaArticulo = "Etiquetas"

@@ -227,11 +227,13 @@ Public Class VentaDiariaTests
         Tecla(F.buscaCliente.DataGridView1, Keys.Enter)
         Application.DoEvents()
         Assert.Equal("0001", V.TextBox10.Text)
+        Assert.Equal("JUAN PEREZ", V.TextBox11.Text)
         V.btnCancelar.PerformClick()
         V.Button1.PerformClick()
         Tecla(F.buscaArticulo.DataGridView1, Keys.Enter)
         Application.DoEvents()
         Assert.Equal("00001", V.TextBox18.Text)
+        Assert.Equal("YERBA", V.TextBox7.Text)
     End Sub
 
     <Fact>
@@ -251,8 +253,10 @@ Public Class VentaDiariaTests
         Escribir(V.TextBox18, "2")
         V.btnEtiqueta1.PerformClick()
         Assert.Equal("00002", F.Etiquetas.TextBox1.Text)
+        Assert.Equal("AZUCAR", F.Etiquetas.TextBox2.Text)
         F.Etiquetas.Close()
         V.btnEtiqueta2.PerformClick()
         Assert.Equal("7790002", F.Etiquetas.TextBox9.Text)
+        Assert.Equal("AZUCAR", F.Etiquetas.TextBox2.Text)
     End Sub
 End Class
