@@ -11,6 +11,7 @@ Partial Public Class VentaDiaria
     ''' </summary>
     Dim conexart As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Articulos.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
     Dim conexrem As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Remitos.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
+    ' conexcli serves the customers, conexcaj the cash book and conexhis the sale history.
     Dim conexcli As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Clientes.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
     Dim conexcaj As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\CajaDiaria.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
     Dim conexhis As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Historial.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
