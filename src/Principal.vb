@@ -1,5 +1,10 @@
 Public Class Principal
 
+    Private Sub ToolStripButton10_Click(sender As Object, e As EventArgs) Handles ToolStripButton10.Click
+        VentaDiaria.MdiParent = Me
+        VentaDiaria.Show()
+    End Sub
+
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         Etiquetas.MdiParent = Me
         Etiquetas.Show()

@@ -67,6 +67,11 @@ Public Class buscaArticulo
             Etiquetas.TextBox1_KeyDown(Etiquetas.TextBox1, New KeyEventArgs(Keys.Enter))
         End If
 
+        If dondeBuscaArticulo = "VentaDiaria" Then
+            VentaDiaria.TextBox18.Text = DataGridView1.Rows(fila).Cells(21).Value.ToString
+            VentaDiaria.TextBox18_KeyDown(VentaDiaria.TextBox18, New KeyEventArgs(Keys.Enter))
+        End If
+
         Me.Close()
     End Sub
 End Class
