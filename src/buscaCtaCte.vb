@@ -28,7 +28,7 @@ Public Class buscaCtaCte
 
     ''' <summary>
     ''' The receipt takes the next number of Remitos.mdb, MAX(ID) + 1 padded to eight digits, as
-    ''' the sale screens number their remitos.
+    ''' the sale screens number their remitos (Val: an empty table gives 1).
     ''' </summary>
     Function CargoUltimoIDRecibo()
         Dim nrorec As String = ""
@@ -38,7 +38,7 @@ Public Class buscaCtaCte
         Dim myReader As OleDbDataReader
         myReader = cmd.ExecuteReader()
         If myReader.Read() Then
-            nrorec = myReader.Item(0).ToString + 1
+            nrorec = Val(myReader.Item(0).ToString) + 1
         End If
         myReader.Close()
         conexrem.Close()

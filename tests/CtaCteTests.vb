@@ -1,0 +1,122 @@
+Imports System.IO
+Imports System.Reflection
+
+' A payment on a customer's current account: buscaCtaCte, then CajaDiariaCtaCte, driven as a user does.
+Public Class CtaCteTests
+    Implements IDisposable
+
+    Private ReadOnly F As Sistema.My.MyProject.MyForms = Sistema.My.MyProject.Forms
+
+    ' One customer; buscaCtaCte open as Principal's button opens it.
+    Public Sub New()
+        Bases.Nuevas()
+        Bases.Ejecutar("Clientes", "INSERT INTO clientes (razon_soc,cuit,tipo_iva,domicilio,ciudad,provincia,cod_client) VALUES ('JUAN PEREZ','20123','MONOTRIBUTO','SAN MARTIN 1','SALTA','SALTA','0001')")
+        F.Principal.Show()
+        F.buscaCtaCte.MdiParent = F.Principal
+        F.buscaCtaCte.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        F.Principal.Close()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+        Next
+    End Sub
+
+    ' Part of the name and Enter, Enter on the customer found, the amount, "Pagar": the checkout.
+    Private Function Pagar(importe As String) As Sistema.CajaDiariaCtaCte
+        F.buscaCtaCte.TextBox1.Text = "PEREZ"
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(F.buscaCtaCte.TextBox1, {New KeyEventArgs(Keys.Enter)})
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(F.buscaCtaCte.DataGridView1, {New KeyEventArgs(Keys.Enter)})
+        F.buscaCtaCte.txtImporte.Text = importe
+        F.buscaCtaCte.btnPagar.PerformClick()
+        Return F.CajaDiariaCtaCte
+    End Function
+
+    ' The newest PDF that CUPS-PDF writes in ~/PDF after desde, as text.
+    Private Shared Function Impreso(desde As Date) As String
+        Dim carpeta = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        For i = 1 To 60
+            Dim pdf = If(Directory.Exists(carpeta), New DirectoryInfo(carpeta).GetFiles("*.pdf").Where(Function(a) a.LastWriteTime >= desde).OrderBy(Function(a) a.LastWriteTime).LastOrDefault(), Nothing)
+            If pdf IsNot Nothing Then
+                Threading.Thread.Sleep(500)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+                Dim texto = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                Return texto
+            End If
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
+    <Fact>
+    Public Sub ElPagoSeRepartePorLasSeisCajasConElTotalAlDia()
+        Dim caja = Pagar("1000")
+        Assert.Equal("JUAN PEREZ", caja.lblNombre.Text)
+        Assert.Equal("1.000,00", caja.lblImporte.Text)
+        caja.txtContado.Text = "600"
+        caja.txtTransferencia.Text = "400,5"
+        Assert.Equal("1.000,50", caja.lblImporte.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AceptarGuardaElReciboYLaCajaEImprimeElRecibo()
+        Dim caja = Pagar("1000")
+        caja.txtContado.Text = "600"
+        caja.txtTransferencia.Text = "400,5"
+        Dim desde = Date.Now.AddSeconds(-1)
+        caja.btnAceptar.PerformClick()
+        Dim fila = Bases.Consultar("CajaDiaria", "SELECT codcli, descli, nrocomp, tipocomp, contado, transferencia FROM varios").Rows(0)
+        Assert.Equal({"0001", "JUAN PEREZ", "00000001", "PagoCtaCte", "600", "400,5"}, fila.ItemArray.Select(Function(x) x.ToString).ToArray())
+        Dim recibo = Bases.Consultar("Remitos", "SELECT codcli, razonsoc, tipocomp, nroletra FROM remitos").Rows(0)
+        Assert.Equal({"0001", "JUAN PEREZ", "PagoCtaCte", "00000001"}, recibo.ItemArray.Select(Function(x) x.ToString).ToArray())
+        Dim texto = Impreso(desde)
+        Assert.Contains("Recibo Cta Cte", texto)
+        Assert.Contains("Numero: 0006 - 00000001", texto)
+        Assert.Contains("RECIBIMOS DE: JUAN PEREZ", texto)
+        Assert.Contains("LA SUMA DE $ 1.000,50", texto)
+        Assert.True(caja.IsDisposed)
+        Dim informe As New Sistema.formListaCtaCtePag()
+        informe.Show()
+        Dim pago = informe.ReportViewer1.Grilla.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value.ToString)
+        Assert.Contains("JUAN PEREZ", pago)
+        Assert.Contains("00000001", pago)
+    End Sub
+
+    <Fact>
+    Public Sub LasSeisCajasSeGuardanComoSeEscribieron()
+        Dim caja = Pagar("1")
+        caja.txtTransferencia.Text = "2,5"
+        caja.txtDebito.Text = "3"
+        caja.txtCredito.Text = "4,25"
+        caja.txtCheques.Text = "5"
+        caja.txtOtros.Text = "6,75"
+        caja.btnAceptar.PerformClick()
+        Dim fila = Bases.Consultar("CajaDiaria", "SELECT contado, transferencia, debito, credito, cheque, otros FROM varios").Rows(0)
+        Assert.Equal({"1", "2,5", "3", "4,25", "5", "6,75"}, fila.ItemArray.Select(Function(x) x.ToString).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub CancelarCierraSinGuardar()
+        Dim caja = Pagar("1000")
+        caja.btnCancelar.PerformClick()
+        Assert.True(caja.IsDisposed)
+        Assert.False(File.Exists(Bases.Archivo("CajaDiaria")))
+        Assert.Equal(0, Bases.Consultar("Remitos", "SELECT * FROM remitos").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub MasChequesAbreLaEntradaDeChequesConElCliente()
+        Pagar("1000").Button1.PerformClick()
+        Assert.Equal("JUAN PEREZ", F.ChequesEntrada.lblDescripcion.Text)
+        Assert.Same(F.Principal, F.ChequesEntrada.MdiParent)
+    End Sub
+
+    <Fact>
+    Public Sub UnImporteMalFormadoLanzaAlEscribirlo()
+        Dim caja = Pagar("1000")
+        Assert.Throws(Of InvalidCastException)(Sub() caja.txtContado.Text = "1,,5")
+    End Sub
+End Class
