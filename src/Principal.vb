@@ -15,6 +15,11 @@ Public Class Principal
         FormularioArregloID.Show()
     End Sub
 
+    Private Sub ToolStripButton6_Click(sender As Object, e As EventArgs) Handles ToolStripButton6.Click
+        buscaCtaCte.MdiParent = Me
+        buscaCtaCte.Show()
+    End Sub
+
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         formListaRemitos.MdiParent = Me
         formListaRemitos.Show()
