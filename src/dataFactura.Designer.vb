@@ -55,13 +55,16 @@ Namespace dataFacturaTableAdapters
     Partial Public Class FacturaTableAdapter
         Inherits Global.System.ComponentModel.Component
         
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
         Private _adapter As Global.System.Data.OleDb.OleDbDataAdapter
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
         Public Sub New()
             MyBase.New
-            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT r.tipocomp, r.nroletra, r.fecha, r.razonsoc, r.cuit, r.cae, a.descripcion, a.cantidad, a.unitario, a.total FROM remitos r INNER JOIN articulos a ON a.letranro = r.letranro WHERE a.codigo <> '' AND r.id = (SELECT MAX(id) FROM remitos WHERE nro = (SELECT nro1 FROM consultas))", New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Facturas.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>"))
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Facturas.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter("SELECT r.tipocomp, r.nroletra, r.fecha, r.razonsoc, r.cuit, r.cae, a.descripcion, a.cantidad, a.unitario, a.total FROM remitos r INNER JOIN articulos a ON a.letranro = r.letranro WHERE r.id = (SELECT MAX(id) FROM remitos WHERE nro = (SELECT nro1 FROM consultas))", Me._connection)
             Me.ClearBeforeFill = true
         End Sub
         
@@ -75,8 +78,13 @@ Namespace dataFacturaTableAdapters
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
             End If
-            Dim returnValue As Integer = Me._adapter.Fill(dataTable)
-            Return returnValue
+            Me._connection.Open
+            Try
+                Dim returnValue As Integer = Me._adapter.Fill(dataTable)
+                Return returnValue
+            Finally
+                Me._connection.Close
+            End Try
         End Function
     End Class
 End Namespace
