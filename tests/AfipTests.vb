@@ -261,4 +261,41 @@ Public Class AfipTests
         Assert.Equal(1, grilla.Rows.Count)
         Assert.Equal({"Factura A", "00000001", "YERBA 1KG", "2"}, {"tipocomp", "nroletra", "descripcion", "cantidad"}.Select(Function(c) grilla.Rows(0).Cells(c).Value.ToString()))
     End Sub
+
+    <Fact>
+    Public Sub LasBusquedasDeArticuloYClienteLlenanLaVenta()
+        venta.Button1.PerformClick()
+        Dim articulos = Sistema.My.MyProject.Forms.buscaArticulo
+        articulos.TextBox1.Text = "PAN"
+        Tecla(articulos, "TextBox1_KeyUp", Keys.Enter)
+        Tecla(articulos, "DataGridView1_KeyDown", Keys.Enter)
+        Assert.Equal({"PAN", "221,00", "10,5"}, {venta.TextBox7.Text, venta.TextBox4.Text, venta.TextBox9.Text})
+
+        venta.btnImprimir.PerformClick()
+        venta.Button2.PerformClick()
+        Dim clientes = Sistema.My.MyProject.Forms.buscaCliente
+        clientes.TextBox1.Text = "PEREZ"
+        Tecla(clientes, "TextBox1_KeyUp", Keys.Enter)
+        Tecla(clientes, "DataGridView1_KeyDown", Keys.Enter)
+        Assert.Equal({"JUAN PEREZ", "20123456", "CONS. FINAL"}, {venta.TextBox11.Text, venta.TextBox12.Text, venta.ComboBox1.Text})
+    End Sub
+
+    <Fact>
+    Public Sub ElAdministradorAgregaUnArticuloYLaVentaUnCliente()
+        venta.Close()
+        Sistema.classVariables.Admin = "si"
+        AbrirVenta()
+        Sistema.classVariables.Admin = ""
+        venta.TextBox18.Text = "7790009"
+        venta.TextBox7.Text = "AZUCAR"
+        venta.TextBox4.Text = "150"
+        venta.btnArticulo.PerformClick()
+        venta.btnImprimir.PerformClick()
+        venta.TextBox11.Text = "NUEVO CLIENTE"
+        venta.btnAgregarCliente.PerformClick()
+
+        Assert.Equal({"00003", "7790009", "150"}, Bases.Consultar("Articulos", "SELECT cod_art, codbarra, neto1 FROM articulos WHERE descripcion = 'AZUCAR'").Rows(0).ItemArray.Select(Function(v) v.ToString()))
+        Assert.Equal({"0003", "0", "CONS. FINAL"}, Bases.Consultar("Clientes", "SELECT cod_client, cuit, tipo_iva FROM clientes WHERE razon_soc = 'NUEVO CLIENTE'").Rows(0).ItemArray.Select(Function(v) v.ToString()))
+        Assert.Equal("0003", venta.TextBox10.Text)
+    End Sub
 End Class
