@@ -5,6 +5,11 @@ Public Class Principal
         VentaDiaria.Show()
     End Sub
 
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        VentaAFIP.MdiParent = Me
+        VentaAFIP.Show()
+    End Sub
+
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         Etiquetas.MdiParent = Me
         Etiquetas.Show()
