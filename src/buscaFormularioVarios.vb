@@ -8,7 +8,6 @@ Public Class buscaFormularioVarios
     Dim conexvar As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\VET.NET\Bases\Varios.mdb;Jet OLEDB:Database Password=<DB_PASSWORD>")
 
     Private Sub buscaFormularioVarios_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.MdiParent = Principal
         TextBox1.CharacterCasing = CharacterCasing.Upper
         DataGridView1.DataSource = Filtrar(TextBox1.Text)
     End Sub

@@ -35,6 +35,8 @@ Public Class FormularioVariosTests
 
     Private Shared Sub Tecla(formulario As Form, manejador As String, tecla As Keys)
         formulario.GetType().GetMethod(manejador, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(formulario, {Nothing, New KeyEventArgs(tecla)})
+        ' The message loop runs between two keys, as it does for a user.
+        Application.DoEvents()
     End Sub
 
     Private Shared Sub Contestar(titulo As String, respuesta As DialogResult)
