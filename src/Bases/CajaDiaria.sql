@@ -22,5 +22,5 @@ CREATE TABLE gastos (
   id INTEGER PRIMARY KEY AUTOINCREMENT,
   fecha DATETIME,
   descripcion TEXT,
-  importe REAL DEFAULT 0
+  importe DOUBLE DEFAULT 0
 );
