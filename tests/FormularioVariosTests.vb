@@ -135,8 +135,8 @@ Public Class FormularioVariosTests
         pantalla.TextBox11.Text = "PEREZ JUAN CARLOS"
         Contestar("INFO", DialogResult.OK)
         pantalla.btnCtaCte.PerformClick()
-        Dim fila = Leer("SELECT tipocomp, razonsoc, fecha, descripcion2, CAST(total2 AS TEXT), articulo3 FROM varios WHERE id = 12")
-        Assert.Equal({"CtaCte", "PEREZ JUAN CARLOS", New Date(2026, 12, 1), "ITEM 2", "30.0", DBNull.Value}, fila.ItemArray)
+        Dim fila = Leer("SELECT tipocomp, razonsoc, fecha, descripcion2, total2, articulo3 FROM varios WHERE id = 12")
+        Assert.Equal({"CtaCte", "PEREZ JUAN CARLOS", New Date(2026, 12, 1), "ITEM 2", 30.0, DBNull.Value}, fila.ItemArray)
     End Sub
 
     <Fact>
