@@ -15,6 +15,11 @@ Public Class Principal
         Etiquetas.Show()
     End Sub
 
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
+        FormularioVarios.MdiParent = Me
+        FormularioVarios.Show()
+    End Sub
+
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
         FormularioArregloID.MdiParent = Me
         FormularioArregloID.Show()
