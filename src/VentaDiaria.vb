@@ -11,6 +11,7 @@ Partial Public Class VentaDiaria
     ''' </summary>
     Dim conexart As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Articulos.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
     Dim conexrem As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Remitos.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
+    ' conexcli serves the customers, conexcaj the cash book and conexhis the sale history.
     Dim conexcli As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Clientes.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
     Dim conexcaj As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\CajaDiaria.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
     Dim conexhis As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Historial.mdb;Jet OLEDB:Database Password=DB_PASSWORD")
@@ -418,7 +419,7 @@ Partial Public Class VentaDiaria
         SumarGrilla()
     End Sub
 
-    Private Sub TextBox10_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox10.KeyDown
+    Friend Sub TextBox10_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox10.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             dondeBuscaCliente = "VentaDiaria"
@@ -658,7 +659,7 @@ Partial Public Class VentaDiaria
         End If
     End Sub
 
-    Private Sub TextBox18_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox18.KeyDown
+    Friend Sub TextBox18_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox18.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             dondeBuscaArticulo = "VentaDiaria"
@@ -1315,22 +1316,20 @@ Partial Public Class VentaDiaria
 
     ''' <summary>
     ''' Queue a shelf label of the article just looked up: Etiquetas opens with its code
-    ''' (btnEtiqueta1) or its barcode (btnEtiqueta2) and the Enter runs its own lookup.
+    ''' (btnEtiqueta1) or its barcode (btnEtiqueta2) and runs the lookup Enter runs there.
     ''' </summary>
     Private Sub btnEtiqueta1_Click(sender As Object, e As EventArgs) Handles btnEtiqueta1.Click
         Etiquetas.MdiParent = Principal
         Etiquetas.Show()
         Etiquetas.TextBox1.Text = DataGridView1.CurrentRow.Cells(21).Value.ToString
-        Etiquetas.TextBox1.Select()
-        SendKeys.Send("{ENTER}")
+        Etiquetas.TextBox1_KeyDown(Etiquetas.TextBox1, New KeyEventArgs(Keys.Enter))
     End Sub
 
     Private Sub btnEtiqueta2_Click(sender As Object, e As EventArgs) Handles btnEtiqueta2.Click
         Etiquetas.MdiParent = Principal
         Etiquetas.Show()
         Etiquetas.TextBox9.Text = DataGridView1.CurrentRow.Cells(17).Value.ToString
-        Etiquetas.TextBox9.Select()
-        SendKeys.Send("{ENTER}")
+        Etiquetas.TextBox9_KeyDown(Etiquetas.TextBox9, New KeyEventArgs(Keys.Enter))
     End Sub
 
     Private Sub txtRemito_Click(sender As Object, e As EventArgs) Handles txtRemito.Click

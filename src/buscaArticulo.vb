@@ -79,8 +79,7 @@ Public Class buscaArticulo
 
         If dondeBuscaArticulo = "VentaDiaria" Then
             VentaDiaria.TextBox18.Text = DataGridView1.Rows(fila).Cells(21).Value.ToString
-            VentaDiaria.TextBox18.Select()
-            SendKeys.Send("{ENTER}")
+            VentaDiaria.TextBox18_KeyDown(VentaDiaria.TextBox18, New KeyEventArgs(Keys.Enter))
         End If
 
         Me.Close()

@@ -48,16 +48,15 @@ Public Class buscaCliente
     End Sub
 
     ''' <summary>
-    ''' La celda 16 es cod_client, por posicion en SELECT * de clientes; el Enter enviado corre la
-    ''' misma busqueda que Enter en el codigo de cliente de esa pantalla.
+    ''' La celda 16 es cod_client, por posicion en SELECT * de clientes; despues corre la misma
+    ''' busqueda que Enter en el codigo de cliente de esa pantalla.
     ''' </summary>
     Private Sub PasarCliente()
         Dim fila As Integer = DataGridView1.CurrentCellAddress.Y
 
         If dondeBuscaCliente = "VentaDiaria" Then
             VentaDiaria.TextBox10.Text = DataGridView1.Rows(fila).Cells(16).Value.ToString
-            VentaDiaria.TextBox10.Select()
-            SendKeys.Send("{ENTER}")
+            VentaDiaria.TextBox10_KeyDown(VentaDiaria.TextBox10, New KeyEventArgs(Keys.Enter))
         End If
 
         If dondeBuscaCliente = "VentaAFIP" Then

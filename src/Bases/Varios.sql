@@ -80,7 +80,7 @@ CREATE TABLE cuotas (
   codsocio TEXT,
   nombre TEXT,
   fecha DATETIME,
-  importe REAL DEFAULT 0
+  importe DOUBLE DEFAULT 0
 );
 
 CREATE TABLE socios (
