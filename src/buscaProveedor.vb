@@ -5,7 +5,6 @@ Public Class buscaProveedor
     Dim conexpro As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=\\Servidor\AB.Net\Bases\Proveedores.mdb;Jet OLEDB:Database Password = <password>")
 
     Private Sub buscaProveedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.MdiParent = Principal
         TextBox1.CharacterCasing = CharacterCasing.Upper
         DataGridView1.DataSource = Filtrar(TextBox1.Text)
     End Sub
