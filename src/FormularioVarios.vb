@@ -303,7 +303,6 @@ Partial Public Class FormularioVarios
             ' match nro_let as it is stored.
             myCmd.Parameters.AddWithValue("@nro_let", TextBox8.Text.PadLeft(8, "0"))
             myCmd.Parameters.AddWithValue("@tipocomp", "CtaCte")
-            myCmd.Parameters.AddWithValue("@nro_let", TextBox8.Text.PadLeft(8, "0"))
 
             Dim XW As Integer = myCmd.ExecuteScalar ' Ejecuta la consulta y devuelve la columna cero de la primera fila del resultado (un objeto)
             conexvar.Close()
@@ -614,12 +613,11 @@ Partial Public Class FormularioVarios
             consulta = "UPDATE clientes SET cod_client = @cod_client ,saldo = @saldo WHERE cod_client = @cod_client"
             Dim cmd As OleDbCommand
             cmd = New OleDbCommand(consulta, conexcli)
-            ' The statement names @cod_client twice, so under positional binding it is added twice,
-            ' in the order of the SQL: cod_client, saldo, cod_client.
+            ' The statement names @cod_client twice, but only two parameters are added, in the
+            ' order cod_client, saldo. Under positional binding that order must match the SQL.
             cmd.Parameters.AddWithValue("@cod_client", TextBox10.Text)
 
             cmd.Parameters.AddWithValue("@saldo", TextBox17.Text)
-            cmd.Parameters.AddWithValue("@cod_client", TextBox10.Text)
             cmd.ExecuteNonQuery()
             conexcli.Close()
         Catch ex As Exception

@@ -10,6 +10,11 @@ Public Class Principal
         VentaAFIP.Show()
     End Sub
 
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
+        CargaProvee.MdiParent = Me
+        CargaProvee.Show()
+    End Sub
+
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         Etiquetas.MdiParent = Me
         Etiquetas.Show()
