@@ -66,7 +66,7 @@ Public Class AfipTests
         Dim caja = Facturar("0001")
         Assert.Equal({"Factura A", "CUIT", "1"}, {caja.TiposComprobantesCMB.Text, caja.TipoDocCMB.Text, caja.NroCbteTX.Text})
 
-        Dim impreso = ServidorAfip.Impreso(Sub() caja.btnAceptar.PerformClick())
+        Dim impreso = Bases.Impreso(Sub() caja.btnAceptar.PerformClick())
 
         Dim factura = Bases.Consultar("Facturas", "SELECT nro, cae, tipocomp, total, neto21, iva21, codigoqr FROM remitos").Rows(0)
         Assert.Equal({"1", "Factura A", "242"}, {factura("nro"), factura("tipocomp"), factura("total").ToString()})
@@ -87,7 +87,7 @@ Public Class AfipTests
         Vender("1", "1")
         caja = Facturar("0002")
 
-        Dim impreso = ServidorAfip.Impreso(Sub() caja.btnAceptar.PerformClick())
+        Dim impreso = Bases.Impreso(Sub() caja.btnAceptar.PerformClick())
 
         Assert.Equal({"1", "2"}, Bases.Consultar("Facturas", "SELECT nro FROM remitos WHERE tipocomp = 'Factura B' ORDER BY id").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
         Assert.Contains("Factura B (Codigo 06)", impreso)
@@ -106,7 +106,7 @@ Public Class AfipTests
         Assert.Equal("Nota de Crédito A", nota.TiposComprobantesCMB.Text)
         nota.txtNumFac.Text = "1"
 
-        Dim impreso = ServidorAfip.Impreso(Sub() nota.btnAceptar.PerformClick())
+        Dim impreso = Bases.Impreso(Sub() nota.btnAceptar.PerformClick())
 
         Dim fila = Bases.Consultar("NotasCredito", "SELECT nro, cae, tipocomp FROM remitos").Rows(0)
         Assert.Equal({"1", "NotaCre A"}, {fila("nro"), fila("tipocomp")})
@@ -224,7 +224,7 @@ Public Class AfipTests
         caja.Button2.PerformClick()
         caja.Button10.PerformClick()
 
-        Dim impreso = ServidorAfip.Impreso(Sub() caja.Button6.PerformClick())
+        Dim impreso = Bases.Impreso(Sub() caja.Button6.PerformClick())
 
         Assert.Contains("Factura A (Codigo 01)", impreso)
         Assert.Contains(caja.Label25.Text, impreso)
@@ -244,7 +244,7 @@ Public Class AfipTests
 
         Assert.Equal({"00000001", "FERRETERIA SA", "YERBA 1KG"}, {venta.txtRemito.Text, venta.TextBox11.Text, venta.DataGridView2.Rows(0).Cells(1).Value})
         Assert.True(venta.btnReImp.Visible)
-        Dim impreso = ServidorAfip.Impreso(Sub() venta.btnReImp.PerformClick())
+        Dim impreso = Bases.Impreso(Sub() venta.btnReImp.PerformClick())
         Assert.Contains("Factura A (Codigo 01)", impreso)
         Assert.Contains(Bases.Consultar("Facturas", "SELECT cae FROM remitos").Rows(0)(0).ToString(), impreso)
     End Sub

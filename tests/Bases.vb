@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Diagnostics
 Imports Mono.Data.Sqlite
 
 ' Shared by the tests: fresh empty databases, and direct reads and writes through Mono.Data.Sqlite.
@@ -46,4 +47,35 @@ Module Bases
     Function OleDb(clase As String, ParamArray argumentos() As Object) As Object
         Return Activator.CreateInstance(GetType(Sistema.Principal).Assembly.GetType("System.Data.OleDb." & clase), argumentos)
     End Function
+    ' Runs a program and returns what it printed.
+    Function Comando(programa As String, argumentos As String) As String
+        Using p = Process.Start(New ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Dim salida = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return salida
+        End Using
+    End Function
+
+    ' The text of the PDFs that the default printer (CUPS-PDF, ~/PDF) writes while accion runs; the queue is let
+    ' empty first, so a late printout of another test is not taken.
+    Function Impreso(accion As Action) As String
+        Dim carpeta = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Directory.CreateDirectory(carpeta)
+        For i = 1 To 100
+            If Comando("lpstat", "-o").Trim() = "" Then Exit For
+            Threading.Thread.Sleep(300)
+        Next
+        Dim antes = Directory.GetFiles(carpeta, "*.pdf")
+        accion()
+        For i = 1 To 100
+            Threading.Thread.Sleep(300)
+            Dim nuevos = Directory.GetFiles(carpeta, "*.pdf").Except(antes).ToList()
+            If nuevos.Count > 0 AndAlso Comando("lpstat", "-o").Trim() = "" Then
+                Threading.Thread.Sleep(500)
+                Return String.Join(vbLf, nuevos.Select(Function(f) Comando("pdftotext", "-layout """ & f & """ -")))
+            End If
+        Next
+        Return ""
+    End Function
+
 End Module

@@ -231,7 +231,7 @@ Public Class CargaProveeTests
         Assert.Equal({"2", "AZUCAR", "3,00", "118,50", "355,50"}, Renglon(1))
         Assert.True(C.btnReImp.Visible)
 
-        Dim impreso = ServidorAfip.Impreso(Sub() C.btnReImp.PerformClick())
+        Dim impreso = Bases.Impreso(Sub() C.btnReImp.PerformClick())
         Assert.Contains("Numero: 00000001", impreso)
         Assert.Contains("ACEITERA OESTE", impreso)
         Assert.Contains("2,00 x 125,00 =", impreso)

@@ -34,23 +34,6 @@ Public Class CtaCteTests
         Return F.CajaDiariaCtaCte
     End Function
 
-    ' The newest PDF that CUPS-PDF writes in ~/PDF after desde, as text.
-    Private Shared Function Impreso(desde As Date) As String
-        Dim carpeta = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        For i = 1 To 60
-            Dim pdf = If(Directory.Exists(carpeta), New DirectoryInfo(carpeta).GetFiles("*.pdf").Where(Function(a) a.LastWriteTime >= desde).OrderBy(Function(a) a.LastWriteTime).LastOrDefault(), Nothing)
-            If pdf IsNot Nothing Then
-                Threading.Thread.Sleep(500)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.RedirectStandardOutput = True, .UseShellExecute = False})
-                Dim texto = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                Return texto
-            End If
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     <Fact>
     Public Sub ElPagoSeRepartePorLasSeisCajasConElTotalAlDia()
         Dim caja = Pagar("1000")
@@ -66,13 +49,11 @@ Public Class CtaCteTests
         Dim caja = Pagar("1000")
         caja.txtContado.Text = "600"
         caja.txtTransferencia.Text = "400,5"
-        Dim desde = Date.Now.AddSeconds(-1)
-        caja.btnAceptar.PerformClick()
+        Dim texto = Bases.Impreso(Sub() caja.btnAceptar.PerformClick())
         Dim fila = Bases.Consultar("CajaDiaria", "SELECT codcli, descli, nrocomp, tipocomp, contado, transferencia FROM varios").Rows(0)
         Assert.Equal({"0001", "JUAN PEREZ", "00000001", "PagoCtaCte", "600", "400,5"}, fila.ItemArray.Select(Function(x) x.ToString).ToArray())
         Dim recibo = Bases.Consultar("Remitos", "SELECT codcli, razonsoc, tipocomp, nroletra FROM remitos").Rows(0)
         Assert.Equal({"0001", "JUAN PEREZ", "PagoCtaCte", "00000001"}, recibo.ItemArray.Select(Function(x) x.ToString).ToArray())
-        Dim texto = Impreso(desde)
         Assert.Contains("Recibo Cta Cte", texto)
         Assert.Contains("Numero: 0006 - 00000001", texto)
         Assert.Contains("RECIBIMOS DE: JUAN PEREZ", texto)

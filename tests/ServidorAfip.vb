@@ -40,8 +40,8 @@ Public Class ServidorAfip
         Sistema.My.MySettings.Default("WSFETesting") = direccion & "wsfev1/service.asmx?WSDL"
         Sistema.My.MySettings.Default("WSFEProduccion") = direccion & "wsfev1/service.asmx?WSDL"
         If Not File.Exists("\\Servidor\AB.Net\certificado.pfx") Then
-            Ejecutar("openssl", "req -x509 -newkey rsa:2048 -nodes -days 3650 -subj ""/C=AR/O=Sistema/CN=sistema/serialNumber=CUIT 20111111112"" -keyout certificado.key -out certificado.crt")
-            Ejecutar("openssl", "pkcs12 -export -in certificado.crt -inkey certificado.key -out certificado.pfx -passout pass:CERT_PASSWORD -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1")
+            Comando("openssl", "req -x509 -newkey rsa:2048 -nodes -days 3650 -subj ""/C=AR/O=Sistema/CN=sistema/serialNumber=CUIT 20111111112"" -keyout certificado.key -out certificado.crt")
+            Comando("openssl", "pkcs12 -export -in certificado.crt -inkey certificado.key -out certificado.pfx -passout pass:CERT_PASSWORD -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1")
             File.Move("certificado.pfx", "\\Servidor\AB.Net\certificado.pfx")
         End If
     End Sub
@@ -56,14 +56,6 @@ Public Class ServidorAfip
         proceso.Kill()
         proceso.WaitForExit()
     End Sub
-
-    Public Shared Function Ejecutar(programa As String, argumentos As String) As String
-        Using p = Process.Start(New ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-            Dim salida = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return salida
-        End Using
-    End Function
 
     ' Collects the text of every message box shown while accion runs and closes it (a WinForms timer ticks inside
     ' the box's own modal loop).
@@ -85,21 +77,4 @@ Public Class ServidorAfip
         Return textos
     End Function
 
-    ' The text of the PDFs the printer writes while accion runs.
-    Public Shared Function Impreso(accion As Action) As String
-        Dim carpeta = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        Directory.CreateDirectory(carpeta)
-        Dim antes = Directory.GetFiles(carpeta, "*.pdf")
-        accion()
-        Dim texto = ""
-        For i = 1 To 100
-            Threading.Thread.Sleep(300)
-            Dim nuevos = Directory.GetFiles(carpeta, "*.pdf").Except(antes).ToList()
-            If nuevos.Count > 0 AndAlso Ejecutar("lpstat", "-o").Trim() = "" Then
-                Threading.Thread.Sleep(500)
-                Return String.Join(vbLf, nuevos.Select(Function(f) Ejecutar("pdftotext", "-layout """ & f & """ -")))
-            End If
-        Next
-        Return texto
-    End Function
 End Class

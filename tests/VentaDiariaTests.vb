@@ -86,23 +86,6 @@ Public Class VentaDiariaTests
         Assert.Equal("11,40", V.txtIva10.Text)
     End Sub
 
-    ' The newest PDF that CUPS-PDF writes in ~/PDF after desde, as text.
-    Private Shared Function Impreso(desde As Date) As String
-        Dim carpeta = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        For i = 1 To 60
-            Dim pdf = If(Directory.Exists(carpeta), New DirectoryInfo(carpeta).GetFiles("*.pdf").Where(Function(a) a.LastWriteTime >= desde).OrderBy(Function(a) a.LastWriteTime).LastOrDefault(), Nothing)
-            If pdf IsNot Nothing Then
-                Threading.Thread.Sleep(500)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.RedirectStandardOutput = True, .UseShellExecute = False})
-                Dim texto = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                Return texto
-            End If
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     <Fact>
     Public Sub LaVentaSeCobraEnCajaDiariaYQuedaGuardada()
         Vender("1", "2")
@@ -128,9 +111,7 @@ Public Class VentaDiariaTests
         Escribir(V.TextBox10, "1")
         Assert.Equal("JUAN PEREZ", V.TextBox11.Text)
         V.btnAceptar.PerformClick()
-        Dim desde = Date.Now.AddSeconds(-1)
-        F.CajaDiaria1.btnAceptar.PerformClick()
-        Dim texto = Impreso(desde)
+        Dim texto = Bases.Impreso(Sub() F.CajaDiaria1.btnAceptar.PerformClick())
         Assert.Contains("Remito Interno (C)", texto)
         Assert.Contains("2 x 121,00 =", texto)
         Assert.Contains("AZUCAR", texto)
@@ -191,9 +172,7 @@ Public Class VentaDiariaTests
         Assert.Equal("YERBA", V.DataGridView2.Rows(0).Cells(1).Value)
         Assert.Equal("242,00", V.lblTotal.Text)
         Assert.True(V.btnReImp.Visible)
-        Dim desde = Date.Now.AddSeconds(-1)
-        V.btnReImp.PerformClick()
-        Dim texto = Impreso(desde)
+        Dim texto = Bases.Impreso(Sub() V.btnReImp.PerformClick())
         Assert.Contains("Numero: 0000 - 00000007", texto)
         Assert.Contains("YERBA", texto)
         Assert.Contains("TOTAL $ 242,00", texto)
