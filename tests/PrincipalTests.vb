@@ -1,7 +1,16 @@
 Imports System.Reflection
 Imports Sistema
 
+' Each button opens its screen as a default instance (My.Forms); they are all closed after, so that the next test's
+' screen is a new one that loads from that test's databases.
 Public Class PrincipalTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+        Next
+    End Sub
 
     <Fact>
     Public Sub ElArranqueCreaPrincipalComoContenedorMdi()
