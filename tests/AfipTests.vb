@@ -33,10 +33,6 @@ Public Class AfipTests
         venta.Show()
     End Sub
 
-    Private Shared Sub Tecla(formulario As Form, manejador As String, tecla As Keys)
-        formulario.GetType().GetMethod(manejador, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(formulario, {Nothing, New KeyEventArgs(tecla)})
-    End Sub
-
     ' A line: the article's code, Enter, the quantity, Enter, the cash price, Enter.
     Private Sub Vender(codigo As String, cantidad As String)
         venta.TextBox18.Text = codigo

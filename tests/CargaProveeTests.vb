@@ -33,15 +33,6 @@ Public Class CargaProveeTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Sub Tecla(control As Control, tecla As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {New KeyEventArgs(tecla)})
-    End Sub
-
-    Private Shared Sub Escribir(control As Control, texto As String)
-        control.Text = texto
-        Tecla(control, Keys.Enter)
-    End Sub
-
     ' Code, Enter, quantity, Enter, price P1 (or P2), Enter: one line.
     Private Sub Cargar(codigo As String, cantidad As String, precio As String, Optional p2 As Boolean = False)
         Escribir(C.TextBox18, codigo)
@@ -49,22 +40,11 @@ Public Class CargaProveeTests
         If p2 Then Escribir(C.TextBox20, precio) Else Escribir(C.TextBox4, precio)
     End Sub
 
-    Private Shared Sub Contestar(respuesta As DialogResult)
-        Dim reloj As New Timer With {.Interval = 100}
-        AddHandler reloj.Tick, Sub()
-                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Text = "Cargar Factura Proveedor").ToList()
-                                       reloj.Dispose()
-                                       caja.DialogResult = respuesta
-                                   Next
-                               End Sub
-        reloj.Start()
-    End Sub
-
     ' "Guardar", the supplier's code, Enter, then "Aceptar" answered Yes.
     Private Sub Aceptar(codigoProveedor As String)
         C.btnVenta.PerformClick()
         Escribir(C.TextBox10, codigoProveedor)
-        Contestar(DialogResult.Yes)
+        Contestar("Cargar Factura Proveedor", DialogResult.Yes)
         C.btnFactura.PerformClick()
     End Sub
 
@@ -93,7 +73,7 @@ Public Class CargaProveeTests
         Tecla(C.TextBox18, Keys.Escape)
         Dim busca = F.buscaArticulo
         busca.TextBox1.Text = "AZU"
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(busca.TextBox1, {New KeyEventArgs(Keys.Enter)})
+        Soltar(busca.TextBox1, Keys.Enter)
         Tecla(busca.DataGridView1, Keys.Enter)
         Assert.Equal({"00002", "AZUCAR"}, {C.TextBox18.Text, C.TextBox7.Text})
     End Sub
@@ -152,7 +132,7 @@ Public Class CargaProveeTests
         Dim busca = F.buscaProveedor
         Assert.Equal(2, busca.DataGridView1.Rows.Count)
         busca.TextBox1.Text = "SUR"
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(busca.TextBox1, {New KeyEventArgs(Keys.Enter)})
+        Soltar(busca.TextBox1, Keys.Enter)
         Assert.Equal(1, busca.DataGridView1.Rows.Count)
         Tecla(busca.DataGridView1, Keys.Enter)
         Assert.Equal({"0002", "MAYORISTA SUR", "MONOTRIBUTO", "USHUAIA"}, {C.TextBox10.Text, C.TextBox11.Text, C.ComboBox1.Text, C.TextBox14.Text})
@@ -202,7 +182,7 @@ Public Class CargaProveeTests
     Public Sub RespondiendoNoNoGuardaNada()
         Cargar("1", "2", "125")
         C.btnVenta.PerformClick()
-        Contestar(DialogResult.No)
+        Contestar("Cargar Factura Proveedor", DialogResult.No)
         C.btnFactura.PerformClick()
         Assert.False(C.IsDisposed)
         Assert.Equal(10.0, CDbl(Bases.Consultar("Articulos", "SELECT stock FROM articulos WHERE codigo = 1").Rows(0)(0)))
@@ -220,7 +200,7 @@ Public Class CargaProveeTests
         C.TextBox14.Text = "CORDOBA"
         C.btnAgregarCliente.PerformClick()
         Tecla(C.TextBox10, Keys.Enter)
-        Contestar(DialogResult.Yes)
+        Contestar("Cargar Factura Proveedor", DialogResult.Yes)
         C.btnFactura.PerformClick()
 
         Abrir("si")

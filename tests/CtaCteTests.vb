@@ -27,8 +27,8 @@ Public Class CtaCteTests
     ' Part of the name and Enter, Enter on the customer found, the amount, "Pagar": the checkout.
     Private Function Pagar(importe As String) As Sistema.CajaDiariaCtaCte
         F.buscaCtaCte.TextBox1.Text = "PEREZ"
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(F.buscaCtaCte.TextBox1, {New KeyEventArgs(Keys.Enter)})
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(F.buscaCtaCte.DataGridView1, {New KeyEventArgs(Keys.Enter)})
+        Soltar(F.buscaCtaCte.TextBox1, Keys.Enter)
+        Tecla(F.buscaCtaCte.DataGridView1, Keys.Enter)
         F.buscaCtaCte.txtImporte.Text = importe
         F.buscaCtaCte.btnPagar.PerformClick()
         Return F.CajaDiariaCtaCte

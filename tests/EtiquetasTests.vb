@@ -24,21 +24,6 @@ Public Class EtiquetasTests
         Sistema.My.MyProject.Forms.Principal.Close()
     End Sub
 
-    Private Shared Sub Tecla(formulario As Form, manejador As String, tecla As Keys)
-        formulario.GetType().GetMethod(manejador, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(formulario, {Nothing, New KeyEventArgs(tecla)})
-    End Sub
-
-    Private Shared Sub Contestar(titulo As String, respuesta As DialogResult)
-        Dim reloj As New Timer With {.Interval = 100}
-        AddHandler reloj.Tick, Sub()
-                                   For Each dialogo In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Text = titulo).ToList()
-                                       reloj.Dispose()
-                                       dialogo.DialogResult = respuesta
-                                   Next
-                               End Sub
-        reloj.Start()
-    End Sub
-
     Private Function Cola() As List(Of String)
         Return pantalla.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("descripcion").Value.ToString()).ToList()
     End Function

@@ -39,17 +39,6 @@ Public Class FormularioVariosTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Sub Contestar(titulo As String, respuesta As DialogResult)
-        Dim reloj As New Timer With {.Interval = 100}
-        AddHandler reloj.Tick, Sub()
-                                   For Each dialogo In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Text = titulo).ToList()
-                                       reloj.Dispose()
-                                       dialogo.DialogResult = respuesta
-                                   Next
-                               End Sub
-        reloj.Start()
-    End Sub
-
     Private Sub Cargar(numero As String)
         pantalla.TextBox8.Text = numero
         Tecla(pantalla, "TextBox8_KeyDown", Keys.Enter)

@@ -76,7 +76,7 @@ Public Class ReportesTests
         f.btnPdf.PerformClick()
         RemoveHandler Application.Idle, elegir
         f.Close()
-        Assert.Contains("LUZ DE MARZO", Pdftotext(archivo))
+        Assert.Contains("LUZ DE MARZO", Bases.Comando("pdftotext", """" & archivo & """ -"))
     End Sub
 
     <Fact>
@@ -85,18 +85,9 @@ Public Class ReportesTests
         Bases.Ejecutar("Varios", "INSERT INTO socios (codsocio, nombre, domicilio, telefono) VALUES ('15', 'GOMEZ ANA', 'SAN MARTIN 12', '4321')")
         Dim f As New formListaVellerix()
         f.Show()
-        Dim carpeta = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim antes = If(Directory.Exists(carpeta), Directory.GetFiles(carpeta), New String() {})
-        f.btnImprimir.PerformClick()
+        Dim impreso = Bases.Impreso(Sub() f.btnImprimir.PerformClick())
         f.Close()
-        ' Other programs may print to the same folder meanwhile: wait for a new printout holding the row.
-        Dim impreso = False
-        For i = 1 To 60
-            Threading.Thread.Sleep(500)
-            impreso = Directory.Exists(carpeta) AndAlso Directory.GetFiles(carpeta, "*.pdf").Except(antes).Any(Function(a) Pdftotext(a).Contains("GOMEZ ANA"))
-            If impreso Then Exit For
-        Next
-        Assert.True(impreso)
+        Assert.Contains("GOMEZ ANA", impreso)
     End Sub
 
     <Fact>
@@ -106,11 +97,4 @@ Public Class ReportesTests
         Dim columnas = Bases.Consultar("Varios", "SELECT * FROM varios").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName.ToLower())
         Assert.Equal(columnas, New dsVarios().Tables("CtasCtes").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName.ToLower()))
     End Sub
-
-    Private Shared Function Pdftotext(archivo As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & archivo & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim texto = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return texto
-    End Function
 End Class

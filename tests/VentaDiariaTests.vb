@@ -29,15 +29,6 @@ Public Class VentaDiariaTests
         Next
     End Sub
 
-    Private Shared Sub Tecla(c As Control, tecla As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New KeyEventArgs(tecla)})
-    End Sub
-
-    Private Shared Sub Escribir(c As Control, texto As String)
-        c.Text = texto
-        Tecla(c, Keys.Enter)
-    End Sub
-
     ' Code, quantity and Enter on the cash price: one line.
     Private Sub Vender(codigo As String, cantidad As String)
         Escribir(V.TextBox18, codigo)
@@ -157,7 +148,7 @@ Public Class VentaDiariaTests
         Dim b = F.buscaRemito
         Assert.Equal(2, b.DataGridView1.Rows.Count)
         b.TextBox1.Text = "JUAN"
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(b.TextBox1, {New KeyEventArgs(Keys.Enter)})
+        Soltar(b.TextBox1, Keys.Enter)
         Assert.Equal(1, b.DataGridView1.Rows.Count)
         Tecla(b.DataGridView1, Keys.Enter)
         Assert.Equal("00000007", V.txtRemito.Text)

@@ -2,10 +2,6 @@ Imports System.Reflection
 
 Public Class buscaMarcasTests
 
-    Private Shared Sub Tecla(control As Control, evento As String, tecla As Keys)
-        GetType(Control).GetMethod(evento, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {New KeyEventArgs(tecla)})
-    End Sub
-
     <Fact>
     Public Sub BuscaRubrosPorParteDeLaDescripcionYPasaElElegido()
         Bases.Nuevas()
@@ -14,10 +10,10 @@ Public Class buscaMarcasTests
         f.Show()
         Assert.Equal(3, f.DataGridView1.Rows.Count)
         f.TextBox1.Text = "EITU"
-        Tecla(f.TextBox1, "OnKeyUp", Keys.Enter)
+        Soltar(f.TextBox1, Keys.Enter)
         Assert.Equal(1, f.DataGridView1.Rows.Count)
         Sistema.classVariables.dondeBuscaLaboratorio = "Articulos"
-        Tecla(f.DataGridView1, "OnKeyDown", Keys.Enter)
+        Tecla(f.DataGridView1, Keys.Enter)
         Assert.Equal("ACEITUNAS", Sistema.My.MyProject.Forms.Articulos.TextBox7.Text)
         Assert.Equal("3", Sistema.My.MyProject.Forms.Articulos.TextBox8.Text)
     End Sub
