@@ -1,7 +1,8 @@
 ' Stands in for System.Data.OleDb.OleDbCommand, OleDbParameterCollection and OleDbParameter (Jet 4.0 provider).
 ' Parameters bind by position as in OLE DB: each ? or @name in the SQL takes the next parameter added, whatever its
-' name. Values are converted as Jet converts them for the column they meet: text to numbers and dates in the
-' current culture ("121,00", "14/12/2026"), numbers to text.
+' name (with fewer values than placeholders, a name used again takes its first value, as in Jet). Values are
+' converted as Jet converts them for the column they meet: text to numbers and dates in the current culture
+' ("121,00", "14/12/2026"), numbers to text.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
@@ -49,6 +50,9 @@ Namespace Global.System.Data.OleDb
             Return New OleDbDataReader(Traducir().ExecuteReader())
         End Function
 
+        ' A quoted literal, or a placeholder (? or @name) outside quotes.
+        Private Const Marca As String = "'[^']*'|\?|@\w+"
+
         ' The SQL for SQLite: each placeholder outside quotes becomes @pN, bound to the N-th parameter.
         Friend Function Traducir() As SqliteCommand
             Dim cmd As New SqliteCommand(Connection.Sqlite)
@@ -66,9 +70,9 @@ Namespace Global.System.Data.OleDb
             Dim n = 0
             ' With fewer values than placeholders, a name used again takes its first value, as Jet takes a repeated
             ' name for one parameter (UPDATE ... SET codbarra = @codbarra ... WHERE codbarra = @codbarra, 4 values).
-            Dim marcas = Regex.Matches(CommandText, "'[^']*'|\?|@\w+").Cast(Of Match)().Count(Function(x) Not x.Value.StartsWith("'"))
+            Dim marcas = Regex.Matches(CommandText, Marca).Cast(Of Match)().Count(Function(x) Not x.Value.StartsWith("'"))
             Dim primeros As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
-            cmd.CommandText = Regex.Replace(CommandText, "'[^']*'|\?|@\w+",
+            cmd.CommandText = Regex.Replace(CommandText, Marca,
                 Function(m)
                     If m.Value.StartsWith("'") Then Return m.Value
                     If Parameters.Count < marcas AndAlso primeros.ContainsKey(m.Value) Then Return "@p" & primeros(m.Value)
