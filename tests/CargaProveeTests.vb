@@ -18,7 +18,7 @@ Public Class CargaProveeTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Sistema.classVariables.Admin = ""
+        Sistema.classVariables.Admin = Global.Sistema.My.MySettings.Default.Admin
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Close()
         Next
@@ -156,7 +156,7 @@ Public Class CargaProveeTests
         Cargar("1", "2", "125")
         Cargar("2", "3", "118,5")
         Aceptar("2")
-        Sistema.classVariables.Usuario = ""
+        Sistema.classVariables.Usuario = Global.Sistema.My.MySettings.Default.Usuario
         Assert.True(C.IsDisposed)
         Dim a = Bases.Consultar("Articulos", "SELECT stock, costo, neto1, neto2 FROM articulos ORDER BY codigo")
         Assert.Equal({12.0, 125.0, 125.0, 125.0}, a.Rows(0).ItemArray.Select(Function(v) CDbl(v)))

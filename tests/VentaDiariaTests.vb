@@ -13,7 +13,6 @@ Public Class VentaDiariaTests
         Bases.Nuevas()
         Bases.Ejecutar("Articulos", "INSERT INTO articulos (descripcion,iva1,neto1,neto2,codbarra,stock,cod_art) VALUES ('YERBA',21,121,130,'7790001',10,'00001'),('AZUCAR',10.5,110.5,120,'7790002',5,'00002')")
         Bases.Ejecutar("Clientes", "INSERT INTO clientes (razon_soc,cuit,tipo_iva,domicilio,ciudad,provincia,cod_client) VALUES ('JUAN PEREZ','20123','MONOTRIBUTO','SAN MARTIN 1','SALTA','SALTA','0001')")
-        Sistema.classVariables.Admin = "si"
         F.Principal.Show()
         V = F.VentaDiaria
         V.MdiParent = F.Principal
@@ -22,7 +21,6 @@ Public Class VentaDiariaTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Sistema.classVariables.Admin = ""
         F.Principal.Close()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Close()
@@ -84,11 +82,11 @@ Public Class VentaDiariaTests
         V.btnVenta.PerformClick()
         Assert.Equal("352,50", F.CajaDiaria.txtContado.Text)
         F.CajaDiaria.btnAceptar.PerformClick()
-        Dim remito = Bases.Consultar("Remitos", "SELECT razonsoc, nroletra, total, tipocomp FROM remitos").Rows(0)
-        Assert.Equal({"CONSUMIDOR FINAL", "00000001", "352,5", "VentaCdo"}, remito.ItemArray.Select(Function(x) x.ToString).ToArray())
+        Dim remito = Bases.Consultar("Remitos", "SELECT razonsoc, nroletra, total, tipocomp, usuario FROM remitos").Rows(0)
+        Assert.Equal({"CONSUMIDOR FINAL", "00000001", "352,5", "VentaCdo", "ADMIN"}, remito.ItemArray.Select(Function(x) x.ToString).ToArray())
         Assert.Equal(2, Bases.Consultar("Remitos", "SELECT * FROM articulos WHERE nroletra = '00000001'").Rows.Count)
-        Dim caja = Bases.Consultar("CajaDiaria", "SELECT total, contado, nrocomp FROM varios").Rows(0)
-        Assert.Equal({"352,5", "352,5", "00000001"}, caja.ItemArray.Select(Function(x) x.ToString).ToArray())
+        Dim caja = Bases.Consultar("CajaDiaria", "SELECT total, contado, nrocomp, usuario FROM varios").Rows(0)
+        Assert.Equal({"352,5", "352,5", "00000001", "ADMIN"}, caja.ItemArray.Select(Function(x) x.ToString).ToArray())
         Assert.Equal({"8", "4"}, Bases.Consultar("Articulos", "SELECT stock FROM articulos ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(f) f(0).ToString).ToArray())
         Assert.Equal(2, Bases.Consultar("Historial", "SELECT * FROM varios WHERE tipocomp = 'VentaCdo'").Rows.Count)
         Assert.True(V.IsDisposed)

@@ -88,6 +88,24 @@ Namespace My
                 Return CType(Me("GraphAPI"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("ADMIN")>
+        Public ReadOnly Property Usuario() As String
+            Get
+                Return CType(Me("Usuario"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("si")>
+        Public ReadOnly Property Admin() As String
+            Get
+                Return CType(Me("Admin"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
