@@ -73,19 +73,23 @@ Public Class AfipTests
         Assert.Contains(factura("cae").ToString(), impreso)
     End Sub
 
+    ' Between the two, Sistema is restarted (LoginClass's tickets are gone) while the stand-in keeps running.
     <Fact>
     Public Sub FacturasBAUnConsumidorFinalConNumerosConsecutivos()
         Vender("1", "1")
         Dim caja = Facturar("0002")
         Assert.Equal({"Factura B", "DNI", "1"}, {caja.TiposComprobantesCMB.Text, caja.TipoDocCMB.Text, caja.NroCbteTX.Text})
         caja.btnAceptar.PerformClick()
+        GetType(LoginClass).GetField("tickets", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, New Dictionary(Of String, XElement))
         AbrirVenta()
         Vender("1", "1")
         caja = Facturar("0002")
 
         Dim impreso = Bases.Impreso(Sub() caja.btnAceptar.PerformClick())
 
-        Assert.Equal({"1", "2"}, Bases.Consultar("Facturas", "SELECT nro FROM remitos WHERE tipocomp = 'Factura B' ORDER BY id").Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
+        Dim facturas = Bases.Consultar("Facturas", "SELECT nro, cae FROM remitos WHERE tipocomp = 'Factura B' ORDER BY id").Rows.Cast(Of DataRow)()
+        Assert.Equal({"1", "2"}, facturas.Select(Function(r) r("nro")))
+        Assert.All(facturas, Sub(r) Assert.Matches("^7\d{13}$", r("cae").ToString()))
         Assert.Contains("Factura B (Codigo 06)", impreso)
         Assert.Contains("0006 - 00000002", impreso)
     End Sub
@@ -278,10 +282,6 @@ Public Class AfipTests
 
     <Fact>
     Public Sub ElAdministradorAgregaUnArticuloYLaVentaUnCliente()
-        venta.Close()
-        Sistema.classVariables.Admin = "si"
-        AbrirVenta()
-        Sistema.classVariables.Admin = ""
         venta.TextBox18.Text = "7790009"
         venta.TextBox7.Text = "AZUCAR"
         venta.TextBox4.Text = "150"

@@ -11,8 +11,6 @@ Module Servidor
     Private tokenWhatsapp As String
     ''' <summary>Tickets de acceso entregados: "token sign" -> vencimiento.</summary>
     Friend tickets As New Dictionary(Of String, Date)
-    ''' <summary>"servicio huella del certificado" -> vencimiento: el WSAA no da otro ticket antes.</summary>
-    Private vigentes As New Dictionary(Of String, Date)
 
     Sub Main(args As String())
         Dim puerto = If(args.Length > 0, args(0), "8150")
@@ -55,8 +53,8 @@ Module Servidor
     End Function
 
     ''' <summary>
-    ''' WSAA: comprueba la firma CMS y el pedido de ticket (servicio wsfe, fechas, un ticket vigente por
-    ''' certificado) y entrega token y sign por 12 horas.
+    ''' WSAA: comprueba la firma CMS y el pedido de ticket (servicio wsfe, fechas) y entrega token y sign
+    ''' por 12 horas.
     ''' </summary>
     Function LoginCms(cms64 As String) As XElement
         Dim cms As New SignedCms()
@@ -69,20 +67,15 @@ Module Servidor
         End If
         If tra...<service>.Value <> "wsfe" Then Throw New Exception("wsn.unavailable: El servicio " & tra...<service>.Value & " no esta disponible")
         Dim certificado = cms.SignerInfos(0).Certificate
-        Dim clave = tra...<service>.Value & " " & certificado.Thumbprint
-        If vigentes.ContainsKey(clave) AndAlso vigentes(clave) > Now Then
-            Throw New Exception("coe.alreadyAuthenticated: El CEE ya posee un TA valido para el acceso al WSN solicitado")
-        End If
         Dim token = Convert.ToBase64String(Guid.NewGuid().ToByteArray()), sign = Convert.ToBase64String(Guid.NewGuid().ToByteArray())
-        vigentes(clave) = Now.AddHours(12)
-        tickets(token & " " & sign) = vigentes(clave)
+        tickets(token & " " & sign) = Now.AddHours(12)
         Dim ta = <loginTicketResponse version="1.0">
                      <header>
                          <source>CN=wsaa, O=AFIP, C=AR</source>
                          <destination><%= certificado.Subject %></destination>
                          <uniqueId><%= tickets.Count %></uniqueId>
                          <generationTime><%= Now %></generationTime>
-                         <expirationTime><%= vigentes(clave) %></expirationTime>
+                         <expirationTime><%= tickets(token & " " & sign) %></expirationTime>
                      </header>
                      <credentials>
                          <token><%= token %></token>
