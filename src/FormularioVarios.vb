@@ -449,7 +449,7 @@ Partial Public Class FormularioVarios
     ''' Escape opens the voucher search. Enter with a number loads that voucher. Enter on an empty
     ''' box proposes the next free number.
     ''' </summary>
-    Private Sub TextBox8_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox8.KeyDown
+    Friend Sub TextBox8_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox8.KeyDown
 
 
         If e.KeyCode = Keys.Escape Then

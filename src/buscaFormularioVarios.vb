@@ -1,7 +1,8 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' Busca los comprobantes de `varios` por razón social; el elegido pasa su número a FormularioVarios.TextBox8.
+''' Busca los comprobantes de `varios` por razón social; el elegido pasa su número a FormularioVarios.TextBox8,
+''' que lo carga como con Enter.
 ''' </summary>
 Public Class buscaFormularioVarios
 
@@ -50,6 +51,7 @@ Public Class buscaFormularioVarios
     Function Elegir()
         If dondeBuscaCliente = "Varios" Then
             FormularioVarios.TextBox8.Text = DataGridView1.CurrentRow.Cells("Numero").Value.ToString
+            FormularioVarios.TextBox8_KeyDown(FormularioVarios.TextBox8, New KeyEventArgs(Keys.Enter))
             FormularioVarios.TextBox8.Select()
             FormularioVarios.TextBox8.SelectAll()
         End If

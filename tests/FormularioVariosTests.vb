@@ -76,9 +76,10 @@ Public Class FormularioVariosTests
     End Sub
 
     <Fact>
-    Public Sub BuscaPorRazonSocialYPasaElNumeroElegido()
+    Public Sub BuscaPorRazonSocialYCargaElComprobanteElegido()
         Comprobante(15, 1)
-        Bases.Ejecutar("Varios", "UPDATE varios SET razonsoc = 'GOMEZ ANA' WHERE id = 15")
+        Bases.Ejecutar("Varios", "UPDATE varios SET razonsoc = 'GOMEZ ANA', total = 10 WHERE id = 15")
+        Cargar("12")
         Tecla(pantalla, "TextBox8_KeyDown", Keys.Escape)
         Dim busqueda = Sistema.My.MyProject.Forms.buscaFormularioVarios
         Assert.Equal(2, busqueda.DataGridView1.Rows.Count)
@@ -87,9 +88,8 @@ Public Class FormularioVariosTests
         Assert.Equal(1, busqueda.DataGridView1.Rows.Count)
         Tecla(busqueda, "DataGridView1_KeyDown", Keys.Enter)
         Assert.True(busqueda.IsDisposed)
-        Assert.Equal("00000015", pantalla.TextBox8.Text)
-        Tecla(pantalla, "TextBox8_KeyDown", Keys.Enter)
-        Assert.Equal("GOMEZ ANA", pantalla.TextBox11.Text)
+        Assert.Equal({"00000015", "GOMEZ ANA", "10"}, {pantalla.TextBox8.Text, pantalla.TextBox11.Text, pantalla.Label7.Text})
+        Assert.Equal({"A0|ITEM 0|1|10|10"}, Renglones())
     End Sub
 
     <Fact>
