@@ -1,9 +1,5 @@
 #!/bin/bash
-# Prepares this machine for Sistema: the es_AR locale, xdg-open (xdg-utils) for the web addresses it opens, and a
-# PDF printer (CUPS + cups-pdf) as the default printer.
-if ! command -v xdg-open >/dev/null; then
-    apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq xdg-utils >/dev/null
-fi
+# Prepares this machine for Sistema: the es_AR locale and a PDF printer (CUPS + cups-pdf) as the default printer.
 if ! locale -a 2>/dev/null | grep -qi '^es_AR.utf8$'; then
     sed -i 's/^# *es_AR.UTF-8/es_AR.UTF-8/' /etc/locale.gen 2>/dev/null && locale-gen >/dev/null 2>&1 || true
 fi

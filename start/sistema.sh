@@ -17,7 +17,6 @@ if [ ! -f "$cert" ]; then
 fi
 cd run
 export LANG=es_AR.UTF-8
-export BROWSER="$(cd .. && pwd)/stubs/navegador.sh"
 if [ -z "$DISPLAY" ]; then
     exec xvfb-run -a -s "-screen 0 1600x1000x24" mono ../src/bin/Debug/net48/Sistema.exe
 fi
