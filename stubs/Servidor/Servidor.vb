@@ -68,14 +68,15 @@ Module Servidor
         If tra...<service>.Value <> "wsfe" Then Throw New Exception("wsn.unavailable: El servicio " & tra...<service>.Value & " no esta disponible")
         Dim certificado = cms.SignerInfos(0).Certificate
         Dim token = Convert.ToBase64String(Guid.NewGuid().ToByteArray()), sign = Convert.ToBase64String(Guid.NewGuid().ToByteArray())
-        tickets(token & " " & sign) = Now.AddHours(12)
+        Dim venceTicket = Now.AddHours(12)
+        tickets(token & " " & sign) = venceTicket
         Dim ta = <loginTicketResponse version="1.0">
                      <header>
                          <source>CN=wsaa, O=AFIP, C=AR</source>
                          <destination><%= certificado.Subject %></destination>
                          <uniqueId><%= tickets.Count %></uniqueId>
                          <generationTime><%= Now %></generationTime>
-                         <expirationTime><%= tickets(token & " " & sign) %></expirationTime>
+                         <expirationTime><%= venceTicket %></expirationTime>
                      </header>
                      <credentials>
                          <token><%= token %></token>
