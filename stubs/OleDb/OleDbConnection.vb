@@ -18,6 +18,8 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Sub Open()
+            ' As in OLE DB, a connection that is already open can't be opened again.
+            If Sqlite IsNot Nothing Then Throw New InvalidOperationException("La conexión ya está abierta.")
             Dim junto = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Bases")
             Dim carpeta = If(Environment.GetEnvironmentVariable("SISTEMA_BASES"), junto)
             Dim archivo = Path.Combine(carpeta, nombre & ".db")
