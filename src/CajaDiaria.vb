@@ -38,8 +38,8 @@ Public Class CajaDiaria
             esperePlis.Show()
 
             ' These five saves run in this order. If one throws, the later ones and the closing
-            ' steps are skipped and the message box is shown. Nothing done by the earlier saves is
-            ' undone here.
+            ' steps are skipped, the wait window is closed and the message box shows the cause.
+            ' Nothing done by the earlier saves is undone here.
             VentaDiaria.GuardarVentaDiaria()
 
             VentaDiaria.GuardarVentaDiariaArticulos()
@@ -56,7 +56,8 @@ Public Class CajaDiaria
             esperePlis.Close()
             Principal.ToolStripButton10.PerformClick()
         Catch ex As Exception
-            MsgBox("NO SE PUDO GENERAR LA VENTA DIARIA")
+            esperePlis.Close()
+            MsgBox("NO SE PUDO GENERAR LA VENTA DIARIA" & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -68,36 +69,43 @@ Public Class CajaDiaria
 
     Public Function SumarPagos()
         Dim sumaPagos As Double
-        ' Each empty field is reset to "0" before conversion, because converting "" to Double
-        ' throws. Writing the text fires that field's TextChanged, which calls this method again.
-        ' The nested call only finds the fields that are still empty, so the recursion ends after
-        ' at most six levels.
+        ' Each empty field is reset to "0" before conversion, and the "0" is selected so the next
+        ' digit typed replaces it. Writing the text fires that field's TextChanged, which calls
+        ' this method again. The nested call only finds the fields that are still empty, so the
+        ' recursion ends after at most six levels.
         If txtContado.Text = "" Then
             txtContado.Text = "0"
+            txtContado.SelectAll()
         End If
         If txtTransferencia.Text = "" Then
             txtTransferencia.Text = "0"
+            txtTransferencia.SelectAll()
         End If
         If txtDebito.Text = "" Then
             txtDebito.Text = "0"
+            txtDebito.SelectAll()
         End If
         If txtCredito.Text = "" Then
             txtCredito.Text = "0"
+            txtCredito.SelectAll()
         End If
         If txtCheques.Text = "" Then
             txtCheques.Text = "0"
+            txtCheques.SelectAll()
         End If
         If txtOtros.Text = "" Then
             txtOtros.Text = "0"
+            txtOtros.SelectAll()
         End If
-        ' The implicit String to Double conversion uses the current culture. The KeyPress handlers
-        ' turn "." into ",", so the comma is the decimal separator here.
-        Dim Contado As Double = Me.txtContado.Text
-        Dim Transferencia As Double = Me.txtTransferencia.Text
-        Dim Debito As Double = Me.txtDebito.Text
-        Dim Credito As Double = Me.txtCredito.Text
-        Dim Cheques As Double = Me.txtCheques.Text
-        Dim Otros As Double = Me.txtOtros.Text
+        ' The conversion uses the current culture. The KeyPress handlers turn "." into ",", so the
+        ' comma is the decimal separator here; text that is no number, such as a lone comma, counts
+        ' as 0.
+        Dim Contado As Double : Double.TryParse(Me.txtContado.Text, Contado)
+        Dim Transferencia As Double : Double.TryParse(Me.txtTransferencia.Text, Transferencia)
+        Dim Debito As Double : Double.TryParse(Me.txtDebito.Text, Debito)
+        Dim Credito As Double : Double.TryParse(Me.txtCredito.Text, Credito)
+        Dim Cheques As Double : Double.TryParse(Me.txtCheques.Text, Cheques)
+        Dim Otros As Double : Double.TryParse(Me.txtOtros.Text, Otros)
         sumaPagos = Contado + Transferencia + Debito + Credito + Cheques + Otros
         ' Shows the sum of the six payment fields, replacing whatever was in lblImporte. With a
         ' comma-decimal culture, 1000 plus 250,5 shows as "1.250,50".
@@ -197,38 +205,38 @@ Public Class CajaDiaria
     Private Sub txtContado_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtContado.TextChanged
         SumarPagos()
         If Not txtContado.Text = String.Empty Then
-            Dim Numero As Integer = Convert.ToInt32(Convert.ToDecimal(txtContado.Text))
+            Dim Numero As Decimal : Decimal.TryParse(txtContado.Text, Numero)
         End If
     End Sub
     Private Sub txtTransferencia_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtTransferencia.TextChanged
         SumarPagos()
         If Not txtTransferencia.Text = String.Empty Then
-            Dim Numero As Integer = Convert.ToInt32(Convert.ToDecimal(txtTransferencia.Text))
+            Dim Numero As Decimal : Decimal.TryParse(txtTransferencia.Text, Numero)
         End If
     End Sub
     Private Sub txtDebito_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtDebito.TextChanged
         SumarPagos()
         If Not txtDebito.Text = String.Empty Then
-            Dim Numero As Integer = Convert.ToInt32(Convert.ToDecimal(txtDebito.Text))
+            Dim Numero As Decimal : Decimal.TryParse(txtDebito.Text, Numero)
         End If
     End Sub
     Private Sub txtCredito_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCredito.TextChanged
         SumarPagos()
         If Not txtCredito.Text = String.Empty Then
-            Dim Numero As Integer = Convert.ToInt32(Convert.ToDecimal(txtCredito.Text))
+            Dim Numero As Decimal : Decimal.TryParse(txtCredito.Text, Numero)
         End If
     End Sub
     Private Sub txtCheques_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCheques.TextChanged
         SumarPagos()
         If Not txtCheques.Text = String.Empty Then
-            Dim Numero As Integer = Convert.ToInt32(Convert.ToDecimal(txtCheques.Text))
+            Dim Numero As Decimal : Decimal.TryParse(txtCheques.Text, Numero)
         End If
     End Sub
     Private Sub txtOtros_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtOtros.TextChanged
         ' Every keystroke recalculates the total shown in lblImporte.
         SumarPagos()
         If Not txtOtros.Text = String.Empty Then
-            Dim Numero As Integer = Convert.ToInt32(Convert.ToDecimal(txtOtros.Text))
+            Dim Numero As Decimal : Decimal.TryParse(txtOtros.Text, Numero)
         End If
     End Sub
 
@@ -326,6 +334,10 @@ Public Class CajaDiaria
             ' The ticket is always a single page. Content below the printable area is not carried
             ' to another page.
             e.HasMorePages = False
+            printFont.Dispose()
+            printNombre.Dispose()
+            printNombre2.Dispose()
+            printNombre3.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("ERROR: " + ex.Message, "Administrador", MessageBoxButtons.OK, MessageBoxIcon.Error)

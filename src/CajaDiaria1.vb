@@ -59,7 +59,8 @@ Public Class CajaDiaria1
             Principal.ToolStripButton10.PerformClick()
 
         Catch ex As Exception
-            MsgBox("NO SE PUDO GENERAR LA VENTA DIARIA")
+            esperePlis.Close()
+            MsgBox("NO SE PUDO GENERAR LA VENTA DIARIA" & vbCrLf & ex.Message)
         End Try
 
     End Sub
@@ -77,12 +78,12 @@ Public Class CajaDiaria1
         ' Writing "0" into an empty box raises that box's TextChanged, which calls SumarPagos
         ' again; the second call finds "0" and does not write again, so recursion stops at one
         ' level.
-        If txtContado.Text = "" Then txtContado.Text = "0"
-        If txtTransferencia.Text = "" Then txtTransferencia.Text = "0"
-        If txtDebito.Text = "" Then txtDebito.Text = "0"
-        If txtCredito.Text = "" Then txtCredito.Text = "0"
-        If txtCheques.Text = "" Then txtCheques.Text = "0"
-        If txtOtros.Text = "" Then txtOtros.Text = "0"
+        If txtContado.Text = "" Then txtContado.Text = "0" : txtContado.SelectAll()
+        If txtTransferencia.Text = "" Then txtTransferencia.Text = "0" : txtTransferencia.SelectAll()
+        If txtDebito.Text = "" Then txtDebito.Text = "0" : txtDebito.SelectAll()
+        If txtCredito.Text = "" Then txtCredito.Text = "0" : txtCredito.SelectAll()
+        If txtCheques.Text = "" Then txtCheques.Text = "0" : txtCheques.SelectAll()
+        If txtOtros.Text = "" Then txtOtros.Text = "0" : txtOtros.SelectAll()
 
         Dim TempTot As Object
         Dim a As Double
@@ -91,15 +92,14 @@ Public Class CajaDiaria1
         Dim d As Double
         Dim e As Double
         Dim f As Double
-        ' CDbl follows the current culture, so each box must hold a number in that culture's
-        ' format; a lone "," or two commas throw here, and the TextChanged handlers do not catch
-        ' it.
-        a = CDbl(txtContado.Text)
-        b = CDbl(txtTransferencia.Text)
-        c = CDbl(txtDebito.Text)
-        d = CDbl(txtCredito.Text)
-        e = CDbl(txtCheques.Text)
-        f = CDbl(txtOtros.Text)
+        ' TryParse follows the current culture; a box that holds no number in that culture's
+        ' format, such as a lone "," or two commas, counts as 0.
+        Double.TryParse(txtContado.Text, a)
+        Double.TryParse(txtTransferencia.Text, b)
+        Double.TryParse(txtDebito.Text, c)
+        Double.TryParse(txtCredito.Text, d)
+        Double.TryParse(txtCheques.Text, e)
+        Double.TryParse(txtOtros.Text, f)
 
         ' Example with a comma decimal separator: 100 + 250,5 + 0 + 0 + 0 + 0 gives 350,5, shown
         ' as "350,50"; 1234,5 is shown as "1.234,50".
@@ -213,42 +213,42 @@ Public Class CajaDiaria1
     Private Sub txtContado_TextChanged(sender As Object, e As EventArgs) Handles txtContado.TextChanged
         SumarPagos()
         If txtContado.Text <> String.Empty Then
-            Dim total As Integer = Convert.ToInt32(Convert.ToDecimal(txtContado.Text))
+            Dim total As Decimal : Decimal.TryParse(txtContado.Text, total)
         End If
     End Sub
 
     Private Sub txtTransferencia_TextChanged(sender As Object, e As EventArgs) Handles txtTransferencia.TextChanged
         SumarPagos()
         If txtTransferencia.Text <> String.Empty Then
-            Dim total As Integer = Convert.ToInt32(Convert.ToDecimal(txtTransferencia.Text))
+            Dim total As Decimal : Decimal.TryParse(txtTransferencia.Text, total)
         End If
     End Sub
 
     Private Sub txtDebito_TextChanged(sender As Object, e As EventArgs) Handles txtDebito.TextChanged
         SumarPagos()
         If txtDebito.Text <> String.Empty Then
-            Dim total As Integer = Convert.ToInt32(Convert.ToDecimal(txtDebito.Text))
+            Dim total As Decimal : Decimal.TryParse(txtDebito.Text, total)
         End If
     End Sub
 
     Private Sub txtCredito_TextChanged(sender As Object, e As EventArgs) Handles txtCredito.TextChanged
         SumarPagos()
         If txtCredito.Text <> String.Empty Then
-            Dim total As Integer = Convert.ToInt32(Convert.ToDecimal(txtCredito.Text))
+            Dim total As Decimal : Decimal.TryParse(txtCredito.Text, total)
         End If
     End Sub
 
     Private Sub txtCheques_TextChanged(sender As Object, e As EventArgs) Handles txtCheques.TextChanged
         SumarPagos()
         If txtCheques.Text <> String.Empty Then
-            Dim total As Integer = Convert.ToInt32(Convert.ToDecimal(txtCheques.Text))
+            Dim total As Decimal : Decimal.TryParse(txtCheques.Text, total)
         End If
     End Sub
 
     Private Sub txtOtros_TextChanged(sender As Object, e As EventArgs) Handles txtOtros.TextChanged
         SumarPagos()
         If txtOtros.Text <> String.Empty Then
-            Dim total As Integer = Convert.ToInt32(Convert.ToDecimal(txtOtros.Text))
+            Dim total As Decimal : Decimal.TryParse(txtOtros.Text, total)
         End If
     End Sub
 
@@ -360,6 +360,10 @@ Public Class CajaDiaria1
 
             e.HasMorePages = False
             e.HasMorePages = False
+            fuente.Dispose()
+            fuente1.Dispose()
+            fuente3.Dispose()
+            fuente4.Dispose()
         Catch ex As Exception
             Dim informacion As String
 
@@ -379,7 +383,7 @@ Public Class CajaDiaria1
         ' en cuyo caso se cancela la pulsación. 
 
         If e.KeyChar.ToString = "." Then
-            ' The "." key becomes ",", so the keypad decimal point types the comma that CDbl in
+            ' The "." key becomes ",", so the keypad decimal point types the comma that TryParse in
             ' SumarPagos expects as decimal separator.
             e.KeyChar = ","
         End If

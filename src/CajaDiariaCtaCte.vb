@@ -38,17 +38,19 @@ Public Class CajaDiariaCtaCte
         Try
             esperePlis.Show()
             buscaCtaCte.GuardarReciboCtaCte()
-            ' Any error inside GuardarCajaDiariaPagoCtaCte is caught and shown there and is not
-            ' rethrown, so the receipt still prints after a failed save.
+            ' An error inside GuardarCajaDiariaPagoCtaCte is shown there and rethrown, so the
+            ' receipt is not printed after a failed save.
             GuardarCajaDiariaPagoCtaCte()
             Dim cajap As New PrintDocument
             AddHandler cajap.PrintPage, AddressOf print_ReciboCtaCte
             cajap.Print()
+            cajap.Dispose()
             Me.Close()
             esperePlis.Close()
             buscaCtaCte.Close()
         Catch ex As Exception
-            MsgBox("NO SE PUDO GENERAR EL PAGO DE CTA CTE")
+            esperePlis.Close()
+            MsgBox("NO SE PUDO GENERAR EL PAGO DE CTA CTE" & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -60,28 +62,34 @@ Public Class CajaDiariaCtaCte
 
     ''' <summary>
     ''' Empty boxes are refilled with "0" before parsing, and setting Text fires that box's
-    ''' TextChanged, which calls this method again. CDbl follows the current culture. A box holding
-    ''' only a comma throws. Example: 1000 and 250,5 on a comma-decimal system give 1250.5, shown as
-    ''' "1.250,50".
+    ''' TextChanged, which calls this method again. TryParse follows the current culture. A box
+    ''' holding only a comma counts as 0. Example: 1000 and 250,5 on a comma-decimal system give
+    ''' 1250.5, shown as "1.250,50".
     ''' </summary>
     Function SumarPagos()
         If txtContado.Text = "" Then
             txtContado.Text = "0"
+            txtContado.SelectAll()
         End If
         If txtTransferencia.Text = "" Then
             txtTransferencia.Text = "0"
+            txtTransferencia.SelectAll()
         End If
         If txtDebito.Text = "" Then
             txtDebito.Text = "0"
+            txtDebito.SelectAll()
         End If
         If txtCredito.Text = "" Then
             txtCredito.Text = "0"
+            txtCredito.SelectAll()
         End If
         If txtCheques.Text = "" Then
             txtCheques.Text = "0"
+            txtCheques.SelectAll()
         End If
         If txtOtros.Text = "" Then
             txtOtros.Text = "0"
+            txtOtros.SelectAll()
         End If
 
         Dim n1 As Double
@@ -90,12 +98,12 @@ Public Class CajaDiariaCtaCte
         Dim n4 As Double
         Dim n5 As Double
         Dim n6 As Double
-        n1 = CDbl(txtContado.Text)
-        n2 = CDbl(txtTransferencia.Text)
-        n3 = CDbl(txtDebito.Text)
-        n4 = CDbl(txtCredito.Text)
-        n5 = CDbl(txtCheques.Text)
-        n6 = CDbl(txtOtros.Text)
+        Double.TryParse(txtContado.Text, n1)
+        Double.TryParse(txtTransferencia.Text, n2)
+        Double.TryParse(txtDebito.Text, n3)
+        Double.TryParse(txtCredito.Text, n4)
+        Double.TryParse(txtCheques.Text, n5)
+        Double.TryParse(txtOtros.Text, n6)
 
         Me.lblImporte.Text = Format((n1 + n2 + n3 + n4 + n5 + n6), "#,##0.00")
     End Function
@@ -199,8 +207,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtContado.Text <> String.Empty Then
-            Dim cantidadd As Integer
-            cantidadd = Convert.ToInt32(Convert.ToDecimal(txtContado.Text))
+            Dim cantidadd As Decimal
+            Decimal.TryParse(txtContado.Text, cantidadd)
 
         End If
 
@@ -210,8 +218,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtTransferencia.Text <> String.Empty Then
-            Dim cantidadd As Integer
-            cantidadd = Convert.ToInt32(Convert.ToDecimal(txtTransferencia.Text))
+            Dim cantidadd As Decimal
+            Decimal.TryParse(txtTransferencia.Text, cantidadd)
 
         End If
 
@@ -223,8 +231,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtDebito.Text <> String.Empty Then
-            Dim cantidadd As Integer
-            cantidadd = Convert.ToInt32(Convert.ToDecimal(txtDebito.Text))
+            Dim cantidadd As Decimal
+            Decimal.TryParse(txtDebito.Text, cantidadd)
 
         End If
 
@@ -235,8 +243,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtCredito.Text <> String.Empty Then
-            Dim cantidadd As Integer
-            cantidadd = Convert.ToInt32(Convert.ToDecimal(txtCredito.Text))
+            Dim cantidadd As Decimal
+            Decimal.TryParse(txtCredito.Text, cantidadd)
 
         End If
 
@@ -246,8 +254,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtCheques.Text <> String.Empty Then
-            Dim cantidadd As Integer
-            cantidadd = Convert.ToInt32(Convert.ToDecimal(txtCheques.Text))
+            Dim cantidadd As Decimal
+            Decimal.TryParse(txtCheques.Text, cantidadd)
 
         End If
 
@@ -258,8 +266,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtOtros.Text <> String.Empty Then
-            Dim cantidadd As Integer
-            cantidadd = Convert.ToInt32(Convert.ToDecimal(txtOtros.Text))
+            Dim cantidadd As Decimal
+            Decimal.TryParse(txtOtros.Text, cantidadd)
 
         End If
 
@@ -336,6 +344,11 @@ Public Class CajaDiariaCtaCte
 
             ' The receipt always fits on one page.
             e.HasMorePages = False
+            printFont.Dispose()
+            printFont2.Dispose()
+            printFont3.Dispose()
+            printFont4.Dispose()
+            printFont5.Dispose()
         Catch ex As Exception
             MessageBox.Show("ERROR: " & ex.Message, "Administrador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -465,6 +478,7 @@ Public Class CajaDiariaCtaCte
         Catch ex As Exception
             conexcaj.Close()
             MsgBox("NO SE PUDO GUARDAR LA CAJA DIARIA PAGO CTA CTE")
+            Throw
         End Try
 
     End Function

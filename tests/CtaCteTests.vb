@@ -96,8 +96,26 @@ Public Class CtaCteTests
     End Sub
 
     <Fact>
-    Public Sub UnImporteMalFormadoLanzaAlEscribirlo()
+    Public Sub UnImporteMalFormadoCuentaCeroYUnImporteBorradoSeEscribeDeNuevo()
         Dim caja = Pagar("1000")
-        Assert.Throws(Of InvalidCastException)(Sub() caja.txtContado.Text = "1,,5")
+        caja.txtContado.Text = "1,,5"
+        caja.txtDebito.Text = ","
+        caja.txtCredito.Text = "20"
+        Assert.Equal("20,00", caja.lblImporte.Text)
+        caja.txtCredito.Text = ""
+        caja.txtCredito.SelectedText = "5"
+        Assert.Equal("5", caja.txtCredito.Text)
+        Assert.Equal("5,00", caja.lblImporte.Text)
+    End Sub
+
+    ' The cash entry fails: the receipt is not printed and the checkout stays open to try again.
+    <Fact>
+    Public Sub SiLaCajaNoSeGuardaElPagoNoSeImprimeNiSeCierra()
+        Bases.Ejecutar("CajaDiaria", "ALTER TABLE varios RENAME TO otra")
+        Dim caja = Pagar("1000")
+        Dim mensajes = ServidorAfip.Mensajes(Sub() caja.btnAceptar.PerformClick())
+        Assert.Equal("NO SE PUDO GUARDAR LA CAJA DIARIA PAGO CTA CTE", mensajes.First())
+        Assert.Contains("NO SE PUDO GENERAR EL PAGO DE CTA CTE", mensajes.Last())
+        Assert.False(caja.IsDisposed)
     End Sub
 End Class

@@ -111,6 +111,63 @@ Public Class VentaDiariaTests
     End Sub
 
     <Fact>
+    Public Sub EnCajaDiariaUnaComaSolaCuentaCeroYUnPagoBorradoSeEscribeDeNuevo()
+        Vender("1", "1")
+        V.btnVenta.PerformClick()
+        Dim caja = F.CajaDiaria
+        caja.txtContado.Text = ","
+        caja.txtDebito.Text = "20"
+        caja.txtCheques.Text = "1,,5"
+        Assert.Equal("20,00", caja.lblImporte.Text)
+        caja.txtDebito.Text = ""
+        caja.txtDebito.SelectedText = "5"
+        Assert.Equal("5", caja.txtDebito.Text)
+        Assert.Equal("5,00", caja.lblImporte.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EnCajaDiaria1UnaComaSolaCuentaCeroYUnPagoBorradoSeEscribeDeNuevo()
+        Vender("1", "1")
+        V.btnImprimir.PerformClick()
+        Escribir(V.TextBox10, "1")
+        V.btnAceptar.PerformClick()
+        Dim caja = F.CajaDiaria1
+        caja.txtContado.Text = ","
+        caja.txtDebito.Text = "20"
+        caja.txtCheques.Text = "1,,5"
+        Assert.Equal("20,00", caja.lblImporte.Text)
+        caja.txtDebito.Text = ""
+        caja.txtDebito.SelectedText = "5"
+        Assert.Equal("5", caja.txtDebito.Text)
+        Assert.Equal("5,00", caja.lblImporte.Text)
+    End Sub
+
+    ' A save that fails: the message tells why, the wait window closes and the checkout stays open.
+    <Fact>
+    Public Sub SiLaCajaNoSeGuardaCajaDiariaDiceLaCausaYCierraLaEspera()
+        Vender("1", "1")
+        V.btnVenta.PerformClick()
+        Bases.Ejecutar("CajaDiaria", "ALTER TABLE varios RENAME TO otra")
+        Dim mensajes = ServidorAfip.Mensajes(Sub() F.CajaDiaria.btnAceptar.PerformClick())
+        Assert.Contains("NO SE PUDO GENERAR LA VENTA DIARIA", mensajes.Last())
+        Assert.Contains("varios", mensajes.Last())
+        Assert.False(F.esperePlis.Visible)
+        Assert.False(F.CajaDiaria.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub SiLaCajaNoSeGuardaCajaDiaria1DiceLaCausa()
+        Vender("1", "1")
+        V.btnImprimir.PerformClick()
+        Escribir(V.TextBox10, "1")
+        V.btnAceptar.PerformClick()
+        Bases.Ejecutar("CajaDiaria", "ALTER TABLE varios RENAME TO otra")
+        Dim mensajes = ServidorAfip.Mensajes(Sub() F.CajaDiaria1.btnAceptar.PerformClick())
+        Assert.Contains("varios", mensajes.Last())
+        Assert.False(F.CajaDiaria1.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub ElCobroRellenaA50RenglonesYCancelarLosQuita()
         Vender("1", "1")
         V.btnVenta.PerformClick()
