@@ -20,14 +20,17 @@ Public Class buscaMarcas
 
     Public Function Filtrar(ByVal busqueda As String) As DataTable
         conexmar.Open()
-        Dim dt As New DataTable()
-        Dim da As New OleDbDataAdapter("SELECT * FROM rubros WHERE descripcion LIKE ?", conexmar)
-        ' OLE DB binds "?" placeholders by position, and the parameter name is ignored. Wrapping
-        ' in "%" matches the text anywhere, so an empty box lists every row.
-        da.SelectCommand.Parameters.AddWithValue("@descripcion", "%" & Me.TextBox1.Text & "%")
-        da.Fill(dt)
-        conexmar.Close()
-        Return dt
+        Try
+            Dim dt As New DataTable()
+            Dim da As New OleDbDataAdapter("SELECT * FROM rubros WHERE descripcion LIKE ?", conexmar)
+            ' OLE DB binds "?" placeholders by position, and the parameter name is ignored. Wrapping
+            ' in "%" matches the text anywhere, so an empty box lists every row.
+            da.SelectCommand.Parameters.AddWithValue("@descripcion", "%" & Me.TextBox1.Text & "%")
+            da.Fill(dt)
+            Return dt
+        Finally
+            conexmar.Close()
+        End Try
     End Function
 
     Private Sub TextBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyUp
@@ -49,12 +52,13 @@ Public Class buscaMarcas
     End Sub
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso DataGridView1.CurrentCellAddress.Y >= 0 Then
 
             ' The value of dondeBuscaLaboratorio decides which opening screen gets the chosen row:
             ' column 1 fills its text box, and column 0 fills the second box.
             If classVariables.dondeBuscaLaboratorio = "Laboratorios" Then
                 Marcas.TextBox1.Text = DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells(1).Value
+                Marcas.TextBox2.Text = DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells(0).Value
                 Marcas.TextBox1.Select()
                 Marcas.TextBox1.SelectAll()
             End If

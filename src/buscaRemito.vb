@@ -18,14 +18,17 @@ Public Class buscaRemito
 
     Public Function Filtrar(ByVal busqueda As String) As DataTable
         conexrem.Open()
-        Dim dt As New DataTable
-        Dim da As New OleDbDataAdapter("SELECT * FROM remitos WHERE razonsoc LIKE ?", conexrem)
-        ' OleDb binds ? by position, so the parameter name is not used. The % on both sides
-        ' matches the text anywhere in razonsoc, and an empty box lists every note.
-        da.SelectCommand.Parameters.AddWithValue("@razonsoc", "%" & TextBox1.Text & "%")
-        da.Fill(dt)
-        conexrem.Close()
-        Return (dt)
+        Try
+            Dim dt As New DataTable
+            Dim da As New OleDbDataAdapter("SELECT * FROM remitos WHERE razonsoc LIKE ?", conexrem)
+            ' OleDb binds ? by position, so the parameter name is not used. The % on both sides
+            ' matches the text anywhere in razonsoc, and an empty box lists every note.
+            da.SelectCommand.Parameters.AddWithValue("@razonsoc", "%" & TextBox1.Text & "%")
+            da.Fill(dt)
+            Return (dt)
+        Finally
+            conexrem.Close()
+        End Try
     End Function
 
     Private Sub TextBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyUp
@@ -98,7 +101,7 @@ Public Class buscaRemito
     End Function
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = 13 AndAlso DataGridView1.CurrentCellAddress.Y >= 0 Then
             ' Cells(12) is a position in SELECT * column order, so changing the remitos columns
             ' changes which value is copied.
             VentaDiaria.txtRemito.Text = DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells(12).Value

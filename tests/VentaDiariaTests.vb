@@ -227,4 +227,15 @@ Public Class VentaDiariaTests
         Assert.Equal("7790002", F.Etiquetas.TextBox9.Text)
         Assert.Equal("AZUCAR", F.Etiquetas.TextBox2.Text)
     End Sub
+
+    <Fact>
+    Public Sub BuscaRemitoSinResultadosNoFallaConEnter()
+        V.btnBuscaRem.PerformClick()
+        Dim b = F.buscaRemito
+        b.TextBox1.Text = "NADIE"
+        Soltar(b.TextBox1, Keys.Enter)
+        Tecla(b.DataGridView1, Keys.Enter)
+        Assert.False(b.IsDisposed)
+        Assert.Equal("00000001", V.txtRemito.Text)
+    End Sub
 End Class

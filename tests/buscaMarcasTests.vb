@@ -17,4 +17,23 @@ Public Class buscaMarcasTests
         Assert.Equal("ACEITUNAS", Sistema.My.MyProject.Forms.Articulos.TextBox7.Text)
         Assert.Equal("3", Sistema.My.MyProject.Forms.Articulos.TextBox8.Text)
     End Sub
+
+    <Fact>
+    Public Sub EnterDesdeMarcasPasaDescripcionEIdYSinResultadosNoFalla()
+        Bases.Nuevas()
+        Bases.Ejecutar("Marcas", "INSERT INTO rubros (descripcion,idtxt) VALUES ('ACEITES','1'),('VINAGRES','2')")
+        Dim f As New Sistema.buscaMarcas
+        f.Show()
+        Sistema.My.MyProject.Forms.Marcas.TextBox2.Text = "9"
+        Sistema.classVariables.dondeBuscaLaboratorio = "Laboratorios"
+        Tecla(f.DataGridView1, Keys.Enter)
+        Assert.Equal({"ACEITES", "1"}, {Sistema.My.MyProject.Forms.Marcas.TextBox1.Text, Sistema.My.MyProject.Forms.Marcas.TextBox2.Text})
+        f = New Sistema.buscaMarcas
+        f.Show()
+        f.TextBox1.Text = "YERBA"
+        Soltar(f.TextBox1, Keys.Enter)
+        Sistema.classVariables.dondeBuscaLaboratorio = "Articulos"
+        Tecla(f.DataGridView1, Keys.Enter)
+        Assert.False(f.IsDisposed)
+    End Sub
 End Class
