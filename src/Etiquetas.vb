@@ -131,7 +131,7 @@ Public Class Etiquetas
                 ' Cell 21 is the article code, taken by position from SELECT * on articulos.
                 ' Reordering the table's columns changes what is compared. If no row matches,
                 ' nothing on the form changes.
-                If DataGridView1.Rows(i).Cells(21).Value = TextBox1.Text Then
+                If DataGridView1.Rows(i).Cells(21).Value.ToString = TextBox1.Text Then
                     DataGridView1.CurrentCell = DataGridView1(21, i)
                     CargoTextBoxs(i)
                     ArticuloNuevo = False
@@ -228,16 +228,19 @@ Public Class Etiquetas
 
     Function AgregarEtiqueta() As Object
         conexeti.Open()
-        Dim SQL As String
-        ' OleDb binds these @ placeholders by position, not by name, so the Add calls below must
-        ' stay in the same order as the column list.
-        SQL = "insert into articulos (cod_art,descripcion,codbarra) values (@cod_art,@descripcion,@codbarra)"
-        Dim cmd As New OleDb.OleDbCommand(SQL, conexeti)
-        cmd.Parameters.AddWithValue("@cod_art", TextBox1.Text)
-        cmd.Parameters.AddWithValue("@descripcion", TextBox2.Text)
-        cmd.Parameters.AddWithValue("@codbarra", TextBox9.Text)
-        cmd.ExecuteNonQuery()
-        conexeti.Close()
+        Try
+            Dim SQL As String
+            ' OleDb binds these @ placeholders by position, not by name, so the Add calls below must
+            ' stay in the same order as the column list.
+            SQL = "insert into articulos (cod_art,descripcion,codbarra) values (@cod_art,@descripcion,@codbarra)"
+            Dim cmd As New OleDb.OleDbCommand(SQL, conexeti)
+            cmd.Parameters.AddWithValue("@cod_art", TextBox1.Text)
+            cmd.Parameters.AddWithValue("@descripcion", TextBox2.Text)
+            cmd.Parameters.AddWithValue("@codbarra", TextBox9.Text)
+            cmd.ExecuteNonQuery()
+        Finally
+            conexeti.Close()
+        End Try
     End Function
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click

@@ -106,4 +106,17 @@ Public Class EtiquetasTests
         Assert.Equal({"descripcion", "codbarra", "cod_art"}, grilla.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.Name))
         Assert.Equal({"CLAVO", "779", "00099"}, grilla.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value))
     End Sub
+
+    <Fact>
+    Public Sub UnaEtiquetaQueNoSeGuardaNoTrabaLasSiguientes()
+        Bases.Ejecutar("Etiquetas", "ALTER TABLE articulos RENAME TO otra")
+        pantalla.TextBox1.Text = "7"
+        Tecla(pantalla, "TextBox1_KeyDown", Keys.Enter)
+        Contestar("Agregar Etiqueta", DialogResult.Yes)
+        Assert.ThrowsAny(Of Exception)(Sub() pantalla.Button7.PerformClick())
+        Bases.Ejecutar("Etiquetas", "ALTER TABLE otra RENAME TO articulos")
+        Contestar("Agregar Etiqueta", DialogResult.Yes)
+        pantalla.Button7.PerformClick()
+        Assert.Equal({"CLAVO", "TORNILLO 3MM"}, Cola())
+    End Sub
 End Class
