@@ -114,27 +114,33 @@ Partial Public Class VentaDiaria
         Dim da2 As OleDbDataAdapter
 
         conexart.Open()
-        tabla2 = New DataTable
-        ' OleDb matches ? placeholders by position, so the parameter name given below is not used
-        ' to bind.
-        da2 = New OleDbDataAdapter("SELECT * FROM articulos WHERE descripcion LIKE ?", conexart)
-        ' The pattern is txtVacio's text inside % wildcards, matching any description that
-        ' contains it.
-        da2.SelectCommand.Parameters.AddWithValue("@busqueda", "%" & txtVacio.Text & "%")
-        da2.Fill(tabla2)
-        conexart.Close()
+        Try
+            tabla2 = New DataTable
+            ' OleDb matches ? placeholders by position, so the parameter name given below is not used
+            ' to bind.
+            da2 = New OleDbDataAdapter("SELECT * FROM articulos WHERE descripcion LIKE ?", conexart)
+            ' The pattern is txtVacio's text inside % wildcards, matching any description that
+            ' contains it.
+            da2.SelectCommand.Parameters.AddWithValue("@busqueda", "%" & txtVacio.Text & "%")
+            da2.Fill(tabla2)
+        Finally
+            conexart.Close()
+        End Try
         Return tabla2
     End Function
     Function CargoCliente(ByVal busqueda As String) As DataTable
         Dim tabla3 As DataTable
         Dim da3 As OleDbDataAdapter
         conexcli.Open()
-        tabla3 = New DataTable
-        da3 = New OleDbDataAdapter("SELECT * FROM clientes WHERE cod_client LIKE ?", conexcli)
-        ' This is the same pattern as in CargoArticulos, applied to cod_client.
-        da3.SelectCommand.Parameters.AddWithValue("@busqueda", "%" & txtVacio.Text & "%")
-        da3.Fill(tabla3)
-        conexcli.Close()
+        Try
+            tabla3 = New DataTable
+            da3 = New OleDbDataAdapter("SELECT * FROM clientes WHERE cod_client LIKE ?", conexcli)
+            ' This is the same pattern as in CargoArticulos, applied to cod_client.
+            da3.SelectCommand.Parameters.AddWithValue("@busqueda", "%" & txtVacio.Text & "%")
+            da3.Fill(tabla3)
+        Finally
+            conexcli.Close()
+        End Try
         Return tabla3
     End Function
 
@@ -341,7 +347,7 @@ Partial Public Class VentaDiaria
             Else
                 neto10 = 0
             End If
-            neto10 = neto10 + totalsiniva
+            neto10 = neto10 - totalsiniva
             txtNeto10.Text = Format(neto10, "0.00")
             txtIva10.Text = Format(iva10tot, "0.00")
         End If
@@ -351,14 +357,14 @@ Partial Public Class VentaDiaria
             Else
                 iva21tot = 0
             End If
-            iva21 = ivatotal
+            iva21 = -ivatotal
             iva21tot = iva21tot + iva21
             If lblNeto.Text <> "" Then
                 neto21 = lblNeto.Text
             Else
                 neto21 = 0
             End If
-            neto21 = neto21 + totalsiniva
+            neto21 = neto21 - totalsiniva
             lblNeto.Text = Format(neto21, "0.00")
             lblIva.Text = Format(iva21tot, "0.00")
         End If
