@@ -23,15 +23,18 @@ Public Class FormularioArregloID
 
     Function CargoVarios(ByVal busqueda As String) As DataTable
         conexvar.Open()
-        Dim tabla As New DataTable
-        Dim sql As String = "SELECT * FROM varios WHERE razonsoc LIKE ?"
-        Dim da As New OleDbDataAdapter(sql, conexvar)
-        ' Jet uses positional ? placeholders. The pattern is built from txtVacio.Text, and rows
-        ' whose razonsoc is null never match LIKE.
-        da.SelectCommand.Parameters.AddWithValue("@razonsoc", "%" + txtVacio.Text + "%")
-        da.Fill(tabla)
-        conexvar.Close()
-        Return tabla
+        Try
+            Dim tabla As New DataTable
+            Dim sql As String = "SELECT * FROM varios WHERE razonsoc LIKE ?"
+            Dim da As New OleDbDataAdapter(sql, conexvar)
+            ' Jet uses positional ? placeholders. The pattern is built from txtVacio.Text, and rows
+            ' whose razonsoc is null never match LIKE.
+            da.SelectCommand.Parameters.AddWithValue("@razonsoc", "%" + txtVacio.Text + "%")
+            da.Fill(tabla)
+            Return tabla
+        Finally
+            conexvar.Close()
+        End Try
     End Function
 
     Private Sub OcultarColumnasDataGridView1()

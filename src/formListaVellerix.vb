@@ -43,10 +43,10 @@ Public Class formListaVellerix
             ' The whole PDF is built in memory and then written in one block.
             Dim bytes As Byte() = ReportViewer1.LocalReport.Render("PDF", Nothing, mimeType, encoding, filenameExtension, streams, warnings)
             ' FileMode.Create replaces an existing file with the same name.
-            Dim fs As New FileStream(saveFileDialog.FileName, FileMode.Create)
+            Using fs As New FileStream(saveFileDialog.FileName, FileMode.Create)
 
-            fs.Write(bytes, 0, bytes.Length)
-            fs.Close()
+                fs.Write(bytes, 0, bytes.Length)
+            End Using
         End If
     End Sub
 
