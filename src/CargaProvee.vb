@@ -184,14 +184,14 @@ Public Class CargaProvee
         If TextBox3.Text <> "" Then 'verificamos que la cantidad no este vacio
             ' An empty quantity counts as 1 and an empty price as 0. For example, 3 × 12.50 gives
             ' 37.50.
-            cantidad = TextBox3.Text
+            Double.TryParse(TextBox3.Text, cantidad)
         Else
             TextBox3.Text = 1
             cantidad = 1
         End If
 
         If TextBox4.Text <> "" Then 'verificamos que el precio no este vacio
-            precioconiva = TextBox4.Text
+            Double.TryParse(TextBox4.Text, precioconiva)
         Else
             precioconiva = 0
         End If
@@ -201,10 +201,9 @@ Public Class CargaProvee
     End Function
 
     Function MultiplicarArt1()
-        ' Uses the P2 price. Both the quantity and TextBox20 must hold numbers here, since neither
-        ' is checked for empty.
-        cantidad = TextBox3.Text
-        precioconiva = TextBox20.Text
+        ' Uses the P2 price. An empty or invalid quantity or price counts as 0.
+        Double.TryParse(TextBox3.Text, cantidad)
+        Double.TryParse(TextBox20.Text, precioconiva)
         totalconiva = cantidad * precioconiva
         TextBox5.Text = Format(totalconiva, "0.00")
     End Function
@@ -223,8 +222,8 @@ Public Class CargaProvee
 
     Function SumarGrilla()
         ' Each line total is converted from text. Blank pad rows add 0.
-        Dim sumando As Single = 0
-        Dim sumador As Single = 0
+        Dim sumando As Double = 0
+        Dim sumador As Double = 0
 
         For i As Integer = 0 To DataGridView2.Rows.Count - 1
             sumando = DataGridView2.Rows(i).Cells(4).Value
@@ -234,7 +233,7 @@ Public Class CargaProvee
     End Function
 
     Function AgregarArt()
-        iva = TextBox9.Text
+        Double.TryParse(TextBox9.Text, iva)
         ' Net total = gross / (1 + rate/100), rounded to 2 decimals through Format. With 121.00 at
         ' 21 this gives 100.00, and ivatotal is 21.00.
         totalsiniva = Format(totalconiva / ((iva / 100) + 1), "0.00")
@@ -252,7 +251,7 @@ Public Class CargaProvee
     End Function
 
     Function AgregarArt1()
-        iva = TextBox9.Text
+        Double.TryParse(TextBox9.Text, iva)
         totalsiniva = Format(totalconiva / ((iva / 100) + 1), "0.00")
         ivatotal = totalconiva - totalsiniva
         unitariosiniva = Format(precioconiva / ((iva / 100) + 1), "0.00")
@@ -436,10 +435,9 @@ Public Class CargaProvee
     End Sub
 
     Function SacarCodigoArticulo()
-        Dim valor As Double = DataGridView1.Rows.Count - 1
-        ' The next article code is the last grid row's cell 20 plus one, padded to 5. When no
+        ' The next article code is the highest cell 20 of the grid plus one, padded to 5. When no
         ' barcode was typed, the barcode takes the same value.
-        Dim valor1 As Double = (DataGridView1.Rows(valor).Cells(20).Value) 'toma el ultimo valor
+        Dim valor1 As Double = DataGridView1.Rows.Cast(Of DataGridViewRow).Max(Function(r) CDbl(r.Cells(20).Value)) 'toma el mayor valor
         TextBox2.Text = (valor1 + 1)
         TextBox2.Text = TextBox2.Text.PadLeft(5, "0")
         If TextBox18.Text = "" Then
@@ -751,10 +749,9 @@ Public Class CargaProvee
 
     Function SacarCodigoCliente()
         'el cod cliente se genera desde el alta cliente.
-        Dim valor As Double = DataGridView3.Rows.Count - 1
-        Dim valor1 As Double = (DataGridView3.Rows(valor).Cells(15).Value) 'toma el ultimo valor
-        ' The next provider code is the last grid row's code plus one, padded to 4: 117 becomes
-        ' "0118". This assumes the last row holds the highest code.
+        Dim valor1 As Double = DataGridView3.Rows.Cast(Of DataGridViewRow).Max(Function(r) CDbl(r.Cells(15).Value)) 'toma el mayor valor
+        ' The next provider code is the highest code of the grid plus one, padded to 4: 117 becomes
+        ' "0118".
         TextBox10.Text = (valor1 + 1)
         TextBox10.Text = TextBox10.Text.PadLeft(4, "0")
         Return Nothing
@@ -820,10 +817,14 @@ Public Class CargaProvee
     Private Sub btnFactura_Click(sender As Object, e As EventArgs) Handles btnFactura.Click
         If MsgBox("Esta seguro de Cargar el Stock / Precio del Proveedor: " + TextBox11.Text, vbInformation + vbDefaultButton2 + vbYesNo, "Cargar Factura Proveedor") = vbYes Then
             ' Each save step opens its own connection and commits on its own, and nothing wraps
-            ' the four in a transaction. The stock and header steps catch their own errors and
-            ' only show a message, so the steps after them still run.
-            GuardarStockArticuloSuma()
-            GuardarCargaProvee()
+            ' the four in a transaction. The stock and header steps show a message when they fail
+            ' and pass the error on, and the steps after them do not run.
+            Try
+                GuardarStockArticuloSuma()
+                GuardarCargaProvee()
+            Catch ex As Exception
+                Exit Sub
+            End Try
             GuardarCargaProveeArticulos()
             GuardarHistorial()
             Me.Close()
@@ -902,6 +903,7 @@ Public Class CargaProvee
         Catch ex As Exception
             conexart.Close()
             MsgBox("NO SE PUDO GUARDAR EL STOCK DEL ARTICULO")
+            Throw
         End Try
         Return Nothing
     End Function
@@ -911,9 +913,10 @@ Public Class CargaProvee
         Dim dt As New DataTable
         Dim da As OleDbDataAdapter
         da = New OleDbDataAdapter("SELECT * FROM remitos WHERE id LIKE @id", conexfac)
-        ' The text is converted to a number to match the id, so "00000042" looks up 42. The field
-        ' must hold a number.
-        da.SelectCommand.Parameters.AddWithValue("@id", CDbl(txtRemito.Text))
+        ' The text is converted to a number to match the id, so "00000042" looks up 42. Text that
+        ' is not a number looks up 0, which no load has.
+        Dim id As Double : Double.TryParse(txtRemito.Text, id)
+        da.SelectCommand.Parameters.AddWithValue("@id", id)
         da.Fill(dt)
         If dt.Rows.Count <> 0 Then
             ' The reprint button appears only for loads whose tipocomp matches this value.
@@ -946,8 +949,8 @@ Public Class CargaProvee
             txtRemito.Select()
         End If
         conexfac.Close()
-        MostrarNumerosFilas()
         CargoFacturaArticulos()
+        MostrarNumerosFilas()
         Return Nothing
     End Function
 
@@ -1128,6 +1131,7 @@ Public Class CargaProvee
         Catch ex As Exception
             conexfac.Close()
             MsgBox("NO SE PUDO GUARDAR LA CARGA PROVEEDOR")
+            Throw
         End Try
         Return Nothing
     End Function

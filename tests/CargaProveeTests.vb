@@ -170,6 +170,38 @@ Public Class CargaProveeTests
     End Sub
 
     <Fact>
+    Public Sub UnaCantidadOUnPrecioVacioCuentaCeroYElTotalConservaLosCentavos()
+        Escribir(C.TextBox18, "1")
+        Escribir(C.TextBox3, ",")
+        C.TextBox9.Text = ""
+        Escribir(C.TextBox20, "")
+        Assert.Equal("0,00", C.DataGridView2.Rows(0).Cells(4).Value)
+        Cargar("2", "1", "999999,99")
+        Assert.Equal("999999,99", C.lblTotal.Text)
+    End Sub
+
+    ' The failing step's message box is titled as the program, as Principal is, so Principal's title is cleared first.
+    <Fact>
+    Public Sub SiFallaElStockOLaCabeceraNoSeGuardaLoDemasYLaCargaQuedaEnPantalla()
+        F.Principal.Text = ""
+        Cargar("1", "2", "125")
+        Bases.Ejecutar("Articulos", "ALTER TABLE articulos RENAME TO otra")
+        Contestar("Sistema", DialogResult.OK)
+        Aceptar("1")
+        Assert.False(C.IsDisposed)
+        Assert.Equal(0, Bases.Consultar("FacturasPro", "SELECT * FROM remitos").Rows.Count)
+
+        Bases.Ejecutar("Articulos", "ALTER TABLE otra RENAME TO articulos")
+        Bases.Ejecutar("FacturasPro", "ALTER TABLE remitos RENAME TO otra")
+        Contestar("Sistema", DialogResult.OK)
+        Contestar("Cargar Factura Proveedor", DialogResult.Yes)
+        C.btnFactura.PerformClick()
+        Assert.False(C.IsDisposed)
+        Assert.Equal(0, Bases.Consultar("FacturasPro", "SELECT * FROM articulos").Rows.Count)
+        Assert.Equal(0, Bases.Ejecutar("Historial", "DELETE FROM varios"))
+    End Sub
+
+    <Fact>
     Public Sub CadaRenglonSumaSuCantidadAlStockYDejaSuPrecio()
         Cargar("1", "2", "125")
         Cargar("1", "5", "130", p2:=True)
@@ -224,6 +256,8 @@ Public Class CargaProveeTests
         C.btnVenta.PerformClick()
         Escribir(C.txtRemito, "7")
         Assert.Equal({"", "False"}, {C.txtRemito.Text, C.GroupBox2.Visible.ToString})
+        Escribir(C.txtRemito, "7a")
+        Assert.Equal("", C.txtRemito.Text)
         Escribir(C.txtRemito, "")
         Assert.Equal("00000001", C.txtRemito.Text)
     End Sub
