@@ -85,7 +85,7 @@ Public Class CajaDiariaAFIP
             TipoIVACmb.SelectedIndex = 2
 
             'Traemos el ultimo numero de factura emitido
-            Dim response = servicio.FECompUltimoAutorizado(authRequest, 4, TiposComprobantes.ResultGet(0).Id)
+            Dim response = servicio.FECompUltimoAutorizado(authRequest, 4, CType(TiposComprobantesCMB.SelectedItem, WSFE.CbteTipo).Id)
             ' The next number to issue is the last authorized plus one; a last number of 41 shows
             ' 42.
             NroCbteTX.Text = response.CbteNro + 1
@@ -140,7 +140,7 @@ Public Class CajaDiariaAFIP
             TipoIVACmb.DataSource = TiposIVA.ResultGet
 
             'Traemos el ultimo numero de factura emitido
-            Dim response = servicio.FECompUltimoAutorizado(authRequest, 4, TiposComprobantes.ResultGet(0).Id)
+            Dim response = servicio.FECompUltimoAutorizado(authRequest, 4, CType(TiposComprobantesCMB.SelectedItem, WSFE.CbteTipo).Id)
             NroCbteTX.Text = response.CbteNro + 1
             opcionales = servicio.FEParamGetTiposOpcional(authRequest)
         Catch ex As Exception
@@ -236,7 +236,7 @@ Public Class CajaDiariaAFIP
     ''' Requests one CAE for an A or B invoice. Amounts are taken from VentaAFIP's labels and text
     ''' boxes, not from NetoTX, ImpIvaTx or TotalTx on this form. On success the number, CAE, expiry
     ''' and QR path are left in Label24, Label25, Label26, Label32 and Label33, and copied to
-    ''' VentaAFIP for printing.
+    ''' VentaAFIP for printing. Returns True only when AFIP authorises the invoice.
     ''' </summary>
     Function RegistrarFacturaAB()
         Try
@@ -367,10 +367,11 @@ Public Class CajaDiariaAFIP
             VentaAFIP.txtCae.Text = Label25.Text
             VentaAFIP.txtVtoCae.Text = Label26.Text
             VentaAFIP.txtQR.Text = Label33.Text
-
+            Return response1.FeCabResp.Resultado = "A"
         Catch ex As Exception
             MsgBox(ex.Message)
             MsgBox(Resultado.Text)
+            Return False
         End Try
     End Function
     ''' <summary>
@@ -642,10 +643,11 @@ Public Class CajaDiariaAFIP
             Dim cmd As New OleDbCommand(veri1, conexfac)
             cmd.Parameters.AddWithValue("@nro1", Label24.Text)
             Dim veri2 As Integer = cmd.ExecuteScalar
-            conexfac.Close()
             Me.Close()
         Catch ex As Exception
             MsgBox("NO SE PUDO GUARDAR NUMERO DE FACTURA ELECTRONICA")
+        Finally
+            conexfac.Close()
         End Try
     End Function
 
@@ -692,10 +694,11 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
             cmd.Parameters.AddWithValue("@letranro", "A" & Label24.Text.PadLeft(8, "0"))
             Dim veri2 As Integer = cmd.ExecuteScalar
-            conexfac.Close()
 
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA FACTURA 'A' ELECTRONICA")
+        Finally
+            conexfac.Close()
         End Try
 
     End Function
@@ -734,10 +737,11 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
             cmd.Parameters.AddWithValue("@letranro", "B" & Label24.Text.PadLeft(8, "0"))
             Dim veri2 As Integer = cmd.ExecuteScalar
-            conexfac.Close()
 
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA FACTURA 'B' ELECTRONICA")
+        Finally
+            conexfac.Close()
         End Try
     End Function
 
@@ -773,116 +777,135 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@letranro", "C" & Label24.Text.PadLeft(8, "0"))
 
             Dim veri2 As Integer = cmd.ExecuteScalar
-            conexfac.Close()
 
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA FACTURA 'C' ELECTRONICA")
+        Finally
+            conexfac.Close()
         End Try
     End Function
 
     Function GuardarFacturaAArticulos()
-        For i = 0 To 39 Step 1
-            If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
-                conexfac.Open()
-                Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
-                Dim cmd As New OleDbCommand(veri1, conexfac)
-                cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                cmd.Parameters.AddWithValue("@dolar", 0)
-                cmd.Parameters.AddWithValue("@renglon", i + 1)
-                cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(i).Cells(0).Value)
-                cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(i).Cells(1).Value)
-                cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(i).Cells(2).Value)
-                cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(i).Cells(3).Value)
-                cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(i).Cells(4).Value)
-                cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(i).Cells(5).Value)
-                cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(i).Cells(6).Value)
-                cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(i).Cells(7).Value)
-                cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(i).Cells(8).Value)
-                ' tributo is read from cell 10 and tributototal from cell 9, so the columns are
-                ' not in the same order as the fields.
-                cmd.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(i).Cells(10).Value)
-                cmd.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(i).Cells(9).Value)
-                cmd.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(i).Cells(11).Value)
-                cmd.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(i).Cells(12).Value)
-                cmd.Parameters.AddWithValue("@tipocomp", "Factura A")
-                cmd.Parameters.AddWithValue("@estado", "Emitido")
-                cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                cmd.Parameters.AddWithValue("@letranro", "A" & Label24.Text.PadLeft(8, "0"))
-                Dim veri2 As Integer = cmd.ExecuteScalar
-                conexfac.Close()
-            End If
-        Next
+        Try
+            For i = 0 To 49 Step 1
+                If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
+                    conexfac.Open()
+                    Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd As New OleDbCommand(veri1, conexfac)
+                    cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd.Parameters.AddWithValue("@dolar", 0)
+                    cmd.Parameters.AddWithValue("@renglon", i + 1)
+                    cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(i).Cells(0).Value)
+                    cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(i).Cells(1).Value)
+                    cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(i).Cells(2).Value)
+                    cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(i).Cells(3).Value)
+                    cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(i).Cells(4).Value)
+                    cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(i).Cells(5).Value)
+                    cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(i).Cells(6).Value)
+                    cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(i).Cells(7).Value)
+                    cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(i).Cells(8).Value)
+                    ' tributo is read from cell 10 and tributototal from cell 9, so the columns are
+                    ' not in the same order as the fields.
+                    cmd.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(i).Cells(10).Value)
+                    cmd.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(i).Cells(9).Value)
+                    cmd.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(i).Cells(11).Value)
+                    cmd.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(i).Cells(12).Value)
+                    cmd.Parameters.AddWithValue("@tipocomp", "Factura A")
+                    cmd.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd.Parameters.AddWithValue("@letranro", "A" & Label24.Text.PadLeft(8, "0"))
+                    Dim veri2 As Integer = cmd.ExecuteScalar
+                    conexfac.Close()
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA FACTURA 'A' ELECTRONICA")
+        Finally
+            conexfac.Close()
+        End Try
         Return Nothing
     End Function
     Function GuardarFacturaBArticulos()
-        For i = 0 To 39 Step 1
-            If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
-                conexfac.Open()
-                Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
-                Dim cmd As New OleDbCommand(veri1, conexfac)
-                cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                cmd.Parameters.AddWithValue("@dolar", 0)
-                cmd.Parameters.AddWithValue("@renglon", i + 1)
-                cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(i).Cells(0).Value)
-                cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(i).Cells(1).Value)
-                cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(i).Cells(2).Value)
-                cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(i).Cells(3).Value)
-                cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(i).Cells(4).Value)
-                cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(i).Cells(5).Value)
-                cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(i).Cells(6).Value)
-                cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(i).Cells(7).Value)
-                cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(i).Cells(8).Value)
-                cmd.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(i).Cells(10).Value)
-                cmd.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(i).Cells(9).Value)
-                cmd.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(i).Cells(11).Value)
-                cmd.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(i).Cells(12).Value)
-                cmd.Parameters.AddWithValue("@tipocomp", "Factura B")
-                cmd.Parameters.AddWithValue("@estado", "Emitido")
-                cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                cmd.Parameters.AddWithValue("@letranro", "B" & Label24.Text.PadLeft(8, "0"))
-                Dim veri2 As Integer = cmd.ExecuteScalar
+        Try
+            For i = 0 To 49 Step 1
+                If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
+                    conexfac.Open()
+                    Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd As New OleDbCommand(veri1, conexfac)
+                    cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd.Parameters.AddWithValue("@dolar", 0)
+                    cmd.Parameters.AddWithValue("@renglon", i + 1)
+                    cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(i).Cells(0).Value)
+                    cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(i).Cells(1).Value)
+                    cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(i).Cells(2).Value)
+                    cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(i).Cells(3).Value)
+                    cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(i).Cells(4).Value)
+                    cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(i).Cells(5).Value)
+                    cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(i).Cells(6).Value)
+                    cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(i).Cells(7).Value)
+                    cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(i).Cells(8).Value)
+                    cmd.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(i).Cells(10).Value)
+                    cmd.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(i).Cells(9).Value)
+                    cmd.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(i).Cells(11).Value)
+                    cmd.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(i).Cells(12).Value)
+                    cmd.Parameters.AddWithValue("@tipocomp", "Factura B")
+                    cmd.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd.Parameters.AddWithValue("@letranro", "B" & Label24.Text.PadLeft(8, "0"))
+                    Dim veri2 As Integer = cmd.ExecuteScalar
 
-                conexfac.Close()
-            End If
-        Next
+                    conexfac.Close()
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA FACTURA 'B' ELECTRONICA")
+        Finally
+            conexfac.Close()
+        End Try
         Return Nothing
     End Function
     ''' <summary>
     ''' C lines store dolar as 1 and leave out tributo, tributototal, rubro and codbarra.
     ''' </summary>
     Function GuardarFacturaCArticulos()
-        For i = 0 To 39 Step 1
-            If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
-                conexfac.Open()
-                Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tipocomp,@estado,@codcli,@letranro)"
-                Dim cmd As New OleDbCommand(veri1, conexfac)
-                cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                cmd.Parameters.AddWithValue("@dolar", 1)
-                cmd.Parameters.AddWithValue("@renglon", i + 1)
-                cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(i).Cells(0).Value)
-                cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(i).Cells(1).Value)
-                cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(i).Cells(2).Value)
-                cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(i).Cells(3).Value)
-                cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(i).Cells(4).Value)
-                cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(i).Cells(5).Value)
-                cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(i).Cells(6).Value)
-                cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(i).Cells(7).Value)
-                cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(i).Cells(8).Value)
-                cmd.Parameters.AddWithValue("@tipocomp", "Factura C")
-                cmd.Parameters.AddWithValue("@estado", "Emitido")
-                cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                cmd.Parameters.AddWithValue("@letranro", "C" & Label24.Text.PadLeft(8, "0"))
-                Dim veri2 As Integer = cmd.ExecuteScalar
+        Try
+            For i = 0 To 49 Step 1
+                If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
+                    conexfac.Open()
+                    Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd As New OleDbCommand(veri1, conexfac)
+                    cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd.Parameters.AddWithValue("@dolar", 1)
+                    cmd.Parameters.AddWithValue("@renglon", i + 1)
+                    cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(i).Cells(0).Value)
+                    cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(i).Cells(1).Value)
+                    cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(i).Cells(2).Value)
+                    cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(i).Cells(3).Value)
+                    cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(i).Cells(4).Value)
+                    cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(i).Cells(5).Value)
+                    cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(i).Cells(6).Value)
+                    cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(i).Cells(7).Value)
+                    cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(i).Cells(8).Value)
+                    cmd.Parameters.AddWithValue("@tipocomp", "Factura C")
+                    cmd.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd.Parameters.AddWithValue("@letranro", "C" & Label24.Text.PadLeft(8, "0"))
+                    Dim veri2 As Integer = cmd.ExecuteScalar
 
-                conexfac.Close()
-            End If
-        Next
+                    conexfac.Close()
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA FACTURA 'C' ELECTRONICA")
+        Finally
+            conexfac.Close()
+        End Try
         Return Nothing
     End Function
 
@@ -935,12 +958,17 @@ Public Class CajaDiariaAFIP
     ''' Label32 (CAE expiry) and Label33 (QR path), and every later step reads those labels.
     ''' GuardarCodigoQR must run before printing because the print handler loads the image from
     ''' txtQR. Both branches call RegistrarFacturaAB; only the save and print routines differ by
-    ''' letter.
+    ''' letter. When the request fails or AFIP rejects it, its result is shown and nothing is saved
+    ''' or printed.
     ''' </summary>
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         esperePlis.Show()
         If VentaAFIP.ComboBox1.Text = "RESP. INSCRIPTO" Then
-            RegistrarFacturaAB()
+            If Not RegistrarFacturaAB() Then
+                esperePlis.Close()
+                MsgBox(Resultado.Text)
+                Exit Sub
+            End If
             GuardarFacturaA()
             GuardarFacturaAArticulos()
             GuardarCodigoQR()
@@ -951,7 +979,11 @@ Public Class CajaDiariaAFIP
             AddHandler pd.PrintPage, AddressOf print_FacturaA
             pd.Print()
         Else
-            RegistrarFacturaAB()
+            If Not RegistrarFacturaAB() Then
+                esperePlis.Close()
+                MsgBox(Resultado.Text)
+                Exit Sub
+            End If
             GuardarFacturaB()
             GuardarFacturaBArticulos()
             GuardarCodigoQR()
@@ -1164,7 +1196,9 @@ Public Class CajaDiariaAFIP
             y = y + 20
             ' Image.FromFile needs the file written by GuardarCodigoQR. If it is missing, the
             ' exception is shown and the rest of the ticket is not drawn.
-            e.Graphics.DrawImage(Image.FromFile(VentaAFIP.txtQR.Text), 10, y)
+            Using qr = Image.FromFile(VentaAFIP.txtQR.Text)
+                e.Graphics.DrawImage(qr, 10, y)
+            End Using
             y = y + 30
             e.Graphics.DrawString("CAE: " & VentaAFIP.txtCae.Text, f_10B, Brushes.Black, 110, y)
             y = y + 20
@@ -1253,7 +1287,9 @@ Public Class CajaDiariaAFIP
 
             e.Graphics.DrawString("TOTAL $ " & VentaAFIP.lblTotal.Text, f_12B, Brushes.Black, 60, y)
             y = y + 20
-            e.Graphics.DrawImage(Image.FromFile(VentaAFIP.txtQR.Text), 10, y)
+            Using qr = Image.FromFile(VentaAFIP.txtQR.Text)
+                e.Graphics.DrawImage(qr, 10, y)
+            End Using
             y = y + 30
             e.Graphics.DrawString("CAE: " & VentaAFIP.txtCae.Text, f_10B, Brushes.Black, 110, y)
             y = y + 20

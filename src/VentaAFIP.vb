@@ -285,12 +285,10 @@ Public Class VentaAFIP
 
     ''' <summary>
     ''' Sums column 4 over every row; padded blank rows hold Nothing there, which converts to 0.
-    ''' Single keeps about seven significant digits, so a total of 1234567,89 is held as 1234567,875
-    ''' and shows as 1234567,88.
     ''' </summary>
     Function SumarGrilla()
-        Dim total As Single = 0
-        Dim Contador As Single = 0
+        Dim total As Double = 0
+        Dim Contador As Double = 0
         For Registro As Integer = 0 To DataGridView2.Rows.Count - 1       ' para cada Registro por todos los registros
             total = (DataGridView2.Rows(Registro).Cells(4).Value)   ' cargo a la variable el valor del DataGrid
             Contador = Contador + total          ' sumo todo lo que hay en la variable
@@ -302,8 +300,8 @@ Public Class VentaAFIP
     ''' Same pattern over column 5, the VAT amount.
     ''' </summary>
     Function SumarIva()                        ' Funcion que suma el Contenido del DataGrid 
-        Dim totaliva As Single = 0             ' y lo muestra en el lblIva
-        Dim Contadoriva As Single = 0
+        Dim totaliva As Double = 0             ' y lo muestra en el lblIva
+        Dim Contadoriva As Double = 0
         For Registro As Integer = 0 To DataGridView2.Rows.Count - 1       ' para cada Registro por todos los registros
             totaliva = (DataGridView2.Rows(Registro).Cells(5).Value)   ' cargo a la variable el valor del DataGrid
             Contadoriva = Contadoriva + totaliva          ' sumo todo lo que hay en la variable
@@ -315,8 +313,8 @@ Public Class VentaAFIP
     ''' Same pattern over column 8, the net total.
     ''' </summary>
     Function SumarNeto()                        ' Funcion que suma el Contenido del DataGrid 
-        Dim totalneto As Single = 0             ' y lo muestra en el lblNeto
-        Dim Contadorneto As Single = 0
+        Dim totalneto As Double = 0             ' y lo muestra en el lblNeto
+        Dim Contadorneto As Double = 0
         For Registro As Integer = 0 To DataGridView2.Rows.Count - 1       ' para cada Registro por todos los registros
             totalneto = (DataGridView2.Rows(Registro).Cells(8).Value)   ' cargo a la variable el valor del DataGrid
             Contadorneto = Contadorneto + totalneto          ' sumo todo lo que hay en la variable
@@ -442,7 +440,7 @@ Public Class VentaAFIP
             Else
                 neto10 = 0
             End If
-            neto10 = neto10 + totalsiniva
+            neto10 = neto10 - totalsiniva
             txtNeto10.Text = Format(neto10, "0.00")
             txtIva10.Text = Format(iva10tot, "0.00")
         End If
@@ -460,7 +458,7 @@ Public Class VentaAFIP
             Else
                 neto21 = 0
             End If
-            neto21 = neto21 + totalsiniva
+            neto21 = neto21 - totalsiniva
             txtNeto21.Text = Format(neto21, "0.00")
             txtIva21.Text = Format(iva21tot, "0.00")
         End If
@@ -1145,50 +1143,54 @@ Public Class VentaAFIP
     ''' </summary>
     Function CargoFacturas()
         conexfac.Open()
-        Dim dtProveedores As New DataTable
-        Dim adProveedores As New OleDbDataAdapter("SELECT * FROM remitos WHERE id = @id", conexfac)
-        adProveedores.SelectCommand.Parameters.AddWithValue("@id", CLng(txtRemito.Text))
-        adProveedores.Fill(dtProveedores)
-        If dtProveedores.Rows.Count <> 0 Then
-            If dtProveedores.Rows(0).Item("tipocomp").ToString() = "Factura C" Then
-                btnReImp.Visible = True
+        Try
+            Dim dtProveedores As New DataTable
+            Dim adProveedores As New OleDbDataAdapter("SELECT * FROM remitos WHERE id = @id", conexfac)
+            adProveedores.SelectCommand.Parameters.AddWithValue("@id", CLng(txtRemito.Text))
+            adProveedores.Fill(dtProveedores)
+            If dtProveedores.Rows.Count <> 0 Then
+                If dtProveedores.Rows(0).Item("tipocomp").ToString() = "Factura C" Then
+                    btnReImp.Visible = True
+                End If
+
+                TextBox10.Text = dtProveedores.Rows(0).Item("codcli").ToString()
+                TextBox11.Text = dtProveedores.Rows(0).Item("razonsoc").ToString()
+                TextBox12.Text = dtProveedores.Rows(0).Item("cuit").ToString()
+                TextBox13.Text = dtProveedores.Rows(0).Item("domicilio").ToString()
+                TextBox14.Text = dtProveedores.Rows(0).Item("ciudad").ToString()
+                TextBox15.Text = dtProveedores.Rows(0).Item("provincia").ToString()
+                ComboBox1.Text = dtProveedores.Rows(0).Item("tipoiva").ToString()
+                txtFecha.Text = Format(dtProveedores.Rows(0).Item("fecha"), "dd/MM/yyyy")
+                Label8.Text = dtProveedores.Rows(0).Item("operacion").ToString()
+                lblNeto.Text = Format(dtProveedores.Rows(0).Item("neto"), "0.00")
+                lblIva.Text = Format(dtProveedores.Rows(0).Item("iva"), "0.00")
+                txtNeto10.Text = Format(dtProveedores.Rows(0).Item("neto10"), "0.00")
+                txtIva10.Text = Format(dtProveedores.Rows(0).Item("iva10"), "0.00")
+                txtNeto21.Text = Format(dtProveedores.Rows(0).Item("neto21"), "0.00")
+                txtIva21.Text = Format(dtProveedores.Rows(0).Item("iva21"), "0.00")
+                lblTotal.Text = Format(dtProveedores.Rows(0).Item("total"), "0.00")
+                TextBox8.Text = dtProveedores.Rows(0).Item("nroletra").ToString()
+                txtNum.Text = dtProveedores.Rows(0).Item("nroletra").ToString()
+
+                txtCae.Text = dtProveedores.Rows(0).Item("cae").ToString()
+                txtVtoCae.Text = Format(dtProveedores.Rows(0).Item("vto"), "dd/MM/yyyy")
+                txtQR.Text = dtProveedores.Rows(0).Item("codigoqr").ToString()
+                txtRemito.Text = txtNum.Text.PadLeft(8, "0")
+                txtLetraNro.Text = dtProveedores.Rows(0).Item("letranro").ToString()
+                GroupBox2.Visible = True
+                txtRemito.Select()
+                txtRemito.SelectAll()
+            Else
+                GroupBox2.Visible = False
+                txtRemito.Text = ""
+                txtLetraNro.Text = ""
+                txtRemito.Select()
             End If
-
-            TextBox10.Text = dtProveedores.Rows(0).Item("codcli").ToString()
-            TextBox11.Text = dtProveedores.Rows(0).Item("razonsoc").ToString()
-            TextBox12.Text = dtProveedores.Rows(0).Item("cuit").ToString()
-            TextBox13.Text = dtProveedores.Rows(0).Item("domicilio").ToString()
-            TextBox14.Text = dtProveedores.Rows(0).Item("ciudad").ToString()
-            TextBox15.Text = dtProveedores.Rows(0).Item("provincia").ToString()
-            ComboBox1.Text = dtProveedores.Rows(0).Item("tipoiva").ToString()
-            txtFecha.Text = Format(dtProveedores.Rows(0).Item("fecha"), "dd/MM/yyyy")
-            Label8.Text = dtProveedores.Rows(0).Item("operacion").ToString()
-            lblNeto.Text = Format(dtProveedores.Rows(0).Item("neto"), "0.00")
-            lblIva.Text = Format(dtProveedores.Rows(0).Item("iva"), "0.00")
-            txtNeto10.Text = Format(dtProveedores.Rows(0).Item("neto10"), "0.00")
-            txtIva10.Text = Format(dtProveedores.Rows(0).Item("iva10"), "0.00")
-            txtNeto21.Text = Format(dtProveedores.Rows(0).Item("neto21"), "0.00")
-            txtIva21.Text = Format(dtProveedores.Rows(0).Item("iva21"), "0.00")
-            lblTotal.Text = Format(dtProveedores.Rows(0).Item("total"), "0.00")
-            TextBox8.Text = dtProveedores.Rows(0).Item("nroletra").ToString()
-            txtNum.Text = dtProveedores.Rows(0).Item("nroletra").ToString()
-
-            txtCae.Text = dtProveedores.Rows(0).Item("cae").ToString()
-            txtVtoCae.Text = Format(dtProveedores.Rows(0).Item("vto"), "dd/MM/yyyy")
-            txtQR.Text = dtProveedores.Rows(0).Item("codigoqr").ToString()
-            txtRemito.Text = txtNum.Text.PadLeft(8, "0")
-            txtLetraNro.Text = dtProveedores.Rows(0).Item("letranro").ToString()
-            GroupBox2.Visible = True
-            txtRemito.Select()
-            txtRemito.SelectAll()
-        Else
-            GroupBox2.Visible = False
-            txtRemito.Text = ""
-            txtRemito.Select()
-        End If
-        ' Must close before CargoFacturasArticulos, which opens the same connection. That call
-        ' runs even when nothing was found, with whatever txtLetraNro held.
-        conexfac.Close()
+        Finally
+            ' Must close before CargoFacturasArticulos, which opens the same connection. That call
+            ' runs even when nothing was found, with txtLetraNro emptied, so it loads no lines.
+            conexfac.Close()
+        End Try
         CargoFacturasArticulos() 'llamo a la funcion para cargar en la grilla los articulos del comprobante.
         MostrarNumerosFilas()
     End Function
@@ -1325,9 +1327,9 @@ Public Class VentaAFIP
 
     ''' <summary>
     ''' Coordinates are in hundredths of an inch, the default unit of a printer page. Each step of
-    ''' 15 is 0.15 inch, and the amount column at 240 sits 2.4 inches in. Rows 0 to 49 are read
-    ''' directly, so the grid must be padded beforehand. An exception ends the page with what was
-    ''' already drawn and shows the message.
+    ''' 15 is 0.15 inch, and the amount column at 240 sits 2.4 inches in. Rows 0 to 49 are read,
+    ''' as many as the grid holds. An exception ends the page with what was already drawn and
+    ''' shows the message.
     ''' </summary>
     Function print_FacturaA(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Try
@@ -1407,8 +1409,8 @@ Public Class VentaAFIP
             'Recorrer el DataGridView como si fuera una tabla, para agregar las filas.
             Dim i As Integer = 0
             ' Each line prints quantity x net unit = (rate), then the net total at 240 and the
-            ' description below. Blank padding rows are skipped.
-            Do Until (i >= 50)
+            ' description below. Blank padding rows are skipped, and an unpadded grid ends early.
+            Do Until (i >= 50 Or i >= DataGridView2.Rows.Count)
                 If DataGridView2.Rows(i).Cells(0).Value <> "" Then
                     Top = Top + 15
                     e.Graphics.DrawString(DataGridView2.Rows(i).Cells(2).Value & " x " & DataGridView2.Rows(i).Cells(6).Value & " =      (" & DataGridView2.Rows(i).Cells(7).Value & ")",
@@ -1453,7 +1455,9 @@ Public Class VentaAFIP
             ' txtQR holds a file path; the QR image is loaded from that file at print time.
             Top = Top + 20
             'IMPRIMO EL CODIGO QR
-            e.Graphics.DrawImage(Image.FromFile(txtQR.Text), 10, Top)
+            Using qr = Image.FromFile(txtQR.Text)
+                e.Graphics.DrawImage(qr, 10, Top)
+            End Using
 
             'IMPRIMO EL CAE
             Top = Top + 30
@@ -1574,7 +1578,9 @@ Public Class VentaAFIP
 
             Top = Top + 20
             'IMPRIMO EL CODIGO QR
-            e.Graphics.DrawImage(Image.FromFile(txtQR.Text), 10, Top)
+            Using qr = Image.FromFile(txtQR.Text)
+                e.Graphics.DrawImage(qr, 10, Top)
+            End Using
 
             'IMPRIMO EL CAE
             Top = Top + 30

@@ -73,6 +73,78 @@ Public Class AfipTests
         Assert.Contains(factura("cae").ToString(), impreso)
     End Sub
 
+    <Fact>
+    Public Sub UnaFacturaRechazadaMuestraLosErroresYNoSeGuardaNiSeImprime()
+        Vender("1", "1")
+        Dim caja = Facturar("0001")
+        venta.lblTotal.Text = "150"
+
+        Dim mensajes = ServidorAfip.Mensajes(Sub() caja.btnAceptar.PerformClick())
+
+        Assert.Contains("(10048)", Assert.Single(mensajes))
+        Assert.False(File.Exists(Bases.Archivo("Facturas")))
+        Assert.False(caja.IsDisposed)
+    End Sub
+
+    ' The first time the invoice row can't be saved, the second time its lines; each save closes the connection
+    ' after the error, so the rest of the sequence still saves.
+    <Fact>
+    Public Sub UnErrorAlGuardarLaFacturaOSusLineasNoImpideLoQueSigue()
+        Dim mensajes As New List(Of String)
+        For Each tabla In {"remitos", "articulos"}
+            Bases.Ejecutar("Facturas", "ALTER TABLE " & tabla & " RENAME TO otra")
+            AbrirVenta()
+            Vender("1", "1")
+            Dim caja = Facturar("0001")
+            mensajes.AddRange(ServidorAfip.Mensajes(Sub() caja.btnAceptar.PerformClick()))
+            Bases.Ejecutar("Facturas", "ALTER TABLE otra RENAME TO " & tabla)
+        Next
+
+        Assert.Equal({"NO SE PUDO GENERAR LA FACTURA 'A' ELECTRONICA", "NO SE PUDO GUARDAR LOS ARTICULOS DE LA FACTURA 'A' ELECTRONICA"}, mensajes)
+        Assert.Equal("2", Bases.Consultar("Facturas", "SELECT nro FROM remitos").Rows(0)(0))
+        Assert.Equal("A00000001", Bases.Consultar("Facturas", "SELECT letranro FROM articulos WHERE codigo <> ''").Rows(0)(0))
+        Assert.Equal("2", Bases.Consultar("Facturas", "SELECT nro1 FROM consultas").Rows(0)(0).ToString())
+    End Sub
+
+    <Fact>
+    Public Sub UnaFacturaDeCincuentaLineasGuardaTodasSusLineas()
+        For i = 1 To 50
+            Vender("1", "1")
+        Next
+
+        Facturar("0001").btnAceptar.PerformClick()
+
+        Assert.Equal(50, Bases.Consultar("Facturas", "SELECT renglon FROM articulos WHERE codigo <> ''").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UnaVentaDeMasDeCienMilConCentavosSumaElTotalAlCentavo()
+        Vender("1", "1239,67")
+
+        Assert.Equal({"150000,07", "123967,00", "26033,07"}, {venta.lblTotal.Text, venta.lblNeto.Text, venta.lblIva.Text})
+    End Sub
+
+    ' The number as buscaFacturas passes it: one that no longer exists loads no lines, one that is not a number
+    ' fails without leaving the database open.
+    <Fact>
+    Public Sub RecuperarUnNumeroInexistenteONoNumericoNoTraeLineasNiTrabaLaBase()
+        Vender("1", "1")
+        Facturar("0001").btnAceptar.PerformClick()
+        AbrirVenta()
+        venta.txtRemito.Text = "1"
+        Tecla(venta, "txtRemito_KeyDown", Keys.Enter)
+
+        venta.txtRemito.Text = "99"
+        Tecla(venta, "txtRemito_KeyDown", Keys.Enter)
+        Assert.DoesNotContain("YERBA 1KG", venta.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToString(r.Cells(1).Value)))
+
+        venta.txtRemito.Text = "abc"
+        Assert.ThrowsAny(Of Exception)(Sub() Tecla(venta, "txtRemito_KeyDown", Keys.Enter))
+        venta.txtRemito.Text = "1"
+        Tecla(venta, "txtRemito_KeyDown", Keys.Enter)
+        Assert.Equal("YERBA 1KG", venta.DataGridView2.Rows(0).Cells(1).Value)
+    End Sub
+
     ' Between the two, Sistema is restarted (LoginClass's tickets are gone) while the stand-in keeps running.
     <Fact>
     Public Sub FacturasBAUnConsumidorFinalConNumerosConsecutivos()
