@@ -124,7 +124,7 @@ Public Class CajaDiariaAFIP1
             TipoIVACmb.SelectedIndex = 2
 
             '#Cargo Numero de Cbte
-            Dim resp = servicio.FECompUltimoAutorizado(authRequest, 4, TiposComprobantes.ResultGet(0).Id)
+            Dim resp = servicio.FECompUltimoAutorizado(authRequest, 4, CType(TiposComprobantesCMB.SelectedItem, WSFE.CbteTipo).Id)
             ' Example: last 152 shows 153.
             NroCbteTX.Text = resp.CbteNro + 1
 
@@ -188,7 +188,7 @@ Public Class CajaDiariaAFIP1
             TipoIVACmb.DataSource = TiposIVA.ResultGet
 
             '#Cargo Numero de Cbte
-            Dim resp = servicio.FECompUltimoAutorizado(authRequest, 4, TiposComprobantes.ResultGet(0).Id)
+            Dim resp = servicio.FECompUltimoAutorizado(authRequest, 4, CType(TiposComprobantesCMB.SelectedItem, WSFE.CbteTipo).Id)
             NroCbteTX.Text = resp.CbteNro + 1
 
             '#Cargo Tipos de Opcionales
@@ -474,12 +474,14 @@ Public Class CajaDiariaAFIP1
             VentaAFIP.txtCae.Text = Label25.Text
             VentaAFIP.txtVtoCae.Text = Label26.Text
             VentaAFIP.txtQR.Text = Label33.Text
-
+            ' A rejected note goes to the Catch, which shows the result with AFIP's errors.
+            If resp2.FeCabResp.Resultado <> "A" Then Throw New Exception("AFIP NO AUTORIZO LA NOTA DE CREDITO")
+            Return True
 
         Catch ex As Exception
             MsgBox(ex.Message)
             MsgBox(Resultado.Text)
-
+            Return False
 
         End Try
 
@@ -644,10 +646,10 @@ Public Class CajaDiariaAFIP1
             mostrar(resp2)
             Label24.Text = resp.CbteNro
 
-            If TiposComprobantesCMB.Text = "Factura A" Then
+            If TiposComprobantesCMB.Text = "Nota de Crédito A" Then
                 Label33.Text = "\\fileserver.example\AB.Net\codigoqr\qrna\" & Label24.Text & ".png"
             End If
-            If TiposComprobantesCMB.Text = "Factura B" Then
+            If TiposComprobantesCMB.Text = "Nota de Crédito B" Then
                 Label33.Text = "\\fileserver.example\AB.Net\codigoqr\qrnb\" & Label24.Text & ".png"
             End If
             VentaAFIP.txtRemito.Text = Label24.Text.PadLeft(8, "0")
@@ -787,10 +789,11 @@ Public Class CajaDiariaAFIP1
             ' The value is not used.
             Dim valor = CType(cmd3.ExecuteScalar(), Integer)
 
-            conexfac.Close()
             Me.Close()
         Catch ex As Exception
             MsgBox("NO SE PUDO GUARDAR NUMERO DE NOTA CREDITO ELECTRONICA")
+        Finally
+            conexfac.Close()
         End Try
     End Function
 
@@ -844,9 +847,12 @@ Public Class CajaDiariaAFIP1
             ' ExecuteScalar on an INSERT returns Nothing, which converts to 0. The value is not
             ' used.
             Dim valor = CType(cmd2.ExecuteScalar(), Integer)
-            conexfac.Close()
+            Return True
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA NOTA CREDITO 'A' ELECTRONICA")
+            Return False
+        Finally
+            conexfac.Close()
         End Try
     End Function
     Public Function GuardarNotaCreditoB()
@@ -890,9 +896,12 @@ Public Class CajaDiariaAFIP1
             cmd2.Parameters.AddWithValue("@letranro", "B" + Label24.Text.PadLeft(8, "0"))
 
             Dim valor = CType(cmd2.ExecuteScalar(), Integer)
-            conexfac.Close()
+            Return True
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA NOTA CREDITO 'B' ELECTRONICA")
+            Return False
+        Finally
+            conexfac.Close()
         End Try
     End Function
 #Region "Para facturas tipo C"
@@ -931,15 +940,16 @@ Public Class CajaDiariaAFIP1
             cmd2.Parameters.AddWithValue("@letranro", "C" + Label24.Text.PadLeft(8, "0"))
 
             Dim valor = CType(cmd2.ExecuteScalar(), Integer)
-            conexfac.Close()
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA NOTA CREDITO 'C' ELECTRONICA")
+        Finally
+            conexfac.Close()
         End Try
     End Function
 #End Region
     '## GUARDAR ARTICULOS EN NOTA DE CREDITO
     Public Function GuardarNotaCreditoAArticulos()
-        ' Reads rows 0 to 39 by index, so the grid needs at least 40 rows. There is no Try here,
+        ' Reads rows 0 to 39 by index, so the grid needs at least 40 rows. There is no Catch here,
         ' so a missing row or a failed insert propagates to the caller.
         For k As Integer = 0 To 39
 
@@ -950,37 +960,40 @@ Public Class CajaDiariaAFIP1
                 ' k+1, so skipped grid rows leave gaps: if only rows 0 and 2 are filled, the saved
                 ' lines are 1 and 3.
                 conexfac.Open()
-                Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
-                Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
+                Try
+                    Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
 
-                cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                cmd13.Parameters.AddWithValue("@dolar", 0)
-                cmd13.Parameters.AddWithValue("@renglon", (k + 1))
-                cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
-                cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
-                cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
-                cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
-                cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
-                cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
-                cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
-                cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
-                cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
-                ' Cell 10 feeds tributo and cell 9 feeds tributototal. With positional binding,
-                ' the order of these calls, not the cell numbers, decides which column gets which
-                ' value.
-                cmd13.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(k).Cells(10).Value)
-                cmd13.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(k).Cells(9).Value)
-                cmd13.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(k).Cells(11).Value)
-                cmd13.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(k).Cells(12).Value)
-                cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre A")
-                cmd13.Parameters.AddWithValue("@estado", "Emitido")
-                cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                cmd13.Parameters.AddWithValue("@letranro", "A" + Label24.Text.PadLeft(8, "0"))
+                    cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd13.Parameters.AddWithValue("@dolar", 0)
+                    cmd13.Parameters.AddWithValue("@renglon", (k + 1))
+                    cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
+                    cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
+                    cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
+                    cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
+                    cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
+                    cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
+                    cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
+                    cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
+                    cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
+                    ' Cell 10 feeds tributo and cell 9 feeds tributototal. With positional binding,
+                    ' the order of these calls, not the cell numbers, decides which column gets which
+                    ' value.
+                    cmd13.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(k).Cells(10).Value)
+                    cmd13.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(k).Cells(9).Value)
+                    cmd13.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(k).Cells(11).Value)
+                    cmd13.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(k).Cells(12).Value)
+                    cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre A")
+                    cmd13.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd13.Parameters.AddWithValue("@letranro", "A" + Label24.Text.PadLeft(8, "0"))
 
-                Dim valor = CType(cmd13.ExecuteScalar(), Integer)
-                conexfac.Close()
+                    Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                Finally
+                    conexfac.Close()
+                End Try
             End If
         Next
     End Function
@@ -991,36 +1004,39 @@ Public Class CajaDiariaAFIP1
             If VentaAFIP.DataGridView2.Rows(k).Cells(0).Value <> "" Then
 
                 conexfac.Open()
-                Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
-                Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
+                Try
+                    Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
 
 
-                cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                cmd13.Parameters.AddWithValue("@dolar", 0)
-                cmd13.Parameters.AddWithValue("@renglon", (k + 1))
-                cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
-                cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
-                cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
-                cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
-                cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
-                cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
-                cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
-                cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
-                cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
+                    cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd13.Parameters.AddWithValue("@dolar", 0)
+                    cmd13.Parameters.AddWithValue("@renglon", (k + 1))
+                    cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
+                    cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
+                    cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
+                    cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
+                    cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
+                    cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
+                    cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
+                    cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
+                    cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
 
-                cmd13.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(k).Cells(10).Value)
-                cmd13.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(k).Cells(9).Value)
-                cmd13.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(k).Cells(11).Value)
-                cmd13.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(k).Cells(12).Value)
-                cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre B")
-                cmd13.Parameters.AddWithValue("@estado", "Emitido")
-                cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                cmd13.Parameters.AddWithValue("@letranro", "B" + Label24.Text.PadLeft(8, "0"))
+                    cmd13.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(k).Cells(10).Value)
+                    cmd13.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(k).Cells(9).Value)
+                    cmd13.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(k).Cells(11).Value)
+                    cmd13.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(k).Cells(12).Value)
+                    cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre B")
+                    cmd13.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd13.Parameters.AddWithValue("@letranro", "B" + Label24.Text.PadLeft(8, "0"))
 
-                Dim valor = CType(cmd13.ExecuteScalar(), Integer)
-                conexfac.Close()
+                    Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                Finally
+                    conexfac.Close()
+                End Try
             End If
         Next
     End Function
@@ -1030,30 +1046,33 @@ Public Class CajaDiariaAFIP1
 
             If VentaAFIP.DataGridView2.Rows(k).Cells(0).Value <> "" Then
                 conexfac.Open()
-                Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tipocomp,@estado,@codcli,@letranro)"
-                Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
+                Try
+                    Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
 
-                cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                cmd13.Parameters.AddWithValue("@dolar", 1)
-                cmd13.Parameters.AddWithValue("@renglon", (k + 1))
-                cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
-                cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
-                cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
-                cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
-                cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
-                cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
-                cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
-                cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
-                cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
-                cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre C")
-                cmd13.Parameters.AddWithValue("@estado", "Emitido")
-                cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                cmd13.Parameters.AddWithValue("@letranro", "C" + Label24.Text.PadLeft(8, "0"))
+                    cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd13.Parameters.AddWithValue("@dolar", 1)
+                    cmd13.Parameters.AddWithValue("@renglon", (k + 1))
+                    cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
+                    cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
+                    cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
+                    cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
+                    cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
+                    cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
+                    cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
+                    cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
+                    cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
+                    cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre C")
+                    cmd13.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd13.Parameters.AddWithValue("@letranro", "C" + Label24.Text.PadLeft(8, "0"))
 
-                Dim valor = CType(cmd13.ExecuteScalar(), Integer)
-                conexfac.Close()
+                    Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                Finally
+                    conexfac.Close()
+                End Try
             End If
         Next
     End Function
@@ -1105,15 +1124,17 @@ Public Class CajaDiariaAFIP1
     ''' <summary>
     ''' The order matters. RegistrarNotaCreditoAB fills Label24, Label25, Label26, Label32 and
     ''' Label33, which the saves read. GuardarCodigoQR writes the PNG at Label33, which the receipt
-    ''' later loads through VentaAFIP.txtQR. None of these calls reports failure to this handler, so
-    ''' every step runs whatever the earlier ones did.
+    ''' later loads through VentaAFIP.txtQR. A note that AFIP does not authorise, or whose header is not
+    ''' saved, stops here with the form open, so it can be accepted again.
     ''' </summary>
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         esperePlis.Show()
 
         If VentaAFIP.ComboBox1.Text = "RESP. INSCRIPTO" Then
-            RegistrarNotaCreditoAB()
-            GuardarNotaCreditoA()
+            If Not (RegistrarNotaCreditoAB() AndAlso GuardarNotaCreditoA()) Then
+                esperePlis.Close()
+                Return
+            End If
             GuardarNotaCreditoAArticulos()
             GuardarCodigoQR()
             ' On success GuardarNumeroFactura closes this form, yet the printing below still runs
@@ -1126,8 +1147,10 @@ Public Class CajaDiariaAFIP1
             AddHandler pd.PrintPage, AddressOf print_FacturaA
             pd.Print()
         Else
-            RegistrarNotaCreditoAB()
-            GuardarNotaCreditoB()
+            If Not (RegistrarNotaCreditoAB() AndAlso GuardarNotaCreditoB()) Then
+                esperePlis.Close()
+                Return
+            End If
             GuardarNotaCreditoBArticulos()
             GuardarCodigoQR()
             GuardarNumeroFactura()
@@ -1318,7 +1341,9 @@ Public Class CajaDiariaAFIP1
             e.Graphics.DrawString("TOTAL $ " + VentaAFIP.lblTotal.Text, fuente3, Brushes.Black, 60, y)
             y += 20
             ' Loads the PNG written by GuardarCodigoQR, which must exist at VentaAFIP.txtQR.
-            e.Graphics.DrawImage(Image.FromFile(VentaAFIP.txtQR.Text), 10, y)
+            Using qr = Image.FromFile(VentaAFIP.txtQR.Text)
+                e.Graphics.DrawImage(qr, 10, y)
+            End Using
             y += 30
             ' The CAE lines start at x 110, beside the image rather than below it.
             e.Graphics.DrawString("CAE: " + VentaAFIP.txtCae.Text, fuente2, Brushes.Black, 110, y)
@@ -1402,7 +1427,9 @@ Public Class CajaDiariaAFIP1
             y += 20
             e.Graphics.DrawString("TOTAL $ " + VentaAFIP.lblTotal.Text, fuente3, Brushes.Black, 60, y)
             y += 20
-            e.Graphics.DrawImage(Image.FromFile(VentaAFIP.txtQR.Text), 10, y)
+            Using qr = Image.FromFile(VentaAFIP.txtQR.Text)
+                e.Graphics.DrawImage(qr, 10, y)
+            End Using
             y += 30
             e.Graphics.DrawString("CAE: " + VentaAFIP.txtCae.Text, fuente2, Brushes.Black, 110, y)
             y += 20

@@ -294,4 +294,57 @@ Public Class AfipTests
         Assert.Equal({"0003", "0", "CONS. FINAL"}, Bases.Consultar("Clientes", "SELECT cod_client, cuit, tipo_iva FROM clientes WHERE razon_soc = 'NUEVO CLIENTE'").Rows(0).ItemArray.Select(Function(v) v.ToString()))
         Assert.Equal("0003", venta.TextBox10.Text)
     End Sub
+
+    ' A new sale of one article to the customer, "Nota Credito", and the invoice's number typed.
+    Private Function NotaDeCredito(codigoCliente As String, factura As String) As CajaDiariaAFIP1
+        AbrirVenta()
+        Vender("1", "1")
+        ElegirCliente(codigoCliente)
+        venta.btnNotaCredito.PerformClick()
+        Dim nota = Sistema.My.MyProject.Forms.CajaDiariaAFIP1
+        nota.txtNumFac.Text = factura
+        Return nota
+    End Function
+
+    <Fact>
+    Public Sub NotaDeCreditoRechazadaPorAfipNoSeGuarda()
+        Dim nota = NotaDeCredito("0001", "1")
+
+        Dim mensajes = ServidorAfip.Mensajes(Sub() nota.btnAceptar.PerformClick())
+
+        Assert.Contains(mensajes, Function(m) m.Contains("(10153)"))
+        Assert.False(File.Exists(Bases.Archivo("NotasCredito")))
+    End Sub
+
+    <Fact>
+    Public Sub NotaDeCreditoQueNoSePuedeGuardarSeDetieneYSeReintenta()
+        Vender("1", "1")
+        Facturar("0001").btnAceptar.PerformClick()
+        Dim nota = NotaDeCredito("0001", "1")
+        Bases.Ejecutar("NotasCredito", "ALTER TABLE remitos RENAME TO remitos_")
+
+        Dim mensajes = ServidorAfip.Mensajes(Sub() nota.btnAceptar.PerformClick())
+
+        Assert.Contains("NO SE PUDO GENERAR LA NOTA CREDITO 'A' ELECTRONICA", mensajes)
+        Assert.Equal(0, Bases.Consultar("NotasCredito", "SELECT nroletra FROM articulos").Rows.Count)
+        Bases.Ejecutar("NotasCredito", "ALTER TABLE remitos_ RENAME TO remitos; ALTER TABLE articulos RENAME TO articulos_")
+        Assert.ThrowsAny(Of Exception)(Sub() nota.btnAceptar.PerformClick())
+        Bases.Ejecutar("NotasCredito", "ALTER TABLE articulos_ RENAME TO articulos")
+        Dim impreso = ""
+        mensajes = ServidorAfip.Mensajes(Sub() impreso = Bases.Impreso(Sub() nota.btnAceptar.PerformClick()))
+        Assert.Equal({"2", "3"}, Bases.Consultar("NotasCredito", "SELECT nro FROM remitos ORDER BY id").Rows.Cast(Of DataRow)().Select(Function(r) r("nro")))
+        Assert.Contains("Nota Credito A (Codigo 03)", impreso)
+    End Sub
+
+    <Fact>
+    Public Sub UltimoDeLasNotasDeCreditoApuntaASuQr()
+        Vender("1", "1")
+        Facturar("0001").btnAceptar.PerformClick()
+        NotaDeCredito("0001", "1").btnAceptar.PerformClick()
+        Dim nota = NotaDeCredito("0001", "")
+
+        nota.Button3.PerformClick()
+
+        Assert.Equal({"1", "\\fileserver.example\AB.Net\codigoqr\qrna\1.png"}, {nota.Label24.Text, venta.txtQR.Text})
+    End Sub
 End Class
