@@ -459,6 +459,9 @@ Public Class CajaDiariaAFIP1
             End If
 
             Resultado.Text = res
+            ' A rejected note is not copied to VentaAFIP: the Catch shows the result with AFIP's
+            ' errors.
+            If resp2.FeCabResp.Resultado <> "A" Then Throw New Exception("AFIP NO AUTORIZO LA NOTA DE CREDITO")
             ' The QR file is named after the number, in a folder chosen by the customer's
             ' condition. The same path becomes the save target in GuardarCodigoQR and the image
             ' the receipt loads.
@@ -474,8 +477,6 @@ Public Class CajaDiariaAFIP1
             VentaAFIP.txtCae.Text = Label25.Text
             VentaAFIP.txtVtoCae.Text = Label26.Text
             VentaAFIP.txtQR.Text = Label33.Text
-            ' A rejected note goes to the Catch, which shows the result with AFIP's errors.
-            If resp2.FeCabResp.Resultado <> "A" Then Throw New Exception("AFIP NO AUTORIZO LA NOTA DE CREDITO")
             Return True
 
         Catch ex As Exception

@@ -314,6 +314,7 @@ Public Class AfipTests
 
         Assert.Contains(mensajes, Function(m) m.Contains("(10153)"))
         Assert.False(File.Exists(Bases.Archivo("NotasCredito")))
+        Assert.Equal("", venta.txtRemito.Text)
     End Sub
 
     <Fact>
