@@ -352,6 +352,9 @@ Public Class CajaDiariaAFIP
                 Next
             End If
             Resultado.Text = textoResultado
+            ' A rejected invoice is not copied to VentaAFIP: the Catch shows the result with AFIP's
+            ' errors.
+            If response1.FeCabResp.Resultado <> "A" Then Throw New Exception("AFIP NO AUTORIZO LA FACTURA")
             ' The QR image goes in the A folder for RESP. INSCRIPTO customers and in the B folder
             ' for everyone else. The file is named by the invoice number, e.g. 42.png.
             If VentaAFIP.ComboBox1.Text = "RESP. INSCRIPTO" Then
@@ -367,7 +370,7 @@ Public Class CajaDiariaAFIP
             VentaAFIP.txtCae.Text = Label25.Text
             VentaAFIP.txtVtoCae.Text = Label26.Text
             VentaAFIP.txtQR.Text = Label33.Text
-            Return response1.FeCabResp.Resultado = "A"
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
             MsgBox(Resultado.Text)
@@ -694,9 +697,10 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
             cmd.Parameters.AddWithValue("@letranro", "A" & Label24.Text.PadLeft(8, "0"))
             Dim veri2 As Integer = cmd.ExecuteScalar
-
+            Return True
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA FACTURA 'A' ELECTRONICA")
+            Return False
         Finally
             conexfac.Close()
         End Try
@@ -737,9 +741,10 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
             cmd.Parameters.AddWithValue("@letranro", "B" & Label24.Text.PadLeft(8, "0"))
             Dim veri2 As Integer = cmd.ExecuteScalar
-
+            Return True
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA FACTURA 'B' ELECTRONICA")
+            Return False
         Finally
             conexfac.Close()
         End Try
@@ -958,18 +963,16 @@ Public Class CajaDiariaAFIP
     ''' Label32 (CAE expiry) and Label33 (QR path), and every later step reads those labels.
     ''' GuardarCodigoQR must run before printing because the print handler loads the image from
     ''' txtQR. Both branches call RegistrarFacturaAB; only the save and print routines differ by
-    ''' letter. When the request fails or AFIP rejects it, its result is shown and nothing is saved
-    ''' or printed.
+    ''' letter. When the request fails, AFIP rejects it or the invoice row can't be saved, the
+    ''' message is shown and nothing more is saved or printed.
     ''' </summary>
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         esperePlis.Show()
         If VentaAFIP.ComboBox1.Text = "RESP. INSCRIPTO" Then
-            If Not RegistrarFacturaAB() Then
+            If Not (RegistrarFacturaAB() AndAlso GuardarFacturaA()) Then
                 esperePlis.Close()
-                MsgBox(Resultado.Text)
                 Exit Sub
             End If
-            GuardarFacturaA()
             GuardarFacturaAArticulos()
             GuardarCodigoQR()
             GuardarNumeroFactura()
@@ -979,12 +982,10 @@ Public Class CajaDiariaAFIP
             AddHandler pd.PrintPage, AddressOf print_FacturaA
             pd.Print()
         Else
-            If Not RegistrarFacturaAB() Then
+            If Not (RegistrarFacturaAB() AndAlso GuardarFacturaB()) Then
                 esperePlis.Close()
-                MsgBox(Resultado.Text)
                 Exit Sub
             End If
-            GuardarFacturaB()
             GuardarFacturaBArticulos()
             GuardarCodigoQR()
             GuardarNumeroFactura()

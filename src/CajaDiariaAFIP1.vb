@@ -950,9 +950,9 @@ Public Class CajaDiariaAFIP1
 #End Region
     '## GUARDAR ARTICULOS EN NOTA DE CREDITO
     Public Function GuardarNotaCreditoAArticulos()
-        ' Reads rows 0 to 39 by index, so the grid needs at least 40 rows. There is no Catch here,
-        ' so a missing row or a failed insert propagates to the caller.
-        For k As Integer = 0 To 39
+        ' Reads rows 0 to 49 by index, so the grid needs at least 50 rows; a missing row propagates
+        ' to the caller. A failed insert shows a message and ends the lines, and the caller goes on.
+        For k As Integer = 0 To 49
 
             ' Rows whose first cell is empty are skipped.
             If VentaAFIP.DataGridView2.Rows(k).Cells(0).Value <> "" Then
@@ -992,6 +992,9 @@ Public Class CajaDiariaAFIP1
                     cmd13.Parameters.AddWithValue("@letranro", "A" + Label24.Text.PadLeft(8, "0"))
 
                     Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                Catch ex As Exception
+                    MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA NOTA CREDITO 'A' ELECTRONICA")
+                    Exit For
                 Finally
                     conexfac.Close()
                 End Try
@@ -1000,7 +1003,7 @@ Public Class CajaDiariaAFIP1
     End Function
 
     Public Function GuardarNotaCreditoBArticulos()
-        For k As Integer = 0 To 39
+        For k As Integer = 0 To 49
 
             If VentaAFIP.DataGridView2.Rows(k).Cells(0).Value <> "" Then
 
@@ -1035,6 +1038,9 @@ Public Class CajaDiariaAFIP1
                     cmd13.Parameters.AddWithValue("@letranro", "B" + Label24.Text.PadLeft(8, "0"))
 
                     Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                Catch ex As Exception
+                    MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA NOTA CREDITO 'B' ELECTRONICA")
+                    Exit For
                 Finally
                     conexfac.Close()
                 End Try
@@ -1043,7 +1049,7 @@ Public Class CajaDiariaAFIP1
     End Function
 #Region "Para facturas tipo C"
     Public Function GuardarNotaCreditoCArticulos()
-        For k As Integer = 0 To 39
+        For k As Integer = 0 To 49
 
             If VentaAFIP.DataGridView2.Rows(k).Cells(0).Value <> "" Then
                 conexfac.Open()
@@ -1071,6 +1077,9 @@ Public Class CajaDiariaAFIP1
                     cmd13.Parameters.AddWithValue("@letranro", "C" + Label24.Text.PadLeft(8, "0"))
 
                     Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                Catch ex As Exception
+                    MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA NOTA CREDITO 'C' ELECTRONICA")
+                    Exit For
                 Finally
                     conexfac.Close()
                 End Try

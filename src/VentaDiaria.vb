@@ -1148,26 +1148,29 @@ Partial Public Class VentaDiaria
 
     Function GuardarCaja(contado As String, transferencia As String, debito As String, credito As String, cheque As String, otros As String)
         conexcaj.Open()
-        Dim sql As String = "INSERT INTO varios (fecha,hora,codcli,descli,total,nrocomp,tipocomp,estado,contado,transferencia,debito,credito,cheque,otros,usuario,jornada) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
-        Dim cmd As New OleDbCommand(sql, conexcaj)
-        cmd.Parameters.AddWithValue("@fecha", txtFecha.Text)
-        cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-        cmd.Parameters.AddWithValue("@codcli", TextBox10.Text)
-        cmd.Parameters.AddWithValue("@descli", TextBox11.Text)
-        cmd.Parameters.AddWithValue("@total", lblTotal.Text)
-        cmd.Parameters.AddWithValue("@nrocomp", txtRemito.Text)
-        cmd.Parameters.AddWithValue("@tipocomp", "VentaCdo")
-        cmd.Parameters.AddWithValue("@estado", "Emitido")
-        cmd.Parameters.AddWithValue("@contado", contado)
-        cmd.Parameters.AddWithValue("@transferencia", transferencia)
-        cmd.Parameters.AddWithValue("@debito", debito)
-        cmd.Parameters.AddWithValue("@credito", credito)
-        cmd.Parameters.AddWithValue("@cheque", cheque)
-        cmd.Parameters.AddWithValue("@otros", otros)
-        cmd.Parameters.AddWithValue("@usuario", Usuario)
-        cmd.Parameters.AddWithValue("@jornada", Jornada)
-        cmd.ExecuteNonQuery()
-        conexcaj.Close()
+        Try
+            Dim sql As String = "INSERT INTO varios (fecha,hora,codcli,descli,total,nrocomp,tipocomp,estado,contado,transferencia,debito,credito,cheque,otros,usuario,jornada) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            Dim cmd As New OleDbCommand(sql, conexcaj)
+            cmd.Parameters.AddWithValue("@fecha", txtFecha.Text)
+            cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+            cmd.Parameters.AddWithValue("@codcli", TextBox10.Text)
+            cmd.Parameters.AddWithValue("@descli", TextBox11.Text)
+            cmd.Parameters.AddWithValue("@total", lblTotal.Text)
+            cmd.Parameters.AddWithValue("@nrocomp", txtRemito.Text)
+            cmd.Parameters.AddWithValue("@tipocomp", "VentaCdo")
+            cmd.Parameters.AddWithValue("@estado", "Emitido")
+            cmd.Parameters.AddWithValue("@contado", contado)
+            cmd.Parameters.AddWithValue("@transferencia", transferencia)
+            cmd.Parameters.AddWithValue("@debito", debito)
+            cmd.Parameters.AddWithValue("@credito", credito)
+            cmd.Parameters.AddWithValue("@cheque", cheque)
+            cmd.Parameters.AddWithValue("@otros", otros)
+            cmd.Parameters.AddWithValue("@usuario", Usuario)
+            cmd.Parameters.AddWithValue("@jornada", Jornada)
+            cmd.ExecuteNonQuery()
+        Finally
+            conexcaj.Close()
+        End Try
     End Function
 
     ''' <summary>

@@ -81,29 +81,35 @@ Public Class AfipTests
 
         Dim mensajes = ServidorAfip.Mensajes(Sub() caja.btnAceptar.PerformClick())
 
-        Assert.Contains("(10048)", Assert.Single(mensajes))
+        Assert.Equal("AFIP NO AUTORIZO LA FACTURA", mensajes(0))
+        Assert.Contains("(10048)", mensajes(1))
         Assert.False(File.Exists(Bases.Archivo("Facturas")))
         Assert.False(caja.IsDisposed)
     End Sub
 
-    ' The first time the invoice row can't be saved, the second time its lines; each save closes the connection
-    ' after the error, so the rest of the sequence still saves.
+    ' The invoice row can't be saved: the sale stops there, and Aceptar again saves it. Its lines can't be saved:
+    ' the invoice is still saved, numbered and printed. Each save closes the connection after its error.
     <Fact>
-    Public Sub UnErrorAlGuardarLaFacturaOSusLineasNoImpideLoQueSigue()
-        Dim mensajes As New List(Of String)
-        For Each tabla In {"remitos", "articulos"}
-            Bases.Ejecutar("Facturas", "ALTER TABLE " & tabla & " RENAME TO otra")
-            AbrirVenta()
-            Vender("1", "1")
-            Dim caja = Facturar("0001")
-            mensajes.AddRange(ServidorAfip.Mensajes(Sub() caja.btnAceptar.PerformClick()))
-            Bases.Ejecutar("Facturas", "ALTER TABLE otra RENAME TO " & tabla)
-        Next
+    Public Sub UnErrorAlGuardarLaFacturaDetieneLaVentaYUnoEnSusLineasNo()
+        Vender("1", "1")
+        Dim caja = Facturar("0001")
+        Bases.Ejecutar("Facturas", "ALTER TABLE remitos RENAME TO otra")
+        Dim mensajes = ServidorAfip.Mensajes(Sub() caja.btnAceptar.PerformClick())
+        Assert.Equal({"NO SE PUDO GENERAR LA FACTURA 'A' ELECTRONICA"}, mensajes)
+        Assert.Equal(0, Bases.Consultar("Facturas", "SELECT * FROM articulos").Rows.Count)
+        Bases.Ejecutar("Facturas", "ALTER TABLE otra RENAME TO remitos")
+        Assert.Empty(ServidorAfip.Mensajes(Sub() caja.btnAceptar.PerformClick()))
 
-        Assert.Equal({"NO SE PUDO GENERAR LA FACTURA 'A' ELECTRONICA", "NO SE PUDO GUARDAR LOS ARTICULOS DE LA FACTURA 'A' ELECTRONICA"}, mensajes)
-        Assert.Equal("2", Bases.Consultar("Facturas", "SELECT nro FROM remitos").Rows(0)(0))
-        Assert.Equal("A00000001", Bases.Consultar("Facturas", "SELECT letranro FROM articulos WHERE codigo <> ''").Rows(0)(0))
-        Assert.Equal("2", Bases.Consultar("Facturas", "SELECT nro1 FROM consultas").Rows(0)(0).ToString())
+        AbrirVenta()
+        Vender("1", "1")
+        caja = Facturar("0001")
+        Bases.Ejecutar("Facturas", "ALTER TABLE articulos RENAME TO otra")
+        mensajes = ServidorAfip.Mensajes(Sub() caja.btnAceptar.PerformClick())
+        Bases.Ejecutar("Facturas", "ALTER TABLE otra RENAME TO articulos")
+
+        Assert.Equal({"NO SE PUDO GUARDAR LOS ARTICULOS DE LA FACTURA 'A' ELECTRONICA"}, mensajes)
+        Assert.Equal({"2", "3"}, Bases.Consultar("Facturas", "SELECT nro FROM remitos ORDER BY id").Rows.Cast(Of DataRow)().Select(Function(r) r("nro")))
+        Assert.Equal("3", Bases.Consultar("Facturas", "SELECT nro1 FROM consultas").Rows(0)(0).ToString())
     End Sub
 
     <Fact>
@@ -206,7 +212,7 @@ Public Class AfipTests
         Dim caja = Facturar("0001")
         venta.lblTotal.Text = "150"
 
-        caja.Button2.PerformClick()
+        ServidorAfip.Mensajes(Sub() caja.Button2.PerformClick())
 
         Assert.Contains("Estado: R", caja.Resultado.Text)
         Assert.Contains("(10048)", caja.Resultado.Text)
@@ -389,6 +395,8 @@ Public Class AfipTests
         Assert.Equal("", venta.txtRemito.Text)
     End Sub
 
+    ' As for an invoice: a note whose header can't be saved stops; one whose lines can't be saved is still numbered
+    ' and printed.
     <Fact>
     Public Sub NotaDeCreditoQueNoSePuedeGuardarSeDetieneYSeReintenta()
         Vender("1", "1")
@@ -398,14 +406,14 @@ Public Class AfipTests
 
         Dim mensajes = ServidorAfip.Mensajes(Sub() nota.btnAceptar.PerformClick())
 
-        Assert.Contains("NO SE PUDO GENERAR LA NOTA CREDITO 'A' ELECTRONICA", mensajes)
+        Assert.Equal({"NO SE PUDO GENERAR LA NOTA CREDITO 'A' ELECTRONICA"}, mensajes)
         Assert.Equal(0, Bases.Consultar("NotasCredito", "SELECT nroletra FROM articulos").Rows.Count)
         Bases.Ejecutar("NotasCredito", "ALTER TABLE remitos_ RENAME TO remitos; ALTER TABLE articulos RENAME TO articulos_")
-        Assert.ThrowsAny(Of Exception)(Sub() nota.btnAceptar.PerformClick())
-        Bases.Ejecutar("NotasCredito", "ALTER TABLE articulos_ RENAME TO articulos")
         Dim impreso = ""
         mensajes = ServidorAfip.Mensajes(Sub() impreso = Bases.Impreso(Sub() nota.btnAceptar.PerformClick()))
-        Assert.Equal({"2", "3"}, Bases.Consultar("NotasCredito", "SELECT nro FROM remitos ORDER BY id").Rows.Cast(Of DataRow)().Select(Function(r) r("nro")))
+        Bases.Ejecutar("NotasCredito", "ALTER TABLE articulos_ RENAME TO articulos")
+        Assert.Equal({"NO SE PUDO GUARDAR LOS ARTICULOS DE LA NOTA CREDITO 'A' ELECTRONICA"}, mensajes)
+        Assert.Equal("2", Bases.Consultar("NotasCredito", "SELECT nro FROM remitos").Rows.Cast(Of DataRow)().Single()("nro"))
         Assert.Contains("Nota Credito A (Codigo 03)", impreso)
     End Sub
 

@@ -153,6 +153,10 @@ Public Class VentaDiariaTests
         Assert.Contains("varios", mensajes.Last())
         Assert.False(F.esperePlis.Visible)
         Assert.False(F.CajaDiaria.IsDisposed)
+        ' The cash book's connection was closed after the error, so Aceptar again saves the payment.
+        Bases.Ejecutar("CajaDiaria", "ALTER TABLE otra RENAME TO varios")
+        Assert.Empty(ServidorAfip.Mensajes(Sub() F.CajaDiaria.btnAceptar.PerformClick()))
+        Assert.Equal(1, Bases.Consultar("CajaDiaria", "SELECT * FROM varios").Rows.Count)
     End Sub
 
     <Fact>
