@@ -98,14 +98,7 @@ Public Class CtaCteTests
     <Fact>
     Public Sub UnImporteMalFormadoCuentaCeroYUnImporteBorradoSeEscribeDeNuevo()
         Dim caja = Pagar("1000")
-        caja.txtContado.Text = "1,,5"
-        caja.txtDebito.Text = ","
-        caja.txtCredito.Text = "20"
-        Assert.Equal("20,00", caja.lblImporte.Text)
-        caja.txtCredito.Text = ""
-        caja.txtCredito.SelectedText = "5"
-        Assert.Equal("5", caja.txtCredito.Text)
-        Assert.Equal("5,00", caja.lblImporte.Text)
+        ComaSolaYPagoBorrado(caja.txtDebito, caja.txtCredito, caja.txtContado, caja.lblImporte)
     End Sub
 
     ' The cash entry fails: the receipt is not printed and the checkout stays open to try again.

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Shared by the tests: keys pressed on a screen, and the answer to a MsgBox.
+' Shared by the tests: keys pressed on a screen, the answer to a MsgBox, and what a checkout's payment boxes take.
 Module Pantalla
 
     ' A key pressed on a control: its KeyDown runs as it does for a user.
@@ -34,5 +34,18 @@ Module Pantalla
                                    Next
                                End Sub
         reloj.Start()
+    End Sub
+
+    ' In a checkout, a lone comma and two commas count as 0, and a box emptied with Backspace takes the digit typed
+    ' next instead of putting it before a 0.
+    Sub ComaSolaYPagoBorrado(coma As TextBox, pago As TextBox, dosComas As TextBox, importe As Label)
+        coma.Text = ","
+        pago.Text = "20"
+        dosComas.Text = "1,,5"
+        Assert.Equal("20,00", importe.Text)
+        pago.Text = ""
+        pago.SelectedText = "5"
+        Assert.Equal("5", pago.Text)
+        Assert.Equal("5,00", importe.Text)
     End Sub
 End Module

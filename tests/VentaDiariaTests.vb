@@ -114,15 +114,7 @@ Public Class VentaDiariaTests
     Public Sub EnCajaDiariaUnaComaSolaCuentaCeroYUnPagoBorradoSeEscribeDeNuevo()
         Vender("1", "1")
         V.btnVenta.PerformClick()
-        Dim caja = F.CajaDiaria
-        caja.txtContado.Text = ","
-        caja.txtDebito.Text = "20"
-        caja.txtCheques.Text = "1,,5"
-        Assert.Equal("20,00", caja.lblImporte.Text)
-        caja.txtDebito.Text = ""
-        caja.txtDebito.SelectedText = "5"
-        Assert.Equal("5", caja.txtDebito.Text)
-        Assert.Equal("5,00", caja.lblImporte.Text)
+        ComaSolaYPagoBorrado(F.CajaDiaria.txtContado, F.CajaDiaria.txtDebito, F.CajaDiaria.txtCheques, F.CajaDiaria.lblImporte)
     End Sub
 
     <Fact>
@@ -131,15 +123,7 @@ Public Class VentaDiariaTests
         V.btnImprimir.PerformClick()
         Escribir(V.TextBox10, "1")
         V.btnAceptar.PerformClick()
-        Dim caja = F.CajaDiaria1
-        caja.txtContado.Text = ","
-        caja.txtDebito.Text = "20"
-        caja.txtCheques.Text = "1,,5"
-        Assert.Equal("20,00", caja.lblImporte.Text)
-        caja.txtDebito.Text = ""
-        caja.txtDebito.SelectedText = "5"
-        Assert.Equal("5", caja.txtDebito.Text)
-        Assert.Equal("5,00", caja.lblImporte.Text)
+        ComaSolaYPagoBorrado(F.CajaDiaria1.txtContado, F.CajaDiaria1.txtDebito, F.CajaDiaria1.txtCheques, F.CajaDiaria1.lblImporte)
     End Sub
 
     ' A save that fails: the message tells why, the wait window closes and the checkout stays open.
