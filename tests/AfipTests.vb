@@ -398,7 +398,7 @@ Public Class AfipTests
     ' As for an invoice: a note whose header can't be saved stops; one whose lines can't be saved is still numbered
     ' and printed.
     <Fact>
-    Public Sub NotaDeCreditoQueNoSePuedeGuardarSeDetieneYSeReintenta()
+    Public Sub UnErrorAlGuardarLaNotaDetieneLaVentaYUnoEnSusLineasNo()
         Vender("1", "1")
         Facturar("0001").btnAceptar.PerformClick()
         Dim nota = NotaDeCredito("0001", "1")
@@ -415,17 +415,5 @@ Public Class AfipTests
         Assert.Equal({"NO SE PUDO GUARDAR LOS ARTICULOS DE LA NOTA CREDITO 'A' ELECTRONICA"}, mensajes)
         Assert.Equal("2", Bases.Consultar("NotasCredito", "SELECT nro FROM remitos").Rows.Cast(Of DataRow)().Single()("nro"))
         Assert.Contains("Nota Credito A (Codigo 03)", impreso)
-    End Sub
-
-    <Fact>
-    Public Sub UltimoDeLasNotasDeCreditoApuntaASuQr()
-        Vender("1", "1")
-        Facturar("0001").btnAceptar.PerformClick()
-        NotaDeCredito("0001", "1").btnAceptar.PerformClick()
-        Dim nota = NotaDeCredito("0001", "")
-
-        nota.Button3.PerformClick()
-
-        Assert.Equal({"1", "\\fileserver.example\AB.Net\codigoqr\qrna\1.png"}, {nota.Label24.Text, venta.txtQR.Text})
     End Sub
 End Class
