@@ -292,7 +292,7 @@ Public Class CajaDiaria
             e.Graphics.DrawString("Fecha: " + VentaDiaria.txtFecha.Text, printFont, Brushes.Black, 10, x)
             x += 15
             ' The time printed is the time of printing, not a stored sale time.
-            e.Graphics.DrawString("Hora: " + Date.Now.ToShortTimeString().ToString, printFont, Brushes.Black, 10, x)
+            e.Graphics.DrawString("Hora: " + Date.Now.ToShortTimeString(), printFont, Brushes.Black, 10, x)
             x += 15
             e.Graphics.DrawString("_____________________________________", printNombre, Brushes.Black, 0, x)
             x += 20
@@ -354,7 +354,7 @@ Public Class CajaDiaria
             e.Handled = False
         End If
         ' añade la opcion de salto con enter sobre el txt
-        If e.KeyChar = Chr(13) Then e.Handled = False
+        If e.KeyChar = ChrW(Keys.Enter) Then e.Handled = False
     End Sub
 
     Private Sub txtTransferencia_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTransferencia.KeyPress
@@ -364,7 +364,7 @@ Public Class CajaDiaria
             e.Handled = False
         End If
         ' añade la opcion de salto con enter sobre el txt
-        If e.KeyChar = Chr(13) Then e.Handled = False
+        If e.KeyChar = ChrW(Keys.Enter) Then e.Handled = False
     End Sub
 
     Private Sub txtDebito_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDebito.KeyPress
@@ -374,7 +374,7 @@ Public Class CajaDiaria
             e.Handled = False
         End If
         ' añade la opcion de salto con enter sobre el txt
-        If e.KeyChar = Chr(13) Then e.Handled = False
+        If e.KeyChar = ChrW(Keys.Enter) Then e.Handled = False
     End Sub
 
     Private Sub txtCredito_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCredito.KeyPress
@@ -384,7 +384,7 @@ Public Class CajaDiaria
             e.Handled = False
         End If
         ' añade la opcion de salto con enter sobre el txt
-        If e.KeyChar = Chr(13) Then e.Handled = False
+        If e.KeyChar = ChrW(Keys.Enter) Then e.Handled = False
     End Sub
 
     Private Sub txtCheques_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCheques.KeyPress
@@ -394,7 +394,7 @@ Public Class CajaDiaria
             e.Handled = False
         End If
         ' añade la opcion de salto con enter sobre el txt
-        If e.KeyChar = Chr(13) Then e.Handled = False
+        If e.KeyChar = ChrW(Keys.Enter) Then e.Handled = False
     End Sub
 
     Private Sub txtOtros_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtOtros.KeyPress
@@ -404,7 +404,7 @@ Public Class CajaDiaria
             e.Handled = False
         End If
         ' añade la opcion de salto con enter sobre el txt
-        If e.KeyChar = Chr(13) Then e.Handled = False
+        If e.KeyChar = ChrW(Keys.Enter) Then e.Handled = False
     End Sub
 
 End Class

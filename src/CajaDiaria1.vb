@@ -302,7 +302,7 @@ Public Class CajaDiaria1
             e.Graphics.DrawString("Fecha: " + VentaDiaria.txtFecha.Text, fuente, Brushes.Black, 10, y)
 
             y = y + 15
-            e.Graphics.DrawString("Hora: " & Date.Now.ToShortTimeString().ToString(), fuente, Brushes.Black, 10, y)
+            e.Graphics.DrawString("Hora: " & Date.Now.ToShortTimeString(), fuente, Brushes.Black, 10, y)
 
             y = y + 15
             e.Graphics.DrawString("_____________________________________", fuente1, Brushes.Black, 0, y)

@@ -667,9 +667,9 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
             cmd.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text.ToString)
-            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text.ToString)
-            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text.ToString)
+            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
             ' txtFecha is converted to a Date in the current culture, and mes stores the full
             ' month name in that culture, e.g. "marzo" under es-AR.
             Dim mes As Date = VentaAFIP.txtFecha.Text
@@ -717,9 +717,9 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
             cmd.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text.ToString)
-            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text.ToString)
-            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text.ToString)
+            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
             Dim mes As Date = VentaAFIP.txtFecha.Text
             cmd.Parameters.AddWithValue("@mes", Format(mes, "MMMM"))
             cmd.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
@@ -762,9 +762,9 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
             cmd.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text.ToString)
-            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text.ToString)
-            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text.ToString)
+            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
             Dim mes As Date = VentaAFIP.txtFecha.Text
             cmd.Parameters.AddWithValue("@mes", Format(mes, "MMMM"))
             cmd.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
@@ -1153,7 +1153,7 @@ Public Class CajaDiariaAFIP
             y = y + 15
             e.Graphics.DrawString("Fecha: " + VentaAFIP.txtFecha.Text, f_10, Brushes.Black, 10, y)
             y = y + 15
-            e.Graphics.DrawString("Hora: " + DateTime.Now.ToShortTimeString().ToString(), f_10, Brushes.Black, 10, y)
+            e.Graphics.DrawString("Hora: " + DateTime.Now.ToShortTimeString(), f_10, Brushes.Black, 10, y)
             y = y + 15
             e.Graphics.DrawString("_____________________________________", f_10B, Brushes.Black, 0, y)
             y = y + 20
@@ -1251,7 +1251,7 @@ Public Class CajaDiariaAFIP
             y = y + 15
             e.Graphics.DrawString("Fecha: " + VentaAFIP.txtFecha.Text, f_10, Brushes.Black, 10, y)
             y = y + 15
-            e.Graphics.DrawString("Hora: " + DateTime.Now.ToShortTimeString().ToString(), f_10, Brushes.Black, 10, y)
+            e.Graphics.DrawString("Hora: " + DateTime.Now.ToShortTimeString(), f_10, Brushes.Black, 10, y)
             y = y + 15
             e.Graphics.DrawString("_____________________________________", f_10B, Brushes.Black, 0, y)
             y = y + 20

@@ -417,15 +417,15 @@ Public Class CajaDiariaAFIP1
             Dim resp2 = servicio.FECAESolicitar(authRequest, req)
 
             '## RECORRE EL RESPOSE
-            Dim res As String = ("Estado: " + resp2.FeCabResp.Resultado + vbCr & vbLf)
+            Dim res As String = ("Estado: " + resp2.FeCabResp.Resultado + vbCrLf)
             res = (res + ("Estado Esp: " + resp2.FeDetResp(0).Resultado))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res + ("CAE: " + resp2.FeDetResp(0).CAE))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res + ("Vto: " + resp2.FeDetResp(0).CAEFchVto))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res & ("Desde-Hasta: " & resp2.FeDetResp(0).CbteDesde & "-" & resp2.FeDetResp(0).CbteHasta))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             Label24.Text = resp2.FeDetResp(0).CbteDesde
             Label25.Text = resp2.FeDetResp(0).CAE
             Label26.Text = resp2.FeDetResp(0).CAEFchVto
@@ -439,21 +439,21 @@ Public Class CajaDiariaAFIP1
 
             If Not resp2.FeDetResp(0).Observaciones Is Nothing Then
                 For Each obs In resp2.FeDetResp(0).Observaciones
-                    res += String.Format("Obs: {0} ({1})", obs.Msg, obs.Code) & vbCr & vbLf
+                    res += String.Format("Obs: {0} ({1})", obs.Msg, obs.Code) & vbCrLf
                 Next
 
             End If
 
             If Not resp2.Errors Is Nothing Then
                 For Each err As WSFE.Err In resp2.Errors
-                    res += String.Format("Er: {0}: {1}", err.Code, err.Msg) & vbCr & vbLf
+                    res += String.Format("Er: {0}: {1}", err.Code, err.Msg) & vbCrLf
                 Next
 
             End If
 
             If Not resp2.Events Is Nothing Then
                 For Each ev In resp2.Events
-                    res += String.Format("Ev: {0}: {1}", ev.Code, ev.Msg) & vbCr & vbLf
+                    res += String.Format("Ev: {0}: {1}", ev.Code, ev.Msg) & vbCrLf
                 Next
 
             End If
@@ -570,15 +570,15 @@ Public Class CajaDiariaAFIP1
             Dim resp2 = servicio.FECAESolicitar(authRequest, req)
 
             '## RECORRE EL RESPOSE
-            Dim res As String = ("Estado: " + resp2.FeCabResp.Resultado + vbCr & vbLf)
+            Dim res As String = ("Estado: " + resp2.FeCabResp.Resultado + vbCrLf)
             res = (res + ("Estado Esp: " + resp2.FeDetResp(0).Resultado))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res + ("CAE: " + resp2.FeDetResp(0).CAE))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res + ("Vto: " + resp2.FeDetResp(0).CAEFchVto))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res & ("Desde-Hasta: " & resp2.FeDetResp(0).CbteDesde & "-" & resp2.FeDetResp(0).CbteHasta))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             Label24.Text = resp2.FeDetResp(0).CbteDesde
             Label25.Text = resp2.FeDetResp(0).CAE
             Label26.Text = resp2.FeDetResp(0).CAEFchVto
@@ -591,21 +591,21 @@ Public Class CajaDiariaAFIP1
 
             If Not resp2.FeDetResp(0).Observaciones Is Nothing Then
                 For Each obs In resp2.FeDetResp(0).Observaciones
-                    res += String.Format("Obs: {0} ({1})", obs.Msg, obs.Code) & vbCr & vbLf
+                    res += String.Format("Obs: {0} ({1})", obs.Msg, obs.Code) & vbCrLf
                 Next
 
             End If
 
             If Not resp2.Errors Is Nothing Then
                 For Each err As WSFE.Err In resp2.Errors
-                    res += String.Format("Er: {0}: {1}", err.Code, err.Msg) & vbCr & vbLf
+                    res += String.Format("Er: {0}: {1}", err.Code, err.Msg) & vbCrLf
                 Next
 
             End If
 
             If Not resp2.Events Is Nothing Then
                 For Each ev In resp2.Events
-                    res += String.Format("Ev: {0}: {1}", ev.Code, ev.Msg) & vbCr & vbLf
+                    res += String.Format("Ev: {0}: {1}", ev.Code, ev.Msg) & vbCrLf
                 Next
 
             End If
@@ -672,19 +672,19 @@ Public Class CajaDiariaAFIP1
         Dim res As String = ""
 
         If Not compConsultaResp Is Nothing Then
-            res = ("Estado: " + compConsultaResp.Resultado + vbCr & vbLf)
+            res = ("Estado: " + compConsultaResp.Resultado + vbCrLf)
             res = (res + ("CAE: " + compConsultaResp.CodAutorizacion))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res + ("Vto: " + compConsultaResp.FchVto))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res & ("Desde-Hasta: " & compConsultaResp.CbteDesde & "-" & compConsultaResp.CbteHasta))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res & ("Para: " & compConsultaResp.DocNro))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res + ("Tipo Emision: " + compConsultaResp.EmisionTipo))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             res = (res & ("Total: " & compConsultaResp.ImpTotal))
-            res = (res + vbCr & vbLf)
+            res = (res + vbCrLf)
             Label25.Text = compConsultaResp.CodAutorizacion
             Label26.Text = compConsultaResp.FchVto
 
@@ -699,7 +699,7 @@ Public Class CajaDiariaAFIP1
 
             If Not compConsultaResp.Observaciones Is Nothing Then
                 For Each obs In compConsultaResp.Observaciones
-                    res = res + String.Format("Obs: {0} ({1})", obs.Msg, obs.Code) & vbCr & vbLf
+                    res = res + String.Format("Obs: {0} ({1})", obs.Msg, obs.Code) & vbCrLf
                 Next
 
             End If
@@ -713,14 +713,14 @@ Public Class CajaDiariaAFIP1
 
         If Not r.Errors Is Nothing Then
             For Each err As WSFE.Err In r.Errors
-                res = (res + (vbCr & vbLf) + String.Format("Er: {0}: {1}", err.Code, err.Msg))
+                res = (res + vbCrLf + String.Format("Er: {0}: {1}", err.Code, err.Msg))
             Next
 
         End If
 
         If Not r.Events Is Nothing Then
             For Each ev In r.Events
-                res = (res + (vbCr & vbLf) + String.Format("Ev: {0}: {1}", ev.Code, ev.Msg))
+                res = (res + vbCrLf + String.Format("Ev: {0}: {1}", ev.Code, ev.Msg))
             Next
 
         End If
@@ -813,12 +813,12 @@ Public Class CajaDiariaAFIP1
             cmd2.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd2.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
             cmd2.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text.ToString)
-            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text.ToString)
-            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text.ToString)
+            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
 
             ' CDate and the "MMMM" month name both follow the current culture.
-            Dim fechamm As Date = CDate((VentaAFIP.txtFecha.Text))
+            Dim fechamm As Date = CDate(VentaAFIP.txtFecha.Text)
             cmd2.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
 
             cmd2.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
@@ -867,11 +867,11 @@ Public Class CajaDiariaAFIP1
             cmd2.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd2.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
             cmd2.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text.ToString)
-            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text.ToString)
-            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text.ToString)
+            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
 
-            Dim fechamm As Date = CDate((VentaAFIP.txtFecha.Text))
+            Dim fechamm As Date = CDate(VentaAFIP.txtFecha.Text)
             cmd2.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
 
             cmd2.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
@@ -917,11 +917,11 @@ Public Class CajaDiariaAFIP1
             cmd2.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd2.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
             cmd2.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text.ToString)
-            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text.ToString)
-            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text.ToString)
+            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
 
-            Dim fechamm As Date = CDate((VentaAFIP.txtFecha.Text))
+            Dim fechamm As Date = CDate(VentaAFIP.txtFecha.Text)
             cmd2.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
 
             cmd2.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
@@ -969,7 +969,7 @@ Public Class CajaDiariaAFIP1
                     cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
                     cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
                     cmd13.Parameters.AddWithValue("@dolar", 0)
-                    cmd13.Parameters.AddWithValue("@renglon", (k + 1))
+                    cmd13.Parameters.AddWithValue("@renglon", k + 1)
                     cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
                     cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
                     cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
@@ -1017,7 +1017,7 @@ Public Class CajaDiariaAFIP1
                     cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
                     cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
                     cmd13.Parameters.AddWithValue("@dolar", 0)
-                    cmd13.Parameters.AddWithValue("@renglon", (k + 1))
+                    cmd13.Parameters.AddWithValue("@renglon", k + 1)
                     cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
                     cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
                     cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
@@ -1061,7 +1061,7 @@ Public Class CajaDiariaAFIP1
                     cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
                     cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
                     cmd13.Parameters.AddWithValue("@dolar", 1)
-                    cmd13.Parameters.AddWithValue("@renglon", (k + 1))
+                    cmd13.Parameters.AddWithValue("@renglon", k + 1)
                     cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
                     cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
                     cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
@@ -1304,7 +1304,7 @@ Public Class CajaDiariaAFIP1
             y += 15
             e.Graphics.DrawString("Fecha: " + VentaAFIP.txtFecha.Text, fuente, Brushes.Black, 10, y)
             y += 15
-            e.Graphics.DrawString("Hora: " + DateTime.Now.ToShortTimeString.ToString, fuente, Brushes.Black, 10, y)
+            e.Graphics.DrawString("Hora: " + DateTime.Now.ToShortTimeString, fuente, Brushes.Black, 10, y)
             y += 15
             e.Graphics.DrawString("_____________________________________", fuente2, Brushes.Black, 0, y)
             y += 20
@@ -1401,7 +1401,7 @@ Public Class CajaDiariaAFIP1
             y += 15
             e.Graphics.DrawString("Fecha: " + VentaAFIP.txtFecha.Text, fuente, Brushes.Black, 10, y)
             y += 15
-            e.Graphics.DrawString("Hora: " + DateTime.Now.ToShortTimeString.ToString, fuente, Brushes.Black, 10, y)
+            e.Graphics.DrawString("Hora: " + DateTime.Now.ToShortTimeString, fuente, Brushes.Black, 10, y)
             y += 15
             e.Graphics.DrawString("_____________________________________", fuente2, Brushes.Black, 0, y)
             y += 20
@@ -1467,7 +1467,7 @@ Public Class CajaDiariaAFIP1
     ''' </summary>
     Private Sub txtNumFac_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNumFac.KeyPress
         e.Handled = Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar)
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = True
         End If
     End Sub

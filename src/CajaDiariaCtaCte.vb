@@ -328,7 +328,7 @@ Public Class CajaDiariaCtaCte
             top = top + 15
             e.Graphics.DrawString("Fecha: " & buscaCtaCte.txtFecha.Text, printFont, System.Drawing.Brushes.Black, 10, top)
             top = top + 15
-            e.Graphics.DrawString("Hora: " & DateTime.Now.ToShortTimeString.ToString, printFont, System.Drawing.Brushes.Black, 10, top)
+            e.Graphics.DrawString("Hora: " & DateTime.Now.ToShortTimeString, printFont, System.Drawing.Brushes.Black, 10, top)
             top = top + 15
             e.Graphics.DrawString("_____________________________________", printFont3, System.Drawing.Brushes.Black, 0, top)
             top = top + 30
@@ -362,11 +362,11 @@ Public Class CajaDiariaCtaCte
         ' Only digits and control characters pass. The comma is let through again below because it
         ' is neither.
         e.Handled = Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar)
-        If e.KeyChar = Chr(44) Then
+        If e.KeyChar = ","c Then
             e.Handled = False
         End If
         ' Enter is kept so the KeyDown handler can recalculate the total.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = False
         End If
     End Sub
@@ -376,10 +376,10 @@ Public Class CajaDiariaCtaCte
             e.KeyChar = ","
         End If
         e.Handled = Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar)
-        If e.KeyChar = Chr(44) Then
+        If e.KeyChar = ","c Then
             e.Handled = False
         End If
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = False
         End If
     End Sub
@@ -389,10 +389,10 @@ Public Class CajaDiariaCtaCte
             e.KeyChar = ","
         End If
         e.Handled = Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar)
-        If e.KeyChar = Chr(44) Then
+        If e.KeyChar = ","c Then
             e.Handled = False
         End If
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = False
         End If
     End Sub
@@ -402,10 +402,10 @@ Public Class CajaDiariaCtaCte
             e.KeyChar = ","
         End If
         e.Handled = Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar)
-        If e.KeyChar = Chr(44) Then
+        If e.KeyChar = ","c Then
             e.Handled = False
         End If
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = False
         End If
     End Sub
@@ -415,10 +415,10 @@ Public Class CajaDiariaCtaCte
             e.KeyChar = ","
         End If
         e.Handled = Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar)
-        If e.KeyChar = Chr(44) Then
+        If e.KeyChar = ","c Then
             e.Handled = False
         End If
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = False
         End If
     End Sub
@@ -428,10 +428,10 @@ Public Class CajaDiariaCtaCte
             e.KeyChar = ","
         End If
         e.Handled = Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar)
-        If e.KeyChar = Chr(44) Then
+        If e.KeyChar = ","c Then
             e.Handled = False
         End If
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = False
         End If
     End Sub

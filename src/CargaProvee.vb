@@ -343,9 +343,9 @@ Public Class CargaProvee
                        "WHERE codbarra = @codbarra"
         Dim cmd As OleDbCommand = New OleDbCommand(actualizaArt, conexart)
         cmd.Parameters.AddWithValue("@codbarra", TextBox18.Text)
-        cmd.Parameters.AddWithValue("@fechaact", (Date.Now.ToString("dd/MM/yyyy")))
-        cmd.Parameters.AddWithValue("@neto1", (TextBox4.Text))
-        cmd.Parameters.AddWithValue("@neto2", (TextBox20.Text))
+        cmd.Parameters.AddWithValue("@fechaact", Date.Now.ToString("dd/MM/yyyy"))
+        cmd.Parameters.AddWithValue("@neto1", TextBox4.Text)
+        cmd.Parameters.AddWithValue("@neto2", TextBox20.Text)
         cmd.ExecuteNonQuery()
         conexart.Close()
     End Function
@@ -356,18 +356,18 @@ Public Class CargaProvee
         agregoArt = "insert into articulos (cod_art,codbarra,descripcion,stock,fechaact,neto1) " & _
                                   "values (@cod_art,@codbarra,@descripcion,@stock,@fechaact,@neto1)"
         Dim cmd As OleDbCommand = New OleDbCommand(agregoArt, conexart)
-        cmd.Parameters.AddWithValue("@cod_art", (TextBox2.Text))
-        cmd.Parameters.AddWithValue("@codbarra", (TextBox18.Text))
-        cmd.Parameters.AddWithValue("@descripcion", (TextBox7.Text))
+        cmd.Parameters.AddWithValue("@cod_art", TextBox2.Text)
+        cmd.Parameters.AddWithValue("@codbarra", TextBox18.Text)
+        cmd.Parameters.AddWithValue("@descripcion", TextBox7.Text)
         ' An empty stock or price is stored as 0.
         If TextBox6.Text <> "" Then
-            cmd.Parameters.AddWithValue("@stock", (TextBox6.Text))
+            cmd.Parameters.AddWithValue("@stock", TextBox6.Text)
         Else
             cmd.Parameters.AddWithValue("@stock", 0)
         End If
-        cmd.Parameters.AddWithValue("@fechaact", (Date.Now.ToString("dd/MM/yyyy")))
+        cmd.Parameters.AddWithValue("@fechaact", Date.Now.ToString("dd/MM/yyyy"))
         If TextBox4.Text <> "" Then
-            cmd.Parameters.AddWithValue("@neto1", (TextBox4.Text))
+            cmd.Parameters.AddWithValue("@neto1", TextBox4.Text)
         Else
             cmd.Parameters.AddWithValue("@neto1", 0)
         End If
@@ -693,27 +693,27 @@ Public Class CargaProvee
                 Dim guardoFNL As String
                 guardoFNL = "INSERT INTO varios (fecha,hora,codcli,descli,articulo,descripcion,cantidad,unitario,total,tipocomp,estado,nroletra,usuario,jornada) VALUES (@fecha,@hora,@codcli,@descli,@articulo,@descripcion,@cantidad,@unitario,@total,@tipocomp,@estado,@nroletra,@usuario,@jornada)"
                 Dim cmd As OleDbCommand = New OleDbCommand(guardoFNL, conexhis)
-                cmd.Parameters.AddWithValue("@fecha", (txtFecha.Text))
-                cmd.Parameters.AddWithValue("@hora", (Date.Now.ToString("HH:mm:ss")))
-                cmd.Parameters.AddWithValue("@codcli", ("0"))
-                cmd.Parameters.AddWithValue("@descli", ("CARGA PROV"))
-                cmd.Parameters.AddWithValue("@articulo", (DataGridView2.Rows(i).Cells(0).Value))
-                cmd.Parameters.AddWithValue("@descripcion", (DataGridView2.Rows(i).Cells(1).Value))
-                cmd.Parameters.AddWithValue("@cantidad", (DataGridView2.Rows(i).Cells(2).Value))
-                cmd.Parameters.AddWithValue("@unitario", (DataGridView2.Rows(i).Cells(3).Value))
-                cmd.Parameters.AddWithValue("@total", (DataGridView2.Rows(i).Cells(4).Value))
+                cmd.Parameters.AddWithValue("@fecha", txtFecha.Text)
+                cmd.Parameters.AddWithValue("@hora", Date.Now.ToString("HH:mm:ss"))
+                cmd.Parameters.AddWithValue("@codcli", "0")
+                cmd.Parameters.AddWithValue("@descli", "CARGA PROV")
+                cmd.Parameters.AddWithValue("@articulo", DataGridView2.Rows(i).Cells(0).Value)
+                cmd.Parameters.AddWithValue("@descripcion", DataGridView2.Rows(i).Cells(1).Value)
+                cmd.Parameters.AddWithValue("@cantidad", DataGridView2.Rows(i).Cells(2).Value)
+                cmd.Parameters.AddWithValue("@unitario", DataGridView2.Rows(i).Cells(3).Value)
+                cmd.Parameters.AddWithValue("@total", DataGridView2.Rows(i).Cells(4).Value)
 
-                cmd.Parameters.AddWithValue("@tipocomp", ("CargaPro"))
-                cmd.Parameters.AddWithValue("@estado", ("Emitido"))
+                cmd.Parameters.AddWithValue("@tipocomp", "CargaPro")
+                cmd.Parameters.AddWithValue("@estado", "Emitido")
 
                 ' Loads with no comprobante number are stored with nroletra "0".
                 If NumeroComprobante <> "" Then
-                    cmd.Parameters.AddWithValue("@nroletra", (NumeroComprobante))
+                    cmd.Parameters.AddWithValue("@nroletra", NumeroComprobante)
                 Else
-                    cmd.Parameters.AddWithValue("@nroletra", ("0"))
+                    cmd.Parameters.AddWithValue("@nroletra", "0")
                 End If
-                cmd.Parameters.AddWithValue("@usuario", (Usuario))
-                cmd.Parameters.AddWithValue("@jornada", (Jornada))
+                cmd.Parameters.AddWithValue("@usuario", Usuario)
+                cmd.Parameters.AddWithValue("@jornada", Jornada)
                 Dim identity As Integer = cmd.ExecuteScalar()
 
                 conexhis.Close()
@@ -762,32 +762,32 @@ Public Class CargaProvee
         Dim agregoCli As String
         agregoCli = "insert into clientes (cod_client,razon_soc,cuit,tipo_iva,domicilio,ciudad,provincia) values (@cod_client,@razon_soc,@cuit,@tipo_iva,@domicilio,@ciudad,@provincia)"
         Dim cmd As OleDbCommand = New OleDbCommand(agregoCli, conexpro)
-        cmd.Parameters.AddWithValue("@cod_client", (TextBox10.Text))
-        cmd.Parameters.AddWithValue("@razon_soc", (TextBox11.Text))
+        cmd.Parameters.AddWithValue("@cod_client", TextBox10.Text)
+        cmd.Parameters.AddWithValue("@razon_soc", TextBox11.Text)
         If TextBox12.Text <> "" Then
-            cmd.Parameters.AddWithValue("@cuit", (TextBox12.Text))
+            cmd.Parameters.AddWithValue("@cuit", TextBox12.Text)
         Else
-            cmd.Parameters.AddWithValue("@cuit", ("0"))
+            cmd.Parameters.AddWithValue("@cuit", "0")
         End If
         If ComboBox1.Text <> "" Then
-            cmd.Parameters.AddWithValue("@tipo_iva", (ComboBox1.Text))
+            cmd.Parameters.AddWithValue("@tipo_iva", ComboBox1.Text)
         Else
-            cmd.Parameters.AddWithValue("@tipo_iva", ("CONS. FINAL"))
+            cmd.Parameters.AddWithValue("@tipo_iva", "CONS. FINAL")
         End If
         If TextBox13.Text <> "" Then
-            cmd.Parameters.AddWithValue("@domicilio", (TextBox13.Text))
+            cmd.Parameters.AddWithValue("@domicilio", TextBox13.Text)
         Else
-            cmd.Parameters.AddWithValue("@domicilio", ("-"))
+            cmd.Parameters.AddWithValue("@domicilio", "-")
         End If
         If TextBox14.Text <> "" Then
-            cmd.Parameters.AddWithValue("@ciudad", (TextBox14.Text))
+            cmd.Parameters.AddWithValue("@ciudad", TextBox14.Text)
         Else
-            cmd.Parameters.AddWithValue("@ciudad", ("-"))
+            cmd.Parameters.AddWithValue("@ciudad", "-")
         End If
         If TextBox15.Text <> "" Then
-            cmd.Parameters.AddWithValue("@provincia", (TextBox15.Text))
+            cmd.Parameters.AddWithValue("@provincia", TextBox15.Text)
         Else
-            cmd.Parameters.AddWithValue("@provincia", ("-"))
+            cmd.Parameters.AddWithValue("@provincia", "-")
         End If
 
         cmd.ExecuteNonQuery()
@@ -886,12 +886,12 @@ Public Class CargaProvee
                     Dim cmd As OleDbCommand = New OleDbCommand(guardoFNL, conexart)
                     ' OleDb binds parameters by position, not by name, so these AddWithValue calls
                     ' must stay in the same order as the placeholders in the SQL above.
-                    cmd.Parameters.AddWithValue("@stock", (DataGridView2.Rows(i).Cells(2).Value))
+                    cmd.Parameters.AddWithValue("@stock", DataGridView2.Rows(i).Cells(2).Value)
                     ' The price typed on the line, with VAT included, is written to costo, neto1
                     ' and neto2 alike. The stock grows by the line quantity.
-                    cmd.Parameters.AddWithValue("@costo", (DataGridView2.Rows(i).Cells(3).Value))
-                    cmd.Parameters.AddWithValue("@neto1", (DataGridView2.Rows(i).Cells(3).Value))
-                    cmd.Parameters.AddWithValue("@neto2", (DataGridView2.Rows(i).Cells(3).Value))
+                    cmd.Parameters.AddWithValue("@costo", DataGridView2.Rows(i).Cells(3).Value)
+                    cmd.Parameters.AddWithValue("@neto1", DataGridView2.Rows(i).Cells(3).Value)
+                    cmd.Parameters.AddWithValue("@neto2", DataGridView2.Rows(i).Cells(3).Value)
                     ' The article is matched by its numeric code: a grid code of "00012" is sent
                     ' as 12.
                     cmd.Parameters.AddWithValue("@codigo", CDbl(DataGridView2.Rows(i).Cells(0).Value))
@@ -1099,32 +1099,32 @@ Public Class CargaProvee
             Dim cmd As OleDbCommand = New OleDbCommand(guardoFAC, conexfac)
 
 
-            cmd.Parameters.AddWithValue("@codcli", (TextBox10.Text))
-            cmd.Parameters.AddWithValue("@razonsoc", (TextBox11.Text))
-            cmd.Parameters.AddWithValue("@cuit", (TextBox12.Text))
-            cmd.Parameters.AddWithValue("@tipoiva", (ComboBox1.Text))
-            cmd.Parameters.AddWithValue("@domicilio", (TextBox13.Text.ToString))
-            cmd.Parameters.AddWithValue("@cuidad", (TextBox14.Text.ToString))
-            cmd.Parameters.AddWithValue("@provincia", (TextBox15.Text.ToString))
-            cmd.Parameters.AddWithValue("@tipocomp", ("CargaProv"))
-            cmd.Parameters.AddWithValue("@estado", ("Emitido"))
+            cmd.Parameters.AddWithValue("@codcli", TextBox10.Text)
+            cmd.Parameters.AddWithValue("@razonsoc", TextBox11.Text)
+            cmd.Parameters.AddWithValue("@cuit", TextBox12.Text)
+            cmd.Parameters.AddWithValue("@tipoiva", ComboBox1.Text)
+            cmd.Parameters.AddWithValue("@domicilio", TextBox13.Text)
+            cmd.Parameters.AddWithValue("@cuidad", TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", TextBox15.Text)
+            cmd.Parameters.AddWithValue("@tipocomp", "CargaProv")
+            cmd.Parameters.AddWithValue("@estado", "Emitido")
             ' The date text is parsed with the current culture, and mes stores the month name in
             ' that culture.
             Dim antes = CDate(txtFecha.Text)
-            cmd.Parameters.AddWithValue("@mes", (Format(antes, "MMMM")))
+            cmd.Parameters.AddWithValue("@mes", Format(antes, "MMMM"))
             ' Stores Label8's text, which is "TOTAL $" unless a recalled load replaced it.
-            cmd.Parameters.AddWithValue("@operacion", (Label8.Text))
-            cmd.Parameters.AddWithValue("@nroletra", (txtRemito.Text))
-            cmd.Parameters.AddWithValue("@dolar", (0))
-            cmd.Parameters.AddWithValue("@fecha", (txtFecha.Text))
-            cmd.Parameters.AddWithValue("@hora", (Date.Now.ToString("HH:mm:ss")))
+            cmd.Parameters.AddWithValue("@operacion", Label8.Text)
+            cmd.Parameters.AddWithValue("@nroletra", txtRemito.Text)
+            cmd.Parameters.AddWithValue("@dolar", 0)
+            cmd.Parameters.AddWithValue("@fecha", txtFecha.Text)
+            cmd.Parameters.AddWithValue("@hora", Date.Now.ToString("HH:mm:ss"))
             ' The header stores only the displayed total. neto, iva and tributos are written as 0.
-            cmd.Parameters.AddWithValue("@total", (lblTotal.Text))
-            cmd.Parameters.AddWithValue("@neto", (0))
-            cmd.Parameters.AddWithValue("@iva", (0))
-            cmd.Parameters.AddWithValue("@tributos", (0))
-            cmd.Parameters.AddWithValue("@usuario", (Usuario))
-            cmd.Parameters.AddWithValue("@jornada", (Jornada))
+            cmd.Parameters.AddWithValue("@total", lblTotal.Text)
+            cmd.Parameters.AddWithValue("@neto", 0)
+            cmd.Parameters.AddWithValue("@iva", 0)
+            cmd.Parameters.AddWithValue("@tributos", 0)
+            cmd.Parameters.AddWithValue("@usuario", Usuario)
+            cmd.Parameters.AddWithValue("@jornada", Jornada)
             Dim identity As Integer = cmd.ExecuteScalar()
 
             conexfac.Close()
@@ -1144,25 +1144,25 @@ Public Class CargaProvee
                 guardoFNL = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tipocomp,estado,usuario,jornada) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tipocomp,@estado,@usuario,@jornada)"
                 Dim cmd As OleDbCommand = New OleDbCommand(guardoFNL, conexfac)
 
-                cmd.Parameters.AddWithValue("@nroletra", (txtRemito.Text))
-                cmd.Parameters.AddWithValue("@fecha", (txtFecha.Text))
-                cmd.Parameters.AddWithValue("@hora", (Date.Now.ToString("HH:mm:ss")))
-                cmd.Parameters.AddWithValue("@dolar", (0))
+                cmd.Parameters.AddWithValue("@nroletra", txtRemito.Text)
+                cmd.Parameters.AddWithValue("@fecha", txtFecha.Text)
+                cmd.Parameters.AddWithValue("@hora", Date.Now.ToString("HH:mm:ss"))
+                cmd.Parameters.AddWithValue("@dolar", 0)
                 ' renglon is the 1-based position of the line in the grid.
-                cmd.Parameters.AddWithValue("@renglon", (i + 1))
-                cmd.Parameters.AddWithValue("@codigo", (DataGridView2.Rows(i).Cells(0).Value))
-                cmd.Parameters.AddWithValue("@descripcion", (DataGridView2.Rows(i).Cells(1).Value))
-                cmd.Parameters.AddWithValue("@cantidad", (DataGridView2.Rows(i).Cells(2).Value))
-                cmd.Parameters.AddWithValue("@unitario", (DataGridView2.Rows(i).Cells(3).Value))
-                cmd.Parameters.AddWithValue("@total", (DataGridView2.Rows(i).Cells(4).Value))
-                cmd.Parameters.AddWithValue("@iva", (DataGridView2.Rows(i).Cells(5).Value))
-                cmd.Parameters.AddWithValue("@neto", (DataGridView2.Rows(i).Cells(6).Value))
-                cmd.Parameters.AddWithValue("@tasaiva", (DataGridView2.Rows(i).Cells(7).Value))
-                cmd.Parameters.AddWithValue("@totalneto", (DataGridView2.Rows(i).Cells(8).Value))
-                cmd.Parameters.AddWithValue("@tipocomp", ("CargaProv"))
-                cmd.Parameters.AddWithValue("@estado", ("Emitido"))
-                cmd.Parameters.AddWithValue("@usuario", (Usuario))
-                cmd.Parameters.AddWithValue("@jornada", (Jornada))
+                cmd.Parameters.AddWithValue("@renglon", i + 1)
+                cmd.Parameters.AddWithValue("@codigo", DataGridView2.Rows(i).Cells(0).Value)
+                cmd.Parameters.AddWithValue("@descripcion", DataGridView2.Rows(i).Cells(1).Value)
+                cmd.Parameters.AddWithValue("@cantidad", DataGridView2.Rows(i).Cells(2).Value)
+                cmd.Parameters.AddWithValue("@unitario", DataGridView2.Rows(i).Cells(3).Value)
+                cmd.Parameters.AddWithValue("@total", DataGridView2.Rows(i).Cells(4).Value)
+                cmd.Parameters.AddWithValue("@iva", DataGridView2.Rows(i).Cells(5).Value)
+                cmd.Parameters.AddWithValue("@neto", DataGridView2.Rows(i).Cells(6).Value)
+                cmd.Parameters.AddWithValue("@tasaiva", DataGridView2.Rows(i).Cells(7).Value)
+                cmd.Parameters.AddWithValue("@totalneto", DataGridView2.Rows(i).Cells(8).Value)
+                cmd.Parameters.AddWithValue("@tipocomp", "CargaProv")
+                cmd.Parameters.AddWithValue("@estado", "Emitido")
+                cmd.Parameters.AddWithValue("@usuario", Usuario)
+                cmd.Parameters.AddWithValue("@jornada", Jornada)
                 Dim identity As Integer = cmd.ExecuteScalar()
 
                 conexfac.Close()

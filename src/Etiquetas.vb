@@ -199,7 +199,7 @@ Public Class Etiquetas
         ' Only digits and control keys reach the box. Enter is swallowed here, and the lookup runs
         ' in KeyDown instead.
         e.Handled = Not IsNumeric(e.KeyChar) And Not Char.IsControl(e.KeyChar)
-        If e.KeyChar = Chr(13) Then e.Handled = True
+        If e.KeyChar = ChrW(Keys.Enter) Then e.Handled = True
     End Sub
 
     Private Sub TextBox1_Enter(sender As Object, e As EventArgs) Handles TextBox1.Enter

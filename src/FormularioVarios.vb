@@ -153,9 +153,9 @@ Partial Public Class FormularioVarios
             myCmd.Parameters.AddWithValue("@razonsoc", TextBox11.Text)
             myCmd.Parameters.AddWithValue("@cuit", TextBox12.Text)
             myCmd.Parameters.AddWithValue("@tipoiva", ComboBox1.Text)
-            myCmd.Parameters.AddWithValue("@domicilio", TextBox13.Text.ToString)
-            myCmd.Parameters.AddWithValue("@ciudad", TextBox14.Text.ToString)
-            myCmd.Parameters.AddWithValue("@provincia", TextBox15.Text.ToString)
+            myCmd.Parameters.AddWithValue("@domicilio", TextBox13.Text)
+            myCmd.Parameters.AddWithValue("@ciudad", TextBox14.Text)
+            myCmd.Parameters.AddWithValue("@provincia", TextBox15.Text)
             myCmd.Parameters.AddWithValue("@fecha", TextBox1.Text)
             ' total and neto both take the label text, so the two columns always hold the same
             ' value.
@@ -344,7 +344,7 @@ Partial Public Class FormularioVarios
             ' unchanged.
             TextBox1.Text = Format(dt.Rows(0).Item("fecha"), "dd/MM/yyyy")
 
-            Dim c As [String]
+            Dim c As String
             ' Only slots with an article code become grid rows. Rows are appended, so the caller
             ' must clear the grid first.
             c = dt.Rows(0).Item("articulo0").ToString()
@@ -559,7 +559,7 @@ Partial Public Class FormularioVarios
             conexvar.Open()
             Dim consSqlactnro1 As String
             ' There is no WHERE clause, so every row of consultas gets nro1.
-            consSqlactnro1 = ("UPDATE consultas set nro1=@nro1")
+            consSqlactnro1 = "UPDATE consultas set nro1=@nro1"
             Dim myCmd As New OleDbCommand(consSqlactnro1, conexvar)
             myCmd.Parameters.AddWithValue("@nro1", TextBox8.Text)
             ' The connection is closed only on success. If ExecuteScalar fails, conexvar stays
@@ -582,7 +582,7 @@ Partial Public Class FormularioVarios
         Try
             conexvar.Open()
             Dim consSqlact As String
-            consSqlact = ("UPDATE varios set estado=@estado,fechap=@fechap,horap=@horap WHERE nro_let=@nro_let")
+            consSqlact = "UPDATE varios set estado=@estado,fechap=@fechap,horap=@horap WHERE nro_let=@nro_let"
             Dim myCmd As New OleDbCommand(consSqlact, conexvar)
             myCmd.Parameters.AddWithValue("@estado", "pagado")
             ' The payment date comes from the voucher date field, not the clock. The time comes

@@ -1376,7 +1376,7 @@ Public Class VentaAFIP
             Top = Top + 15
             ' Prints the current time, so a reprint shows when it was reprinted, not when the
             ' receipt was issued.
-            e.Graphics.DrawString("Hora: " & System.DateTime.Now.ToShortTimeString().ToString, printFont, Brushes.Black, Left + 10, Top)
+            e.Graphics.DrawString("Hora: " & System.DateTime.Now.ToShortTimeString(), printFont, Brushes.Black, Left + 10, Top)
             Top = Top + 15
             e.Graphics.DrawString("_____________________________________", printFont2, Brushes.Black, Left, Top)
 
@@ -1521,7 +1521,7 @@ Public Class VentaAFIP
 
             'IMPRIMO HORA DE FACTURA
             Top = Top + 15
-            e.Graphics.DrawString("Hora: " & System.DateTime.Now.ToShortTimeString().ToString, printFont, Brushes.Black, Left + 10, Top)
+            e.Graphics.DrawString("Hora: " & System.DateTime.Now.ToShortTimeString(), printFont, Brushes.Black, Left + 10, Top)
             Top = Top + 15
             e.Graphics.DrawString("_____________________________________", printFont2, Brushes.Black, Left, Top)
 

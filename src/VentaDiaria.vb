@@ -886,9 +886,9 @@ Partial Public Class VentaDiaria
             cmd.Parameters.AddWithValue("@razonsoc", TextBox11.Text)
             cmd.Parameters.AddWithValue("@cuit", TextBox12.Text)
             cmd.Parameters.AddWithValue("@tipoiva", ComboBox1.Text)
-            cmd.Parameters.AddWithValue("@domicilio", TextBox13.Text.ToString)
-            cmd.Parameters.AddWithValue("@cuidad", TextBox14.Text.ToString)
-            cmd.Parameters.AddWithValue("@provincia", TextBox15.Text.ToString)
+            cmd.Parameters.AddWithValue("@domicilio", TextBox13.Text)
+            cmd.Parameters.AddWithValue("@cuidad", TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", TextBox15.Text)
             ' This value is the only difference from GuardarVentaDiariaCC, which writes
             ' "VentCtaCte".
             cmd.Parameters.AddWithValue("@tipocomp", "VentaCdo")
@@ -935,9 +935,9 @@ Partial Public Class VentaDiaria
             cmd.Parameters.AddWithValue("@razonsoc", TextBox11.Text)
             cmd.Parameters.AddWithValue("@cuit", TextBox12.Text)
             cmd.Parameters.AddWithValue("@tipoiva", ComboBox1.Text)
-            cmd.Parameters.AddWithValue("@domicilio", TextBox13.Text.ToString)
-            cmd.Parameters.AddWithValue("@cuidad", TextBox14.Text.ToString)
-            cmd.Parameters.AddWithValue("@provincia", TextBox15.Text.ToString)
+            cmd.Parameters.AddWithValue("@domicilio", TextBox13.Text)
+            cmd.Parameters.AddWithValue("@cuidad", TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", TextBox15.Text)
             cmd.Parameters.AddWithValue("@tipocomp", "VentCtaCte")
             cmd.Parameters.AddWithValue("@estado", "Emitido")
             Dim datea2 As Date

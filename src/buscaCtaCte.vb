@@ -23,7 +23,7 @@ Public Class buscaCtaCte
         da.SelectCommand.Parameters.AddWithValue("@razon_soc", "%" & TextBox1.Text & "%")
         da.Fill(dt)
         conexcli.Close()
-        Return (dt)
+        Return dt
     End Function
 
     ''' <summary>

@@ -20,7 +20,7 @@ Public Class buscaFormularioVarios
         da.SelectCommand.Parameters.AddWithValue("@razonsoc", "%" & busqueda & "%")
         da.Fill(dt)
         conexvar.Close()
-        Return (dt)
+        Return dt
     End Function
 
     Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown

@@ -136,7 +136,7 @@ Public Class buscaMarcas
 
         ' Enter and Escape are acted on in KeyUp and KeyDown. Marking them handled here stops the
         ' single-line text box from beeping.
-        If e.KeyChar = Chr(13) Or e.KeyChar = Chr(27) Then
+        If e.KeyChar = ChrW(Keys.Enter) Or e.KeyChar = ChrW(Keys.Escape) Then
             e.Handled = True
 
         End If

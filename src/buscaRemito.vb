@@ -25,7 +25,7 @@ Public Class buscaRemito
             ' matches the text anywhere in razonsoc, and an empty box lists every note.
             da.SelectCommand.Parameters.AddWithValue("@razonsoc", "%" & TextBox1.Text & "%")
             da.Fill(dt)
-            Return (dt)
+            Return dt
         Finally
             conexrem.Close()
         End Try
@@ -101,7 +101,7 @@ Public Class buscaRemito
     End Function
 
     Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown
-        If e.KeyCode = 13 AndAlso DataGridView1.CurrentCellAddress.Y >= 0 Then
+        If e.KeyCode = Keys.Enter AndAlso DataGridView1.CurrentCellAddress.Y >= 0 Then
             ' Cells(12) is a position in SELECT * column order, so changing the remitos columns
             ' changes which value is copied.
             VentaDiaria.txtRemito.Text = DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells(12).Value
@@ -109,8 +109,8 @@ Public Class buscaRemito
             VentaDiaria.txtRemito.SelectAll()
             Me.Close()
         End If
-        ' 8 is Backspace, which returns focus to the search box.
-        If e.KeyCode = 8 Then
+        ' Backspace returns focus to the search box.
+        If e.KeyCode = Keys.Back Then
             TextBox1.Select()
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class buscaRemito
     Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Enter and Escape are marked handled here so the box does not process them as typed
         ' characters; the KeyUp and KeyDown handlers act on them.
-        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 27 Then e.Handled = True
+        If e.KeyChar = ChrW(Keys.Enter) Or e.KeyChar = ChrW(Keys.Escape) Then e.Handled = True
     End Sub
 
 End Class

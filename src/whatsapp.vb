@@ -38,11 +38,10 @@ Module whatsapp
         Dim response = client.PostAsync(My.Settings.GraphAPI & numeroTel & "/messages", New StringContent(jsonPayload.ToString(), Encoding.UTF8, "application/json")).Result
 
         If response.IsSuccessStatusCode Then
-            ' 64 is MsgBoxStyle.Information and 16 below is MsgBoxStyle.Critical.
-            MsgBox("El mensaje se ha enviado correctamente.", 64)
+            MsgBox("El mensaje se ha enviado correctamente.", MsgBoxStyle.Information)
         Else
             ' On a non-success status the raw response body is shown to the user.
-            MsgBox("Se produjo un error al enviar el mensaje: " & response.Content.ReadAsStringAsync().Result, 16)
+            MsgBox("Se produjo un error al enviar el mensaje: " & response.Content.ReadAsStringAsync().Result, MsgBoxStyle.Critical)
         End If
     End Sub
 End Module
