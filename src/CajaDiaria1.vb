@@ -85,26 +85,24 @@ Public Class CajaDiaria1
         If txtCheques.Text = "" Then txtCheques.Text = "0" : txtCheques.SelectAll()
         If txtOtros.Text = "" Then txtOtros.Text = "0" : txtOtros.SelectAll()
 
-        Dim TempTot As Object
-        Dim a As Double
-        Dim b As Double
-        Dim c As Double
-        Dim d As Double
-        Dim e As Double
-        Dim f As Double
+        Dim Contado As Double
+        Dim Transferencia As Double
+        Dim Debito As Double
+        Dim Credito As Double
+        Dim Cheques As Double
+        Dim Otros As Double
         ' TryParse follows the current culture; a box that holds no number in that culture's
         ' format, such as a lone "," or two commas, counts as 0.
-        Double.TryParse(txtContado.Text, a)
-        Double.TryParse(txtTransferencia.Text, b)
-        Double.TryParse(txtDebito.Text, c)
-        Double.TryParse(txtCredito.Text, d)
-        Double.TryParse(txtCheques.Text, e)
-        Double.TryParse(txtOtros.Text, f)
+        Double.TryParse(txtContado.Text, Contado)
+        Double.TryParse(txtTransferencia.Text, Transferencia)
+        Double.TryParse(txtDebito.Text, Debito)
+        Double.TryParse(txtCredito.Text, Credito)
+        Double.TryParse(txtCheques.Text, Cheques)
+        Double.TryParse(txtOtros.Text, Otros)
 
         ' Example with a comma decimal separator: 100 + 250,5 + 0 + 0 + 0 + 0 gives 350,5, shown
         ' as "350,50"; 1234,5 is shown as "1.234,50".
-        TempTot = a + b + c + d + e + f
-        lblImporte.Text = Format(TempTot, "#,##0.00")
+        lblImporte.Text = Format(Contado + Transferencia + Debito + Credito + Cheques + Otros, "#,##0.00")
     End Function
 
     ''' <summary>
@@ -359,21 +357,12 @@ Public Class CajaDiaria1
             e.Graphics.DrawString("_____________________________________", fuente1, Brushes.Black, 0, y)
 
             e.HasMorePages = False
-            e.HasMorePages = False
             fuente.Dispose()
             fuente1.Dispose()
             fuente3.Dispose()
             fuente4.Dispose()
         Catch ex As Exception
-            Dim informacion As String
-
-            informacion = "ERROR: " & ex.Message
-
-            Dim Title As String = "Administrador"
-            Dim Buttons As MessageBoxButtons = MessageBoxButtons.OK
-            Dim Icon As MessageBoxIcon = MessageBoxIcon.Error
-
-            MessageBox.Show(informacion, Title, Buttons, Icon)
+            MessageBox.Show("ERROR: " & ex.Message, "Administrador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
 

@@ -200,8 +200,6 @@ Public Class CajaDiariaAFIP
             Dim iva As String = tipoIva.Desc
 
 
-            Dim userCulture As CultureInfo = CultureInfo.CurrentUICulture
-            Dim decimalSeparator As String = userCulture.NumberFormat.NumberDecimalSeparator
             iva = iva.Replace(".", CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             iva = iva.Substring(0, iva.Count - 1)
             Dim tasaIva As Decimal = Decimal.Parse(iva)
@@ -531,8 +529,8 @@ Public Class CajaDiariaAFIP
     ''' no previous invoice they keep their earlier values, and BuscarUltimo then copies those to
     ''' VentaAFIP. Errors and events are appended in both cases.
     ''' </summary>
-    Private Sub mostrar(asdf As WSFE.FECompConsultaResponse)
-        Dim response1 As WSFE.FECompConsResponse = asdf.ResultGet
+    Private Sub mostrar(respuesta As WSFE.FECompConsultaResponse)
+        Dim response1 As WSFE.FECompConsResponse = respuesta.ResultGet
         Dim textoResultado As String = ""
         If (response1 IsNot Nothing) Then
 
@@ -570,14 +568,14 @@ Public Class CajaDiariaAFIP
         End If
 
 
-        If Not asdf.Errors Is Nothing Then
-            For Each item As WSFE.Err In asdf.Errors
+        If Not respuesta.Errors Is Nothing Then
+            For Each item As WSFE.Err In respuesta.Errors
                 textoResultado += vbCrLf & String.Format("Er: {0}: {1}", item.Code, item.Msg)
             Next
         End If
 
-        If Not asdf.Events Is Nothing Then
-            For Each item As WSFE.Evt In asdf.Events
+        If Not respuesta.Events Is Nothing Then
+            For Each item As WSFE.Evt In respuesta.Events
                 textoResultado += vbCrLf & String.Format("Ev: {0}: {1}", item.Code, item.Msg)
 
             Next
@@ -642,10 +640,10 @@ Public Class CajaDiariaAFIP
     Function GuardarNumeroFactura()
         Try
             conexfac.Open()
-            Dim veri1 As String = "UPDATE consultas set nro1=@nro1"
-            Dim cmd As New OleDbCommand(veri1, conexfac)
+            Dim sqlquery As String = "UPDATE consultas set nro1=@nro1"
+            Dim cmd As New OleDbCommand(sqlquery, conexfac)
             cmd.Parameters.AddWithValue("@nro1", Label24.Text)
-            Dim veri2 As Integer = cmd.ExecuteScalar
+            Dim valor As Integer = cmd.ExecuteScalar
             Me.Close()
         Catch ex As Exception
             MsgBox("NO SE PUDO GUARDAR NUMERO DE FACTURA ELECTRONICA")
@@ -658,11 +656,11 @@ Public Class CajaDiariaAFIP
 
         Try
             conexfac.Open()
-            Dim veri1 As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,dolar,fecha,total,neto,iva,neto10,iva10,neto21,iva21,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@dolar,@fecha,@total,@neto,@iva,@neto10,@iva10,@neto21,@iva21,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
+            Dim sqlquery As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,dolar,fecha,total,neto,iva,neto10,iva10,neto21,iva21,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@dolar,@fecha,@total,@neto,@iva,@neto10,@iva10,@neto21,@iva21,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
             ' With OLE DB the @names are not matched by name. Parameters bind by position, so the
             ' AddWithValue calls must stay in the same order as the placeholders in the VALUES
             ' list.
-            Dim cmd As New OleDbCommand(veri1, conexfac)
+            Dim cmd As New OleDbCommand(sqlquery, conexfac)
             cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
             cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
@@ -696,7 +694,7 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@letletra", "A")
             cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
             cmd.Parameters.AddWithValue("@letranro", "A" & Label24.Text.PadLeft(8, "0"))
-            Dim veri2 As Integer = cmd.ExecuteScalar
+            Dim valor As Integer = cmd.ExecuteScalar
             Return True
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA FACTURA 'A' ELECTRONICA")
@@ -711,8 +709,8 @@ Public Class CajaDiariaAFIP
 
         Try
             conexfac.Open()
-            Dim veri1 As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,dolar,fecha,total,neto,iva,neto10,iva10,neto21,iva21,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@dolar,@fecha,@total,@neto,@iva,@neto10,@iva10,@neto21,@iva21,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
-            Dim cmd As New OleDbCommand(veri1, conexfac)
+            Dim sqlquery As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,dolar,fecha,total,neto,iva,neto10,iva10,neto21,iva21,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@dolar,@fecha,@total,@neto,@iva,@neto10,@iva10,@neto21,@iva21,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
+            Dim cmd As New OleDbCommand(sqlquery, conexfac)
             cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
             cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
@@ -740,7 +738,7 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@letletra", "B")
             cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
             cmd.Parameters.AddWithValue("@letranro", "B" & Label24.Text.PadLeft(8, "0"))
-            Dim veri2 As Integer = cmd.ExecuteScalar
+            Dim valor As Integer = cmd.ExecuteScalar
             Return True
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA FACTURA 'B' ELECTRONICA")
@@ -756,8 +754,8 @@ Public Class CajaDiariaAFIP
             conexfac.Open()
             ' Parameters bind by position here too. This list omits dolar, neto10, iva10, neto21
             ' and iva21, so the parameters below omit them in the same places.
-            Dim veri1 As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,fecha,total,neto,iva,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@fecha,@total,@neto,@iva,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
-            Dim cmd As New OleDbCommand(veri1, conexfac)
+            Dim sqlquery As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,fecha,total,neto,iva,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@fecha,@total,@neto,@iva,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
+            Dim cmd As New OleDbCommand(sqlquery, conexfac)
             cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
             cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
             cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
@@ -781,7 +779,7 @@ Public Class CajaDiariaAFIP
             cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
             cmd.Parameters.AddWithValue("@letranro", "C" & Label24.Text.PadLeft(8, "0"))
 
-            Dim veri2 As Integer = cmd.ExecuteScalar
+            Dim valor As Integer = cmd.ExecuteScalar
 
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA FACTURA 'C' ELECTRONICA")
@@ -795,8 +793,8 @@ Public Class CajaDiariaAFIP
             For i = 0 To 49 Step 1
                 If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
                     conexfac.Open()
-                    Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
-                    Dim cmd As New OleDbCommand(veri1, conexfac)
+                    Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd As New OleDbCommand(sqlquery, conexfac)
                     cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
                     cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
                     cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
@@ -821,7 +819,7 @@ Public Class CajaDiariaAFIP
                     cmd.Parameters.AddWithValue("@estado", "Emitido")
                     cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
                     cmd.Parameters.AddWithValue("@letranro", "A" & Label24.Text.PadLeft(8, "0"))
-                    Dim veri2 As Integer = cmd.ExecuteScalar
+                    Dim valor As Integer = cmd.ExecuteScalar
                     conexfac.Close()
                 End If
             Next
@@ -837,8 +835,8 @@ Public Class CajaDiariaAFIP
             For i = 0 To 49 Step 1
                 If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
                     conexfac.Open()
-                    Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
-                    Dim cmd As New OleDbCommand(veri1, conexfac)
+                    Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd As New OleDbCommand(sqlquery, conexfac)
                     cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
                     cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
                     cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
@@ -861,7 +859,7 @@ Public Class CajaDiariaAFIP
                     cmd.Parameters.AddWithValue("@estado", "Emitido")
                     cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
                     cmd.Parameters.AddWithValue("@letranro", "B" & Label24.Text.PadLeft(8, "0"))
-                    Dim veri2 As Integer = cmd.ExecuteScalar
+                    Dim valor As Integer = cmd.ExecuteScalar
 
                     conexfac.Close()
                 End If
@@ -881,8 +879,8 @@ Public Class CajaDiariaAFIP
             For i = 0 To 49 Step 1
                 If VentaAFIP.DataGridView2.Rows(i).Cells(0).Value <> "" Then
                     conexfac.Open()
-                    Dim veri1 As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tipocomp,@estado,@codcli,@letranro)"
-                    Dim cmd As New OleDbCommand(veri1, conexfac)
+                    Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tipocomp,@estado,@codcli,@letranro)"
+                    Dim cmd As New OleDbCommand(sqlquery, conexfac)
                     cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
                     cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
                     cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
@@ -901,7 +899,7 @@ Public Class CajaDiariaAFIP
                     cmd.Parameters.AddWithValue("@estado", "Emitido")
                     cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
                     cmd.Parameters.AddWithValue("@letranro", "C" & Label24.Text.PadLeft(8, "0"))
-                    Dim veri2 As Integer = cmd.ExecuteScalar
+                    Dim valor As Integer = cmd.ExecuteScalar
 
                     conexfac.Close()
                 End If
@@ -1124,7 +1122,6 @@ Public Class CajaDiariaAFIP
             Dim f_10 As New Font("Consolas", 8)
             Dim f_10B As New Font("Arial", 10, FontStyle.Bold)
             Dim f_12B As New Font("Arial", 12, FontStyle.Bold)
-            Dim f_24l As New Font("Arial", 24, FontStyle.Italic)
 
             Dim y As Integer = 0
             'DIBUJAMOS EL CABECERA 
@@ -1222,7 +1219,6 @@ Public Class CajaDiariaAFIP
             Dim f_10 As New Font("Consolas", 8)
             Dim f_10B As New Font("Arial", 10, FontStyle.Bold)
             Dim f_12B As New Font("Arial", 12, FontStyle.Bold)
-            Dim f_24l As New Font("Arial", 24, FontStyle.Italic)
 
             Dim y As Integer = 0
             'DIBUJAMOS EL CABECERA 

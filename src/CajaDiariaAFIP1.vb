@@ -248,10 +248,8 @@ Public Class CajaDiariaAFIP1
         Try
             Dim tipo As WSFE.IvaTipo = TipoIVACmb.SelectedItem
             Dim stringiva = tipo.Desc
-            Dim sep As String
             Dim iva As Decimal
 
-            sep = CultureInfo.CurrentUICulture.NumberFormat.NumberDecimalSeparator
             ' Decimal.Parse uses the current culture. Swapping '.' for that culture's separator
             ' lets a description like "10.5%" parse as 10.5 under a comma culture.
             stringiva = stringiva.Replace(".", CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
@@ -636,12 +634,12 @@ Public Class CajaDiariaAFIP1
             Dim tc = CType(TiposComprobantesCMB.SelectedItem, WSFE.CbteTipo)
 
             Dim resp = servicio.FECompUltimoAutorizado(authRequest, pvn, tc.Id)
-            Dim sale As WSFE.FECompConsultaReq = New WSFE.FECompConsultaReq()
-            sale.CbteNro = resp.CbteNro
-            sale.CbteTipo = resp.CbteTipo
-            sale.PtoVta = resp.PtoVta
+            Dim consulta As WSFE.FECompConsultaReq = New WSFE.FECompConsultaReq()
+            consulta.CbteNro = resp.CbteNro
+            consulta.CbteTipo = resp.CbteTipo
+            consulta.PtoVta = resp.PtoVta
 
-            Dim resp2 = servicio.FECompConsultar(authRequest, sale)
+            Dim resp2 = servicio.FECompConsultar(authRequest, consulta)
 
             ' Must run before the copies below, because it sets Label25, Label26 and Label32.
             mostrar(resp2)
@@ -1093,7 +1091,7 @@ Public Class CajaDiariaAFIP1
 
         textdigitoverificador = MyCuitTX.Text & "110003" & Label25.Text & Label26.Text
 
-        Dim Suma, Suma1, Suma2 As Integer
+        Dim Suma, Suma1, contador As Integer
         Dim n As Double
 
         Suma = 0
@@ -1111,16 +1109,16 @@ Public Class CajaDiariaAFIP1
         Next
 
         n = Suma + Suma1
-        Suma2 = 0
+        contador = 0
 
         ' Counts up to the next multiple of ten: 18 needs 2 steps, so the digit is 2. A total that
         ' is already a multiple of ten gives 0.
         Do Until Int(n / 10) * 10 = n ' Ésto consigue el sgte. múltiplo de diez.
             n = n + 1
-            Suma2 = Suma2 + 1
+            contador = contador + 1
         Loop
         ' Kept in a Shared field, so every instance of the form sees the last value computed.
-        digitoverificador = Suma2
+        digitoverificador = contador
     End Function
 
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
@@ -1191,7 +1189,6 @@ Public Class CajaDiariaAFIP1
         Dim m = New QR_DATOS_MODEL()
         With m
             Dim pv = CType(ptos_venta_cm.SelectedItem, WSFE.PtoVenta)
-            Dim pvn = pv.Nro
 
             Dim tc = CType(TiposComprobantesCMB.SelectedItem, WSFE.CbteTipo)
             ' Integer 1 is assigned to a String property and serialized as "1".
@@ -1218,14 +1215,12 @@ Public Class CajaDiariaAFIP1
         ' PASAMOS EL JSON A BASE64
         Dim base64 As String = Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(jsonTexto))
         ' SETEAMOS EL JSON A BASE 64 AL INSERTAR AL LINK
-        Dim url As String = "https://www.afip.gob.ar/fe/qr/?p=" + base64
+        Dim urlcompleto As String = "https://www.afip.gob.ar/fe/qr/?p=" + base64
         ' LUEGO USAMOS ESE LINK PARA GENERA EL QR
         Dim qrGenerator As New QRCoder.QRCodeGenerator()
 
-        ' The url passed here is the local declared just above, which shadows the form's service
-        ' address field; that field is left unchanged. ECC level Q is used, and -1 lets QRCoder
-        ' choose the smallest version that fits.
-        Dim qrCodeData = qrGenerator.CreateQrCode(url, QRCoder.QRCodeGenerator.ECCLevel.Q, False, False, QRCoder.QRCodeGenerator.EciMode.Default, -1)
+        ' ECC level Q is used, and -1 lets QRCoder choose the smallest version that fits.
+        Dim qrCodeData = qrGenerator.CreateQrCode(urlcompleto, QRCoder.QRCodeGenerator.ECCLevel.Q, False, False, QRCoder.QRCodeGenerator.EciMode.Default, -1)
         Dim qrCode = New QRCoder.QRCode(qrCodeData)
         ' GENERAMOS EL CODIGO QR A TIPO Bitmap
         Dim qrCodeImage = qrCode.GetGraphic(1)
@@ -1277,7 +1272,6 @@ Public Class CajaDiariaAFIP1
             Dim fuente As New Font("Consolas", 8)
             Dim fuente2 As New Font("Arial", 10, FontStyle.Bold)
             Dim fuente3 As New Font("Arial", 12, FontStyle.Bold)
-            Dim fuente4 As New Font("Arial", 24, FontStyle.Italic)
             Dim y As Integer = 0
 
             e.Graphics.DrawString("_____________________________________", fuente2, Brushes.Black, 0, y)
@@ -1374,7 +1368,6 @@ Public Class CajaDiariaAFIP1
             Dim fuente As New Font("Consolas", 8) '8
             Dim fuente2 As New Font("Arial", 10, FontStyle.Bold) '------
             Dim fuente3 As New Font("Arial", 12, FontStyle.Bold)
-            Dim fuente4 As New Font("Arial", 24, FontStyle.Italic)
             Dim y As Integer = 0
 
             e.Graphics.DrawString("_____________________________________", fuente2, Brushes.Black, 0, y)

@@ -92,20 +92,20 @@ Public Class CajaDiariaCtaCte
             txtOtros.SelectAll()
         End If
 
-        Dim n1 As Double
-        Dim n2 As Double
-        Dim n3 As Double
-        Dim n4 As Double
-        Dim n5 As Double
-        Dim n6 As Double
-        Double.TryParse(txtContado.Text, n1)
-        Double.TryParse(txtTransferencia.Text, n2)
-        Double.TryParse(txtDebito.Text, n3)
-        Double.TryParse(txtCredito.Text, n4)
-        Double.TryParse(txtCheques.Text, n5)
-        Double.TryParse(txtOtros.Text, n6)
+        Dim Contado As Double
+        Dim Transferencia As Double
+        Dim Debito As Double
+        Dim Credito As Double
+        Dim Cheques As Double
+        Dim Otros As Double
+        Double.TryParse(txtContado.Text, Contado)
+        Double.TryParse(txtTransferencia.Text, Transferencia)
+        Double.TryParse(txtDebito.Text, Debito)
+        Double.TryParse(txtCredito.Text, Credito)
+        Double.TryParse(txtCheques.Text, Cheques)
+        Double.TryParse(txtOtros.Text, Otros)
 
-        Me.lblImporte.Text = Format((n1 + n2 + n3 + n4 + n5 + n6), "#,##0.00")
+        Me.lblImporte.Text = Format(Contado + Transferencia + Debito + Credito + Cheques + Otros, "#,##0.00")
     End Function
     ''' <summary>
     ''' The box that has focus is shown dark gray and goes back to white when focus leaves.
@@ -207,8 +207,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtContado.Text <> String.Empty Then
-            Dim cantidadd As Decimal
-            Decimal.TryParse(txtContado.Text, cantidadd)
+            Dim Numero As Decimal
+            Decimal.TryParse(txtContado.Text, Numero)
 
         End If
 
@@ -218,8 +218,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtTransferencia.Text <> String.Empty Then
-            Dim cantidadd As Decimal
-            Decimal.TryParse(txtTransferencia.Text, cantidadd)
+            Dim Numero As Decimal
+            Decimal.TryParse(txtTransferencia.Text, Numero)
 
         End If
 
@@ -231,8 +231,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtDebito.Text <> String.Empty Then
-            Dim cantidadd As Decimal
-            Decimal.TryParse(txtDebito.Text, cantidadd)
+            Dim Numero As Decimal
+            Decimal.TryParse(txtDebito.Text, Numero)
 
         End If
 
@@ -243,8 +243,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtCredito.Text <> String.Empty Then
-            Dim cantidadd As Decimal
-            Decimal.TryParse(txtCredito.Text, cantidadd)
+            Dim Numero As Decimal
+            Decimal.TryParse(txtCredito.Text, Numero)
 
         End If
 
@@ -254,8 +254,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtCheques.Text <> String.Empty Then
-            Dim cantidadd As Decimal
-            Decimal.TryParse(txtCheques.Text, cantidadd)
+            Dim Numero As Decimal
+            Decimal.TryParse(txtCheques.Text, Numero)
 
         End If
 
@@ -266,8 +266,8 @@ Public Class CajaDiariaCtaCte
         SumarPagos()
 
         If txtOtros.Text <> String.Empty Then
-            Dim cantidadd As Decimal
-            Decimal.TryParse(txtOtros.Text, cantidadd)
+            Dim Numero As Decimal
+            Decimal.TryParse(txtOtros.Text, Numero)
 
         End If
 

@@ -118,9 +118,9 @@ Public Class CargaProvee
         Dim rta As New DataTable
         ' The pattern "%%" returns every article with a non-null description, as the other
         ' screens do with their empty txtVacio; the argument is not used.
-        Dim adaptadr As New OleDbDataAdapter("SELECT * FROM articulos WHERE descripcion LIKE @descripcion", conexart)
-        adaptadr.SelectCommand.Parameters.AddWithValue("@descripcion", "%%")
-        adaptadr.Fill(rta)
+        Dim da As New OleDbDataAdapter("SELECT * FROM articulos WHERE descripcion LIKE @descripcion", conexart)
+        da.SelectCommand.Parameters.AddWithValue("@descripcion", "%%")
+        da.Fill(rta)
         conexart.Close()
         Return rta
     End Function
@@ -128,9 +128,9 @@ Public Class CargaProvee
     Function CargoCliente(ByVal busqueda As String) As DataTable
         conexpro.Open()
         Dim rta As New DataTable
-        Dim adaptadr As New OleDbDataAdapter("SELECT * FROM clientes WHERE cod_client LIKE @cod_client", conexpro)
-        adaptadr.SelectCommand.Parameters.AddWithValue("@cod_client", "%%")
-        adaptadr.Fill(rta)
+        Dim da As New OleDbDataAdapter("SELECT * FROM clientes WHERE cod_client LIKE @cod_client", conexpro)
+        da.SelectCommand.Parameters.AddWithValue("@cod_client", "%%")
+        da.Fill(rta)
         conexpro.Close()
         Return rta
     End Function
@@ -486,7 +486,6 @@ Public Class CargaProvee
             buscaArticulo.Show()
         End If
         If e.KeyCode = Keys.Enter Then
-            Dim variable As String = TextBox18.Text
             If TextBox18.Text <> "" Then 'verifica q tenga codigo el articulo
                 ' Entries longer than 5 characters are taken as barcodes and matched against cell
                 ' 17. Shorter ones are internal codes, padded to 5 ("12" becomes "00012") and
@@ -1110,8 +1109,8 @@ Public Class CargaProvee
             cmd.Parameters.AddWithValue("@estado", "Emitido")
             ' The date text is parsed with the current culture, and mes stores the month name in
             ' that culture.
-            Dim antes = CDate(txtFecha.Text)
-            cmd.Parameters.AddWithValue("@mes", Format(antes, "MMMM"))
+            Dim fecha = CDate(txtFecha.Text)
+            cmd.Parameters.AddWithValue("@mes", Format(fecha, "MMMM"))
             ' Stores Label8's text, which is "TOTAL $" unless a recalled load replaced it.
             cmd.Parameters.AddWithValue("@operacion", Label8.Text)
             cmd.Parameters.AddWithValue("@nroletra", txtRemito.Text)

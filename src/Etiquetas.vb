@@ -123,8 +123,6 @@ Public Class Etiquetas
         End If
 
         If e.KeyCode = Keys.Enter Then
-            Dim valorBuscado As String
-            valorBuscado = TextBox1.Text
             ' Pads the typed code to five digits before the compare, e.g. "42" becomes "00042".
             TextBox1.Text = TextBox1.Text.PadLeft(5, "0")
             For i As Integer = 0 To DataGridView1.Rows.Count - 1
@@ -151,8 +149,6 @@ Public Class Etiquetas
         End If
 
         If e.KeyCode = Keys.Enter Then
-            Dim valorBuscado As String
-            valorBuscado = TextBox9.Text
             For i As Integer = 0 To DataGridView1.Rows.Count - 1
                 ' Cell 17 holds the barcode. ToString lets the compare work whatever type the
                 ' column has.

@@ -129,7 +129,7 @@ Public Class FormularioArregloID
         Try
 
             'RECORRO TODAS LAS FILAS DEL DGV
-            For rows As Integer = 0 To DataGridView1.Rows.Count - 1
+            For fila As Integer = 0 To DataGridView1.Rows.Count - 1
                 ' The connection is opened and closed for each row with no transaction, so rows
                 ' updated before a failure stay renumbered.
                 conexvar.Open()
@@ -139,15 +139,15 @@ Public Class FormularioArregloID
                 ' The id is passed through txtVacio as text so it can be padded; PadLeft only adds
                 ' zeros and never cuts, e.g. id 123 becomes "00000123", while a nine-digit id
                 ' stays unchanged.
-                txtVacio.Text = DataGridView1.Rows(rows).Cells("id").Value
+                txtVacio.Text = DataGridView1.Rows(fila).Cells("id").Value
                 ' The padded value goes into the grid first and is read back from it, so both
                 ' numbering fields always get the same value.
-                DataGridView1.Rows(rows).Cells("nro_let").Value = txtVacio.Text.PadLeft(8, "0")
+                DataGridView1.Rows(fila).Cells("nro_let").Value = txtVacio.Text.PadLeft(8, "0")
                 ' OLE DB binds parameters by position, not by name, so these three must be added
                 ' in the same order as letras, nro_let and id in the SQL text.
-                co.Parameters.AddWithValue("@letras", DataGridView1.Rows(rows).Cells("nro_let").Value)
-                co.Parameters.AddWithValue("@nro_let", DataGridView1.Rows(rows).Cells("nro_let").Value)
-                co.Parameters.AddWithValue("@id", DataGridView1.Rows(rows).Cells("id").Value)
+                co.Parameters.AddWithValue("@letras", DataGridView1.Rows(fila).Cells("nro_let").Value)
+                co.Parameters.AddWithValue("@nro_let", DataGridView1.Rows(fila).Cells("nro_let").Value)
+                co.Parameters.AddWithValue("@id", DataGridView1.Rows(fila).Cells("id").Value)
 
                 Dim rs As Integer = co.ExecuteScalar()
 

@@ -304,7 +304,7 @@ Partial Public Class FormularioVarios
             myCmd.Parameters.AddWithValue("@nro_let", TextBox8.Text.PadLeft(8, "0"))
             myCmd.Parameters.AddWithValue("@tipocomp", "CtaCte")
 
-            Dim XW As Integer = myCmd.ExecuteScalar ' Ejecuta la consulta y devuelve la columna cero de la primera fila del resultado (un objeto)
+            Dim valor As Integer = myCmd.ExecuteScalar ' Ejecuta la consulta y devuelve la columna cero de la primera fila del resultado (un objeto)
             conexvar.Close()
             MsgBox("CUENTA CORRIENTE ACTUALIZADA CORRECTAMENTE", MsgBoxStyle.Information, "INFO")
         Catch ex As Exception
@@ -476,9 +476,9 @@ Partial Public Class FormularioVarios
                 ' "41" gives "42", padded to "00000042". On an empty table MAX returns NULL, the
                 ' text is empty and the addition throws. The number is only read, not reserved, in
                 ' the table.
-                Dim lastname As String = "SELECT MAX(ID)FROM varios"
+                Dim buscaUltimoID As String = "SELECT MAX(ID)FROM varios"
                 conexvar.Open()
-                Dim cmdlast As New OleDbCommand(lastname, conexvar)
+                Dim cmdlast As New OleDbCommand(buscaUltimoID, conexvar)
                 Dim drlast As OleDbDataReader = cmdlast.ExecuteReader()
                 If drlast.Read Then
                     IDcod = drlast.Item(0).ToString() + 1
@@ -501,9 +501,9 @@ Partial Public Class FormularioVarios
     ''' </summary>
     Function SacarNumeroID()
         Dim IDcod As String = ""
-        Dim lastname As String = "SELECT MAX(ID)FROM varios"
+        Dim buscaUltimoID As String = "SELECT MAX(ID)FROM varios"
         conexvar.Open()
-        Dim cmdlast As New OleDbCommand(lastname, conexvar)
+        Dim cmdlast As New OleDbCommand(buscaUltimoID, conexvar)
         Dim drlast As OleDbDataReader = cmdlast.ExecuteReader()
         If drlast.Read Then
             IDcod = drlast.Item(0).ToString() + 1
@@ -564,7 +564,7 @@ Partial Public Class FormularioVarios
             myCmd.Parameters.AddWithValue("@nro1", TextBox8.Text)
             ' The connection is closed only on success. If ExecuteScalar fails, conexvar stays
             ' open.
-            Dim XW As Integer = myCmd.ExecuteScalar ' Ejecuta la consulta y devuelve la columna cero de la primera fila del resultado (un objeto)
+            Dim valor As Integer = myCmd.ExecuteScalar ' Ejecuta la consulta y devuelve la columna cero de la primera fila del resultado (un objeto)
             conexvar.Close()
         Catch ex As Exception
             MsgBox("NO SE PUDO GUARDAR EL NUMERO DE PRESUPUESTO")
@@ -591,7 +591,7 @@ Partial Public Class FormularioVarios
             myCmd.Parameters.AddWithValue("@horap", DateTime.Now.ToString("HH:mm:ss"))
             myCmd.Parameters.AddWithValue("@nro_let", TextBox8.Text)
 
-            Dim XW As Integer = myCmd.ExecuteScalar ' Ejecuta la consulta y devuelve la columna cero de la primera fila del resultado (un objeto)
+            Dim valor As Integer = myCmd.ExecuteScalar ' Ejecuta la consulta y devuelve la columna cero de la primera fila del resultado (un objeto)
             conexvar.Close()
         Catch ex As Exception
             MsgBox("NO SE PUDO GUARDAR EL PAGO DE LA CUENTA CORRIENTE")

@@ -673,8 +673,8 @@ Public Class VentaAFIP
     ''' </summary>
     Function SacarCodigoArticulo()
         Dim IA As Double = DataGridView1.Rows.Count - 1       ' Cargo a la variable la cantidad de registro que tengo
-        Dim picodigo As Double = DataGridView1.Rows(IA).Cells(20).Value    ' le sumo 1 al ultimo codigo para sacar el proximo codigo.
-        TextBox2.Text = picodigo + 1
+        Dim ultimoCodigo As Double = DataGridView1.Rows(IA).Cells(20).Value    ' le sumo 1 al ultimo codigo para sacar el proximo codigo.
+        TextBox2.Text = ultimoCodigo + 1
         TextBox2.Text = TextBox2.Text.PadLeft(5, "0")
         If TextBox18.Text = "" Then
             TextBox18.Text = TextBox2.Text.PadLeft(5, "0")
@@ -732,7 +732,6 @@ Public Class VentaAFIP
             buscaArticulo.Show()
         End If
         If e.KeyCode = Keys.Enter Then         ' Debe ingresar el codigo de barra
-            Dim VerificarCod As String = TextBox18.Text
             If TextBox18.Text <> "" Then        'Cuando llaman a factura
                 If TextBox18.TextLength > 5 Then
                     For IT As Integer = 0 To DataGridView1.Rows.Count - 1
@@ -1144,39 +1143,39 @@ Public Class VentaAFIP
     Function CargoFacturas()
         conexfac.Open()
         Try
-            Dim dtProveedores As New DataTable
-            Dim adProveedores As New OleDbDataAdapter("SELECT * FROM remitos WHERE id = @id", conexfac)
-            adProveedores.SelectCommand.Parameters.AddWithValue("@id", CLng(txtRemito.Text))
-            adProveedores.Fill(dtProveedores)
-            If dtProveedores.Rows.Count <> 0 Then
-                If dtProveedores.Rows(0).Item("tipocomp").ToString() = "Factura C" Then
+            Dim dtFacturas As New DataTable
+            Dim adFacturas As New OleDbDataAdapter("SELECT * FROM remitos WHERE id = @id", conexfac)
+            adFacturas.SelectCommand.Parameters.AddWithValue("@id", CLng(txtRemito.Text))
+            adFacturas.Fill(dtFacturas)
+            If dtFacturas.Rows.Count <> 0 Then
+                If dtFacturas.Rows(0).Item("tipocomp").ToString() = "Factura C" Then
                     btnReImp.Visible = True
                 End If
 
-                TextBox10.Text = dtProveedores.Rows(0).Item("codcli").ToString()
-                TextBox11.Text = dtProveedores.Rows(0).Item("razonsoc").ToString()
-                TextBox12.Text = dtProveedores.Rows(0).Item("cuit").ToString()
-                TextBox13.Text = dtProveedores.Rows(0).Item("domicilio").ToString()
-                TextBox14.Text = dtProveedores.Rows(0).Item("ciudad").ToString()
-                TextBox15.Text = dtProveedores.Rows(0).Item("provincia").ToString()
-                ComboBox1.Text = dtProveedores.Rows(0).Item("tipoiva").ToString()
-                txtFecha.Text = Format(dtProveedores.Rows(0).Item("fecha"), "dd/MM/yyyy")
-                Label8.Text = dtProveedores.Rows(0).Item("operacion").ToString()
-                lblNeto.Text = Format(dtProveedores.Rows(0).Item("neto"), "0.00")
-                lblIva.Text = Format(dtProveedores.Rows(0).Item("iva"), "0.00")
-                txtNeto10.Text = Format(dtProveedores.Rows(0).Item("neto10"), "0.00")
-                txtIva10.Text = Format(dtProveedores.Rows(0).Item("iva10"), "0.00")
-                txtNeto21.Text = Format(dtProveedores.Rows(0).Item("neto21"), "0.00")
-                txtIva21.Text = Format(dtProveedores.Rows(0).Item("iva21"), "0.00")
-                lblTotal.Text = Format(dtProveedores.Rows(0).Item("total"), "0.00")
-                TextBox8.Text = dtProveedores.Rows(0).Item("nroletra").ToString()
-                txtNum.Text = dtProveedores.Rows(0).Item("nroletra").ToString()
+                TextBox10.Text = dtFacturas.Rows(0).Item("codcli").ToString()
+                TextBox11.Text = dtFacturas.Rows(0).Item("razonsoc").ToString()
+                TextBox12.Text = dtFacturas.Rows(0).Item("cuit").ToString()
+                TextBox13.Text = dtFacturas.Rows(0).Item("domicilio").ToString()
+                TextBox14.Text = dtFacturas.Rows(0).Item("ciudad").ToString()
+                TextBox15.Text = dtFacturas.Rows(0).Item("provincia").ToString()
+                ComboBox1.Text = dtFacturas.Rows(0).Item("tipoiva").ToString()
+                txtFecha.Text = Format(dtFacturas.Rows(0).Item("fecha"), "dd/MM/yyyy")
+                Label8.Text = dtFacturas.Rows(0).Item("operacion").ToString()
+                lblNeto.Text = Format(dtFacturas.Rows(0).Item("neto"), "0.00")
+                lblIva.Text = Format(dtFacturas.Rows(0).Item("iva"), "0.00")
+                txtNeto10.Text = Format(dtFacturas.Rows(0).Item("neto10"), "0.00")
+                txtIva10.Text = Format(dtFacturas.Rows(0).Item("iva10"), "0.00")
+                txtNeto21.Text = Format(dtFacturas.Rows(0).Item("neto21"), "0.00")
+                txtIva21.Text = Format(dtFacturas.Rows(0).Item("iva21"), "0.00")
+                lblTotal.Text = Format(dtFacturas.Rows(0).Item("total"), "0.00")
+                TextBox8.Text = dtFacturas.Rows(0).Item("nroletra").ToString()
+                txtNum.Text = dtFacturas.Rows(0).Item("nroletra").ToString()
 
-                txtCae.Text = dtProveedores.Rows(0).Item("cae").ToString()
-                txtVtoCae.Text = Format(dtProveedores.Rows(0).Item("vto"), "dd/MM/yyyy")
-                txtQR.Text = dtProveedores.Rows(0).Item("codigoqr").ToString()
+                txtCae.Text = dtFacturas.Rows(0).Item("cae").ToString()
+                txtVtoCae.Text = Format(dtFacturas.Rows(0).Item("vto"), "dd/MM/yyyy")
+                txtQR.Text = dtFacturas.Rows(0).Item("codigoqr").ToString()
                 txtRemito.Text = txtNum.Text.PadLeft(8, "0")
-                txtLetraNro.Text = dtProveedores.Rows(0).Item("letranro").ToString()
+                txtLetraNro.Text = dtFacturas.Rows(0).Item("letranro").ToString()
                 GroupBox2.Visible = True
                 txtRemito.Select()
                 txtRemito.SelectAll()
@@ -1200,19 +1199,19 @@ Public Class VentaAFIP
     ''' </summary>
     Function CargoFacturasArticulos()
         conexfac.Open()
-        Dim dtProveedores As New DataTable
-        Dim adProveedores As New OleDbDataAdapter("SELECT * FROM articulos WHERE letranro LIKE @letranro", conexfac)
-        adProveedores.SelectCommand.Parameters.AddWithValue("@letranro", txtLetraNro.Text)
-        adProveedores.Fill(dtProveedores)
-        If dtProveedores.Rows.Count <> 0 Then
-            For i As Integer = 0 To dtProveedores.Rows.Count - 1
-                If dtProveedores.Rows(i).Item("codigo").ToString() <> "" Then
+        Dim dtArticulos As New DataTable
+        Dim adArticulos As New OleDbDataAdapter("SELECT * FROM articulos WHERE letranro LIKE @letranro", conexfac)
+        adArticulos.SelectCommand.Parameters.AddWithValue("@letranro", txtLetraNro.Text)
+        adArticulos.Fill(dtArticulos)
+        If dtArticulos.Rows.Count <> 0 Then
+            For i As Integer = 0 To dtArticulos.Rows.Count - 1
+                If dtArticulos.Rows(i).Item("codigo").ToString() <> "" Then
                     'Cargo en la grilla los datos del articulo.
-                    DataGridView2.Rows.Add(dtProveedores.Rows(i).Item("codigo").ToString(), dtProveedores.Rows(i).Item("descripcion").ToString(),
-                                             Format(dtProveedores.Rows(i).Item("cantidad"), "0.00"), Format(dtProveedores.Rows(i).Item("unitario"), "0.00"),
-                                             Format(dtProveedores.Rows(i).Item("total"), "0.00"), dtProveedores.Rows(i).Item("iva"), dtProveedores.Rows(i).Item("neto"),
-                                             dtProveedores.Rows(i).Item("tasaiva"), dtProveedores.Rows(i).Item("totalneto"), dtProveedores.Rows(i).Item("tributototal"),
-                                             dtProveedores.Rows(i).Item("tributo"), dtProveedores.Rows(i).Item("rubro"), dtProveedores.Rows(i).Item("codbarra"))
+                    DataGridView2.Rows.Add(dtArticulos.Rows(i).Item("codigo").ToString(), dtArticulos.Rows(i).Item("descripcion").ToString(),
+                                             Format(dtArticulos.Rows(i).Item("cantidad"), "0.00"), Format(dtArticulos.Rows(i).Item("unitario"), "0.00"),
+                                             Format(dtArticulos.Rows(i).Item("total"), "0.00"), dtArticulos.Rows(i).Item("iva"), dtArticulos.Rows(i).Item("neto"),
+                                             dtArticulos.Rows(i).Item("tasaiva"), dtArticulos.Rows(i).Item("totalneto"), dtArticulos.Rows(i).Item("tributototal"),
+                                             dtArticulos.Rows(i).Item("tributo"), dtArticulos.Rows(i).Item("rubro"), dtArticulos.Rows(i).Item("codbarra"))
 
                 End If
             Next i
@@ -1336,7 +1335,6 @@ Public Class VentaAFIP
             Dim printFont As New Font("Consolas", 8)
             Dim printFont2 As New Font("Arial", 10, FontStyle.Bold)
             Dim printFont3 As New Font("Arial", 12, FontStyle.Bold)
-            Dim printFont4 As New Font("Arial", 24, FontStyle.Italic)
             Dim Top As Integer = 0
             Dim Left As Integer = 0
 
@@ -1470,8 +1468,7 @@ Public Class VentaAFIP
             ' Everything goes on one page; anything drawn below the printable area is lost.
             e.HasMorePages = False
         Catch ex As Exception
-            Dim ErrorAr As String = ex.Message
-            MessageBox.Show("ERROR: " & ErrorAr, "Administrador", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("ERROR: " & ex.Message, "Administrador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
 
@@ -1484,7 +1481,6 @@ Public Class VentaAFIP
             Dim printFont As New Font("Consolas", 8)
             Dim printFont2 As New Font("Arial", 10, FontStyle.Bold)
             Dim printFont3 As New Font("Arial", 12, FontStyle.Bold)
-            Dim printFont4 As New Font("Arial", 24, FontStyle.Italic)
             Dim Top As Integer = 0
             Dim Left As Integer = 0
 
@@ -1592,8 +1588,7 @@ Public Class VentaAFIP
             e.Graphics.DrawString("_____________________________________", printFont2, Brushes.Black, Left, Top)
             e.HasMorePages = False
         Catch ex As Exception
-            Dim ErrorAr As String = ex.Message
-            MessageBox.Show("ERROR: " & ErrorAr, "Administrador", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("ERROR: " & ex.Message, "Administrador", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
 

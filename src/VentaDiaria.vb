@@ -674,9 +674,6 @@ Partial Public Class VentaDiaria
 
         If e.KeyCode = Keys.Enter Then
 
-            Dim file As String
-            file = TextBox18.Text
-
             If TextBox18.Text <> "" Then
                 ' More than 5 characters is treated as a barcode and matched against column 17.
                 ' Anything shorter is a code, padded to 5 digits and matched against column 21.
