@@ -112,93 +112,93 @@ Public Class CajaDiaria
         lblImporte.Text = Format(sumaPagos, "#,##0.00")
     End Function
 
-    Private Sub TextBox1_Enter(sender As Object, e As EventArgs) Handles txtContado.Enter
+    Private Sub txtContado_Enter(sender As Object, e As EventArgs) Handles txtContado.Enter
         ' The dark background marks the field that has focus. Leave restores it to white.
         txtContado.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox1_Leave(sender As Object, e As EventArgs) Handles txtContado.Leave
+    Private Sub txtContado_Leave(sender As Object, e As EventArgs) Handles txtContado.Leave
         txtContado.BackColor = Color.White
     End Sub
-    Private Sub TextBox2_Enter(sender As Object, e As EventArgs) Handles txtTransferencia.Enter
+    Private Sub txtTransferencia_Enter(sender As Object, e As EventArgs) Handles txtTransferencia.Enter
         txtTransferencia.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox2_Leave(sender As Object, e As EventArgs) Handles txtTransferencia.Leave
+    Private Sub txtTransferencia_Leave(sender As Object, e As EventArgs) Handles txtTransferencia.Leave
         txtTransferencia.BackColor = Color.White
     End Sub
-    Private Sub TextBox3_Enter(sender As Object, e As EventArgs) Handles txtDebito.Enter
+    Private Sub txtDebito_Enter(sender As Object, e As EventArgs) Handles txtDebito.Enter
         txtDebito.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox3_Leave(sender As Object, e As EventArgs) Handles txtDebito.Leave
+    Private Sub txtDebito_Leave(sender As Object, e As EventArgs) Handles txtDebito.Leave
         txtDebito.BackColor = Color.White
     End Sub
-    Private Sub TextBox4_Enter(sender As Object, e As EventArgs) Handles txtCredito.Enter
+    Private Sub txtCredito_Enter(sender As Object, e As EventArgs) Handles txtCredito.Enter
         txtCredito.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox4_Leave(sender As Object, e As EventArgs) Handles txtCredito.Leave
+    Private Sub txtCredito_Leave(sender As Object, e As EventArgs) Handles txtCredito.Leave
         txtCredito.BackColor = Color.White
     End Sub
-    Private Sub TextBox5_Enter(sender As Object, e As EventArgs) Handles txtCheques.Enter
+    Private Sub txtCheques_Enter(sender As Object, e As EventArgs) Handles txtCheques.Enter
         txtCheques.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox5_Leave(sender As Object, e As EventArgs) Handles txtCheques.Leave
+    Private Sub txtCheques_Leave(sender As Object, e As EventArgs) Handles txtCheques.Leave
         txtCheques.BackColor = Color.White
     End Sub
-    Private Sub TextBox6_Enter(sender As Object, e As EventArgs) Handles txtOtros.Enter
+    Private Sub txtOtros_Enter(sender As Object, e As EventArgs) Handles txtOtros.Enter
         txtOtros.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox6_Leave(sender As Object, e As EventArgs) Handles txtOtros.Leave
+    Private Sub txtOtros_Leave(sender As Object, e As EventArgs) Handles txtOtros.Leave
         txtOtros.BackColor = Color.White
     End Sub
 
-    Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles txtContado.KeyDown
+    Private Sub txtContado_KeyDown(sender As Object, e As KeyEventArgs) Handles txtContado.KeyDown
         If e.KeyCode = Keys.Enter Then
             SumarPagos()
         End If
     End Sub
-    Private Sub TextBox2_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTransferencia.KeyDown
+    Private Sub txtTransferencia_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTransferencia.KeyDown
         If e.KeyCode = Keys.Enter Then
             SumarPagos()
         End If
     End Sub
-    Private Sub TextBox3_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDebito.KeyDown
+    Private Sub txtDebito_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDebito.KeyDown
         If e.KeyCode = Keys.Enter Then
             SumarPagos()
         End If
     End Sub
-    Private Sub TextBox4_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCredito.KeyDown
+    Private Sub txtCredito_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCredito.KeyDown
         If e.KeyCode = Keys.Enter Then
             SumarPagos()
         End If
     End Sub
-    Private Sub TextBox5_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCheques.KeyDown
+    Private Sub txtCheques_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCheques.KeyDown
         If e.KeyCode = Keys.Enter Then
             SumarPagos()
         End If
     End Sub
-    Private Sub TextBox6_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtros.KeyDown
+    Private Sub txtOtros_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtros.KeyDown
         If e.KeyCode = Keys.Enter Then
             SumarPagos()
         End If
     End Sub
 
-    Private Sub TextBox1_Click(sender As Object, e As EventArgs) Handles txtContado.Click
+    Private Sub txtContado_Click(sender As Object, e As EventArgs) Handles txtContado.Click
         ' Selecting the whole value on click lets a new amount replace it instead of being
         ' appended.
         txtContado.SelectAll()
     End Sub
-    Private Sub TextBox2_Click(sender As Object, e As EventArgs) Handles txtTransferencia.Click
+    Private Sub txtTransferencia_Click(sender As Object, e As EventArgs) Handles txtTransferencia.Click
         txtTransferencia.SelectAll()
     End Sub
-    Private Sub TextBox3_Click(sender As Object, e As EventArgs) Handles txtDebito.Click
+    Private Sub txtDebito_Click(sender As Object, e As EventArgs) Handles txtDebito.Click
         txtDebito.SelectAll()
     End Sub
-    Private Sub TextBox4_Click(sender As Object, e As EventArgs) Handles txtCredito.Click
+    Private Sub txtCredito_Click(sender As Object, e As EventArgs) Handles txtCredito.Click
         txtCredito.SelectAll()
     End Sub
-    Private Sub TextBox5_Click(sender As Object, e As EventArgs) Handles txtCheques.Click
+    Private Sub txtCheques_Click(sender As Object, e As EventArgs) Handles txtCheques.Click
         txtCheques.SelectAll()
     End Sub
-    Private Sub TextBox6_Click(sender As Object, e As EventArgs) Handles txtOtros.Click
+    Private Sub txtOtros_Click(sender As Object, e As EventArgs) Handles txtOtros.Click
         txtOtros.SelectAll()
     End Sub
 

@@ -7,7 +7,7 @@ Public Class CajaDiaria1
     ''' KeyPreview is set on the form, so these keys arrive even when a text box has focus; Down and
     ''' Up recompute the total and move focus forward or back, like Tab and Shift+Tab.
     ''' </summary>
-    Private Sub CajaDiaria_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub CajaDiaria1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
 
             Case Keys.Down
@@ -108,74 +108,74 @@ Public Class CajaDiaria1
     ''' <summary>
     ''' The grey background marks the box with focus; Leave always resets it to white.
     ''' </summary>
-    Private Sub TextBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Enter
+    Private Sub txtContado_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Enter
         txtContado.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Leave
+    Private Sub txtContado_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Leave
         txtContado.BackColor = Color.White
     End Sub
-    Private Sub TextBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Enter
+    Private Sub txtTransferencia_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Enter
         txtTransferencia.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Leave
+    Private Sub txtTransferencia_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Leave
         txtTransferencia.BackColor = Color.White
     End Sub
-    Private Sub TextBox3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Enter
+    Private Sub txtDebito_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Enter
         txtDebito.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox3_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Leave
+    Private Sub txtDebito_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Leave
         txtDebito.BackColor = Color.White
     End Sub
-    Private Sub TextBox4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Enter
+    Private Sub txtCredito_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Enter
         txtCredito.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox4_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Leave
+    Private Sub txtCredito_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Leave
         txtCredito.BackColor = Color.White
     End Sub
-    Private Sub TextBox5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Enter
+    Private Sub txtCheques_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Enter
         txtCheques.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox5_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Leave
+    Private Sub txtCheques_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Leave
         txtCheques.BackColor = Color.White
     End Sub
-    Private Sub TextBox6_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Enter
+    Private Sub txtOtros_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Enter
         txtOtros.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox6_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Leave
+    Private Sub txtOtros_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Leave
         txtOtros.BackColor = Color.White
     End Sub
 
-    Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtContado.KeyDown
+    Private Sub txtContado_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtContado.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 Call SumarPagos()
         End Select
     End Sub
-    Private Sub TextBox2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTransferencia.KeyDown
+    Private Sub txtTransferencia_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTransferencia.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 Call SumarPagos()
         End Select
     End Sub
-    Private Sub TextBox3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDebito.KeyDown
+    Private Sub txtDebito_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDebito.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 Call SumarPagos()
         End Select
     End Sub
-    Private Sub TextBox4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCredito.KeyDown
+    Private Sub txtCredito_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCredito.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 Call SumarPagos()
         End Select
     End Sub
-    Private Sub TextBox5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCheques.KeyDown
+    Private Sub txtCheques_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCheques.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 Call SumarPagos()
         End Select
     End Sub
-    Private Sub TextBox6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOtros.KeyDown
+    Private Sub txtOtros_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOtros.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 Call SumarPagos()
@@ -185,22 +185,22 @@ Public Class CajaDiaria1
     ''' <summary>
     ''' Selecting all on click lets a new amount replace the "0" instead of being appended to it.
     ''' </summary>
-    Private Sub TextBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Click
+    Private Sub txtContado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Click
         txtContado.SelectAll()
     End Sub
-    Private Sub TextBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Click
+    Private Sub txtTransferencia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Click
         txtTransferencia.SelectAll()
     End Sub
-    Private Sub TextBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Click
+    Private Sub txtDebito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Click
         txtDebito.SelectAll()
     End Sub
-    Private Sub TextBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Click
+    Private Sub txtCredito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Click
         txtCredito.SelectAll()
     End Sub
-    Private Sub TextBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Click
+    Private Sub txtCheques_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Click
         txtCheques.SelectAll()
     End Sub
-    Private Sub TextBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Click
+    Private Sub txtOtros_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Click
         txtOtros.SelectAll()
     End Sub
 

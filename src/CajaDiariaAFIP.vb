@@ -151,7 +151,7 @@ Public Class CajaDiariaAFIP
         CargaDatosAB()
     End Sub
 
-    Private Sub FacturaForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CajaDiariaAFIP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Centers the form horizontally over Principal, 150 pixels from the top.
         Me.Location = New Point(Principal.Width / 2 - Width / 2, 150)
         ' Assigning text to a DateTimePicker Value converts it with the current culture, so
@@ -948,7 +948,7 @@ Public Class CajaDiariaAFIP
         Return Nothing
     End Function
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
+    Private Sub btnCancelar_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
         Me.Close()
     End Sub
 
@@ -964,7 +964,7 @@ Public Class CajaDiariaAFIP
     ''' letter. When the request fails, AFIP rejects it or the invoice row can't be saved, the
     ''' message is shown and nothing more is saved or printed.
     ''' </summary>
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
+    Private Sub btnAceptar_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         esperePlis.Show()
         If VentaAFIP.ComboBox1.Text = "RESP. INSCRIPTO" Then
             If Not (RegistrarFacturaAB() AndAlso GuardarFacturaA()) Then
@@ -1097,7 +1097,7 @@ Public Class CajaDiariaAFIP
     ''' Aceptar/Cancelar. Double-clicking lblImporte enlarges the form to 810 x 740 and uncovers the
     ''' remaining controls.
     ''' </summary>
-    Private Sub Label31_DoubleClick(sender As Object, e As EventArgs) Handles lblImporte.DoubleClick
+    Private Sub lblImporte_DoubleClick(sender As Object, e As EventArgs) Handles lblImporte.DoubleClick
         Me.Location = New Point(310, 0)
         Me.Size = New Size(810, 740)
     End Sub

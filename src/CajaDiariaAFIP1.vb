@@ -207,7 +207,7 @@ Public Class CajaDiariaAFIP1
     ''' <summary>
     ''' No Try here. Text in VentaAFIP.txtFecha that does not convert to a date throws out of Load.
     ''' </summary>
-    Private Sub FacturaForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CajaDiariaAFIP1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Centers horizontally on Principal at a fixed top of 150. A Principal width of 1024 with
         ' this form at 810 gives x 107.
         Me.Location = New Point((Principal.Width - Me.Width) / 2, 150)
@@ -1121,7 +1121,7 @@ Public Class CajaDiariaAFIP1
         digitoverificador = contador
     End Function
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
+    Private Sub btnCancelar_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
         Me.Close()
     End Sub
 
@@ -1135,7 +1135,7 @@ Public Class CajaDiariaAFIP1
     ''' later loads through VentaAFIP.txtQR. A note that AFIP does not authorise, or whose header is not
     ''' saved, stops here with the form open, so it can be accepted again.
     ''' </summary>
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
+    Private Sub btnAceptar_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         esperePlis.Show()
 
         If VentaAFIP.ComboBox1.Text = "RESP. INSCRIPTO" Then
@@ -1255,7 +1255,7 @@ Public Class CajaDiariaAFIP1
     ''' The designer client size shows only the top strip. Double-clicking the amount enlarges the
     ''' form to reveal the other controls.
     ''' </summary>
-    Private Sub Label31_DoubleClick(sender As Object, e As EventArgs) Handles lblImporte.DoubleClick
+    Private Sub lblImporte_DoubleClick(sender As Object, e As EventArgs) Handles lblImporte.DoubleClick
         Me.Location = New Point(310, 0)
         Me.Size = New Size(810, 740)
     End Sub

@@ -7,7 +7,7 @@ Public Class CajaDiariaCtaCte
     ''' refreshed, then Tab or Shift+Tab walks the tab order: the six amount boxes 0 to 5, then
     ''' Aceptar and Cancelar.
     ''' </summary>
-    Private Sub CajaDiaria_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
+    Private Sub CajaDiariaCtaCte_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
             Case Keys.Down
                 Call SumarPagos()
@@ -23,7 +23,7 @@ Public Class CajaDiariaCtaCte
         End Select
     End Sub
 
-    Private Sub CajaDiaria_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CajaDiariaCtaCte_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The form is centred horizontally over Principal at a fixed 150 pixels from the top. The
         ' Double result of "/" is rounded to an Integer, for example (1024 - 810) / 2 = 107.
         Me.Location = New Point((Principal.Width - Me.Width) / 2, 150)
@@ -110,69 +110,69 @@ Public Class CajaDiariaCtaCte
     ''' <summary>
     ''' The box that has focus is shown dark gray and goes back to white when focus leaves.
     ''' </summary>
-    Private Sub TextBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Enter
+    Private Sub txtContado_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Enter
         txtContado.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Leave
+    Private Sub txtContado_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtContado.Leave
         txtContado.BackColor = Color.White
     End Sub
-    Private Sub TextBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Enter
+    Private Sub txtTransferencia_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Enter
         txtTransferencia.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox2_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Leave
+    Private Sub txtTransferencia_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTransferencia.Leave
         txtTransferencia.BackColor = Color.White
     End Sub
-    Private Sub TextBox3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Enter
+    Private Sub txtDebito_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Enter
         txtDebito.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox3_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Leave
+    Private Sub txtDebito_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDebito.Leave
         txtDebito.BackColor = Color.White
     End Sub
-    Private Sub TextBox4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Enter
+    Private Sub txtCredito_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Enter
         txtCredito.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox4_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Leave
+    Private Sub txtCredito_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCredito.Leave
         txtCredito.BackColor = Color.White
     End Sub
-    Private Sub TextBox5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Enter
+    Private Sub txtCheques_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Enter
         txtCheques.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox5_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Leave
+    Private Sub txtCheques_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheques.Leave
         txtCheques.BackColor = Color.White
     End Sub
-    Private Sub TextBox6_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Enter
+    Private Sub txtOtros_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Enter
         txtOtros.BackColor = Color.DarkGray
     End Sub
-    Private Sub TextBox6_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Leave
+    Private Sub txtOtros_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOtros.Leave
         txtOtros.BackColor = Color.White
     End Sub
-    Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles txtContado.KeyDown
+    Private Sub txtContado_KeyDown(sender As Object, e As KeyEventArgs) Handles txtContado.KeyDown
         ' Enter recalculates the total without moving focus.
         If e.KeyCode = Keys.Enter Then
             Call SumarPagos()
         End If
     End Sub
-    Private Sub TextBox2_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTransferencia.KeyDown
+    Private Sub txtTransferencia_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTransferencia.KeyDown
         If e.KeyCode = Keys.Enter Then
             Call SumarPagos()
         End If
     End Sub
-    Private Sub TextBox3_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDebito.KeyDown
+    Private Sub txtDebito_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDebito.KeyDown
         If e.KeyCode = Keys.Enter Then
             Call SumarPagos()
         End If
     End Sub
-    Private Sub TextBox4_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCredito.KeyDown
+    Private Sub txtCredito_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCredito.KeyDown
         If e.KeyCode = Keys.Enter Then
             Call SumarPagos()
         End If
     End Sub
-    Private Sub TextBox5_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCheques.KeyDown
+    Private Sub txtCheques_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCheques.KeyDown
         If e.KeyCode = Keys.Enter Then
             Call SumarPagos()
         End If
     End Sub
-    Private Sub TextBox6_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtros.KeyDown
+    Private Sub txtOtros_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOtros.KeyDown
         If e.KeyCode = Keys.Enter Then
             Call SumarPagos()
         End If
@@ -181,22 +181,22 @@ Public Class CajaDiariaCtaCte
     ''' The whole text is selected on click, so typing replaces the default "0" instead of appending
     ''' to it.
     ''' </summary>
-    Private Sub TextBox1_Click(sender As Object, e As EventArgs) Handles txtContado.Click
+    Private Sub txtContado_Click(sender As Object, e As EventArgs) Handles txtContado.Click
         txtContado.SelectAll()
     End Sub
-    Private Sub TextBox2_Click(sender As Object, e As EventArgs) Handles txtTransferencia.Click
+    Private Sub txtTransferencia_Click(sender As Object, e As EventArgs) Handles txtTransferencia.Click
         txtTransferencia.SelectAll()
     End Sub
-    Private Sub TextBox3_Click(sender As Object, e As EventArgs) Handles txtDebito.Click
+    Private Sub txtDebito_Click(sender As Object, e As EventArgs) Handles txtDebito.Click
         txtDebito.SelectAll()
     End Sub
-    Private Sub TextBox4_Click(sender As Object, e As EventArgs) Handles txtCredito.Click
+    Private Sub txtCredito_Click(sender As Object, e As EventArgs) Handles txtCredito.Click
         txtCredito.SelectAll()
     End Sub
-    Private Sub TextBox5_Click(sender As Object, e As EventArgs) Handles txtCheques.Click
+    Private Sub txtCheques_Click(sender As Object, e As EventArgs) Handles txtCheques.Click
         txtCheques.SelectAll()
     End Sub
-    Private Sub TextBox6_Click(sender As Object, e As EventArgs) Handles txtOtros.Click
+    Private Sub txtOtros_Click(sender As Object, e As EventArgs) Handles txtOtros.Click
         txtOtros.SelectAll()
     End Sub
     ''' <summary>

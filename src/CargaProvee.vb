@@ -14,7 +14,7 @@ Public Class CargaProvee
     Dim cantidad, unitarioconiva, precioconiva, iva, unitariosiniva, preciosiniva, ivaunitario, totalconiva, totalsiniva, ivatotal As Double
     Dim iva10, iva10tot, neto10, iva21, iva21tot, neto21, BaseImp105, Importe105, BaseImp21, Importe21 As Double
 
-    Private Sub VentaDiaria_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub CargaProvee_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp
         Select Case e.KeyCode
             Case Keys.Down
                 e.Handled = True
@@ -27,7 +27,7 @@ Public Class CargaProvee
         End Select
     End Sub
 
-    Private Sub VentaDiaria_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub CargaProvee_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         TextBox11.CharacterCasing = CharacterCasing.Upper
         TextBox13.CharacterCasing = CharacterCasing.Upper

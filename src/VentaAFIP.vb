@@ -58,7 +58,7 @@ Public Class VentaAFIP
     ''' KeyPreview is on, so this runs for whichever control has focus, grids included. Down moves
     ''' to the next control in tab order and Up to the previous one.
     ''' </summary>
-    Private Sub VentaDiaria_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub VentaAFIP_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
 
             Case Keys.Down
@@ -70,7 +70,7 @@ Public Class VentaAFIP
                 SendKeys.Send("+{TAB}")
         End Select
     End Sub
-    Private Sub VentaDiaria_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub VentaAFIP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TextBox11.CharacterCasing = CharacterCasing.Upper
         TextBox13.CharacterCasing = CharacterCasing.Upper
         TextBox14.CharacterCasing = CharacterCasing.Upper
@@ -1067,7 +1067,7 @@ Public Class VentaAFIP
     ''' Logs in first and only then hands l to CajaDiariaAFIP through Login. The wait form stays up
     ''' for the whole call.
     ''' </summary>
-    Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFactura.Click
+    Private Sub BtnFactura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFactura.Click
         esperePlis.Show()
         Const servicio As String = "wsfe"  ' Codigo para Factura Electronica de Afip (Identifica la Api que usaremos) https://www.afip.gob.ar/ws/WSASS/WSASS_manual.pdf
         Const rutaCertificado As String = "\\Servidor\AB.Net\certificado.pfx"  ' La ruta donde tenemos nuestro Certificado de Afip.

@@ -7,7 +7,7 @@ Public Class buscaMarcas
     ''' adjustments below run. The rubros table must return "id", "descripcion" and "idtxt" columns,
     ''' or those lookups fail.
     ''' </summary>
-    Private Sub buscaArticulo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub buscaMarcas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TextBox1.CharacterCasing = CharacterCasing.Upper
         Me.DataGridView1.Font = New Font("Microsoft Sans Serif", 14, FontStyle.Regular)
         DataGridView1.DataSource = Filtrar(TextBox1.Text)

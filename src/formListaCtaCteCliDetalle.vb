@@ -2,7 +2,7 @@ Imports Microsoft.Reporting.WinForms
 
 Public Class formListaCtaCteCliDetalle
 
-    Private Sub ImpreListaCtaCteCliDetalle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormListaCtaCteCliDetalle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Load rows before the report renders.
         Me.CtasCtesTableAdapter.Fill(Me.dsVarios.CtasCtes)
