@@ -216,8 +216,8 @@ Public Class CajaDiariaAFIP
             Else
                 'Calcular "Neto" a partir de "Total"
                 Dim total As Decimal = Decimal.Parse(TotalTx.Text)
-                Dim importe As Decimal = 1 + (tasaIva / 100)
-                Dim neto As Decimal = total / importe
+                Dim div As Decimal = 1 + (tasaIva / 100)
+                Dim neto As Decimal = total / div
                 Dim impIva As Decimal = total - neto
                 ImpIvaTx.Text = impIva
                 NetoTX.Text = neto
@@ -492,15 +492,15 @@ Public Class CajaDiariaAFIP
             Dim punto As WSFE.PtoVenta = ptos_venta_cm.SelectedItem
             Dim ptoVenta As Integer = punto.Nro
             Dim tipo As WSFE.CbteTipo = TiposComprobantesCMB.SelectedItem
-            Dim NroCbte As WSFE.FERecuperaLastCbteResponse = servicio.FECompUltimoAutorizado(authRequest, ptoVenta, tipo.Id)
+            Dim resp As WSFE.FERecuperaLastCbteResponse = servicio.FECompUltimoAutorizado(authRequest, ptoVenta, tipo.Id)
             Dim consulta = New WSFE.FECompConsultaReq()
-            consulta.CbteNro = NroCbte.CbteNro
-            consulta.CbteTipo = NroCbte.CbteTipo
-            consulta.PtoVta = NroCbte.PtoVta
+            consulta.CbteNro = resp.CbteNro
+            consulta.CbteTipo = resp.CbteTipo
+            consulta.PtoVta = resp.PtoVta
             Dim response1 As WSFE.FECompConsultaResponse = servicio.FECompConsultar(authRequest, consulta)
 
             mostrar(response1)
-            Label24.Text = NroCbte.CbteNro
+            Label24.Text = resp.CbteNro
             ' Label33 is reassigned only when the type text is exactly "Factura A" or "Factura B";
             ' for any other type it keeps its previous path.
             If TiposComprobantesCMB.Text = "Factura A" Then
@@ -620,8 +620,8 @@ Public Class CajaDiariaAFIP
     ''' </summary>
     Private Sub TiposComprobantesCMB_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TiposComprobantesCMB.SelectedIndexChanged
         Dim tipo As WSFE.CbteTipo = TiposComprobantesCMB.SelectedItem
-        Dim NroCbte = getServicio.FECompUltimoAutorizado(authRequest, 4, tipo.Id)
-        Dim cbte As Integer = NroCbte.CbteNro
+        Dim respNro = getServicio.FECompUltimoAutorizado(authRequest, 4, tipo.Id)
+        Dim cbte As Integer = respNro.CbteNro
         NroCbteTX.Text = cbte + 1
     End Sub
 

@@ -749,8 +749,7 @@ Public Class CajaDiariaAFIP1
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ' The document text is escaped as one path segment before the default browser opens it.
-        Dim dir As String = String.Format("https://www.cuitonline.com/detalle/{0}/", Uri.EscapeDataString(DocTX.Text))
-        Process.Start(dir)
+        Process.Start(String.Format("https://www.cuitonline.com/detalle/{0}/", Uri.EscapeDataString(DocTX.Text)))
 
     End Sub
 
@@ -782,11 +781,11 @@ Public Class CajaDiariaAFIP1
             ' The UPDATE has no WHERE clause, so every row of consultas gets nro1 set to this
             ' number.
             Dim queryinsertnumero As String = "UPDATE consultas set nro1=@nro1"
-            Dim cmd3 As New OleDbCommand(queryinsertnumero, conexfac)
-            cmd3.Parameters.AddWithValue("@nro1", Label24.Text)
+            Dim cmd As New OleDbCommand(queryinsertnumero, conexfac)
+            cmd.Parameters.AddWithValue("@nro1", Label24.Text)
             ' ExecuteScalar returns Nothing for an UPDATE, and CType(Nothing, Integer) gives 0.
             ' The value is not used.
-            Dim valor = CType(cmd3.ExecuteScalar(), Integer)
+            Dim valor = CType(cmd.ExecuteScalar(), Integer)
 
             Me.Close()
         Catch ex As Exception
@@ -802,50 +801,50 @@ Public Class CajaDiariaAFIP1
 
             conexfac.Open()
             Dim sqlquery As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,dolar,fecha,total,neto,iva,neto10,iva10,neto21,iva21,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@dolar,@fecha,@total,@neto,@iva,@neto10,@iva10,@neto21,@iva21,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
-            Dim cmd2 As New OleDbCommand(sqlquery, conexfac)
+            Dim cmd As New OleDbCommand(sqlquery, conexfac)
 
             ' OLE DB binds these parameters by position, not by name, so the AddWithValue calls
             ' must stay in the same order as the column list in the INSERT. Reordering them
             ' silently stores values in the wrong columns.
-            cmd2.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-            cmd2.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
-            cmd2.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
-            cmd2.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
-            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
-            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
+            cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+            cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
+            cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
+            cmd.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
+            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
 
             ' CDate and the "MMMM" month name both follow the current culture.
             Dim fechamm As Date = CDate(VentaAFIP.txtFecha.Text)
-            cmd2.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
+            cmd.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
 
-            cmd2.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
-            cmd2.Parameters.AddWithValue("@dolar", 0)
-            cmd2.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+            cmd.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
+            cmd.Parameters.AddWithValue("@dolar", 0)
+            cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
 
-            cmd2.Parameters.AddWithValue("@total", VentaAFIP.lblTotal.Text)
-            cmd2.Parameters.AddWithValue("@neto", VentaAFIP.lblNeto.Text)
-            cmd2.Parameters.AddWithValue("@iva", VentaAFIP.lblIva.Text)
+            cmd.Parameters.AddWithValue("@total", VentaAFIP.lblTotal.Text)
+            cmd.Parameters.AddWithValue("@neto", VentaAFIP.lblNeto.Text)
+            cmd.Parameters.AddWithValue("@iva", VentaAFIP.lblIva.Text)
 
-            cmd2.Parameters.AddWithValue("@neto10", VentaAFIP.txtNeto10.Text)
-            cmd2.Parameters.AddWithValue("@iva10", VentaAFIP.txtIva10.Text)
-            cmd2.Parameters.AddWithValue("@neto21", VentaAFIP.txtNeto21.Text)
-            cmd2.Parameters.AddWithValue("@iva21", VentaAFIP.txtIva21.Text)
+            cmd.Parameters.AddWithValue("@neto10", VentaAFIP.txtNeto10.Text)
+            cmd.Parameters.AddWithValue("@iva10", VentaAFIP.txtIva10.Text)
+            cmd.Parameters.AddWithValue("@neto21", VentaAFIP.txtNeto21.Text)
+            cmd.Parameters.AddWithValue("@iva21", VentaAFIP.txtIva21.Text)
 
-            cmd2.Parameters.AddWithValue("@nro", Label24.Text)
-            cmd2.Parameters.AddWithValue("@cae", Label25.Text)
-            cmd2.Parameters.AddWithValue("@vto", Label32.Text)
-            cmd2.Parameters.AddWithValue("@tipocomp", "NotaCre A")
-            cmd2.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-            cmd2.Parameters.AddWithValue("@letletra", "A")
-            cmd2.Parameters.AddWithValue("@codigoqr", Label33.Text)
+            cmd.Parameters.AddWithValue("@nro", Label24.Text)
+            cmd.Parameters.AddWithValue("@cae", Label25.Text)
+            cmd.Parameters.AddWithValue("@vto", Label32.Text)
+            cmd.Parameters.AddWithValue("@tipocomp", "NotaCre A")
+            cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+            cmd.Parameters.AddWithValue("@letletra", "A")
+            cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
             ' Letter plus padded number, for example "A00000153". The article lines use the same
             ' key.
-            cmd2.Parameters.AddWithValue("@letranro", "A" + Label24.Text.PadLeft(8, "0"))
+            cmd.Parameters.AddWithValue("@letranro", "A" + Label24.Text.PadLeft(8, "0"))
 
             ' ExecuteScalar on an INSERT returns Nothing, which converts to 0. The value is not
             ' used.
-            Dim valor = CType(cmd2.ExecuteScalar(), Integer)
+            Dim valor = CType(cmd.ExecuteScalar(), Integer)
             Return True
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA NOTA CREDITO 'A' ELECTRONICA")
@@ -859,42 +858,42 @@ Public Class CajaDiariaAFIP1
 
             conexfac.Open()
             Dim sqlquery As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,dolar,fecha,total,neto,iva,neto10,iva10,neto21,iva21,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@dolar,@fecha,@total,@neto,@iva,@neto10,@iva10,@neto21,@iva21,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
-            Dim cmd2 As New OleDbCommand(sqlquery, conexfac)
+            Dim cmd As New OleDbCommand(sqlquery, conexfac)
 
-            cmd2.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-            cmd2.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
-            cmd2.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
-            cmd2.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
-            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
-            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
+            cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+            cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
+            cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
+            cmd.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
+            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
 
             Dim fechamm As Date = CDate(VentaAFIP.txtFecha.Text)
-            cmd2.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
+            cmd.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
 
-            cmd2.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
-            cmd2.Parameters.AddWithValue("@dolar", 0)
-            cmd2.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+            cmd.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
+            cmd.Parameters.AddWithValue("@dolar", 0)
+            cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
 
-            cmd2.Parameters.AddWithValue("@total", VentaAFIP.lblTotal.Text)
-            cmd2.Parameters.AddWithValue("@neto", VentaAFIP.lblNeto.Text)
-            cmd2.Parameters.AddWithValue("@iva", VentaAFIP.lblIva.Text)
+            cmd.Parameters.AddWithValue("@total", VentaAFIP.lblTotal.Text)
+            cmd.Parameters.AddWithValue("@neto", VentaAFIP.lblNeto.Text)
+            cmd.Parameters.AddWithValue("@iva", VentaAFIP.lblIva.Text)
 
-            cmd2.Parameters.AddWithValue("@neto10", VentaAFIP.txtNeto10.Text)
-            cmd2.Parameters.AddWithValue("@iva10", VentaAFIP.txtIva10.Text)
-            cmd2.Parameters.AddWithValue("@neto21", VentaAFIP.txtNeto21.Text)
-            cmd2.Parameters.AddWithValue("@iva21", VentaAFIP.txtIva21.Text)
+            cmd.Parameters.AddWithValue("@neto10", VentaAFIP.txtNeto10.Text)
+            cmd.Parameters.AddWithValue("@iva10", VentaAFIP.txtIva10.Text)
+            cmd.Parameters.AddWithValue("@neto21", VentaAFIP.txtNeto21.Text)
+            cmd.Parameters.AddWithValue("@iva21", VentaAFIP.txtIva21.Text)
 
-            cmd2.Parameters.AddWithValue("@nro", Label24.Text)
-            cmd2.Parameters.AddWithValue("@cae", Label25.Text)
-            cmd2.Parameters.AddWithValue("@vto", Label32.Text)
-            cmd2.Parameters.AddWithValue("@tipocomp", "NotaCre B")
-            cmd2.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-            cmd2.Parameters.AddWithValue("@letletra", "B")
-            cmd2.Parameters.AddWithValue("@codigoqr", Label33.Text)
-            cmd2.Parameters.AddWithValue("@letranro", "B" + Label24.Text.PadLeft(8, "0"))
+            cmd.Parameters.AddWithValue("@nro", Label24.Text)
+            cmd.Parameters.AddWithValue("@cae", Label25.Text)
+            cmd.Parameters.AddWithValue("@vto", Label32.Text)
+            cmd.Parameters.AddWithValue("@tipocomp", "NotaCre B")
+            cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+            cmd.Parameters.AddWithValue("@letletra", "B")
+            cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
+            cmd.Parameters.AddWithValue("@letranro", "B" + Label24.Text.PadLeft(8, "0"))
 
-            Dim valor = CType(cmd2.ExecuteScalar(), Integer)
+            Dim valor = CType(cmd.ExecuteScalar(), Integer)
             Return True
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA NOTA CREDITO 'B' ELECTRONICA")
@@ -909,36 +908,36 @@ Public Class CajaDiariaAFIP1
 
             conexfac.Open()
             Dim sqlquery As String = "INSERT INTO remitos (codcli,razonsoc,cuit,tipoiva,domicilio,ciudad,provincia,mes,operacion,fecha,total,neto,iva,nro,cae,vto,tipocomp,nroletra,letletra,codigoqr,letranro) VALUES (@codcli,@razonsoc,@cuit,@tipoiva,@domicilio,@ciudad,@provincia,@mes,@operacion,@fecha,@total,@neto,@iva,@nro,@cae,@vto,@tipocomp,@nroletra,@letletra,@codigoqr,@letranro)"
-            Dim cmd2 As New OleDbCommand(sqlquery, conexfac)
+            Dim cmd As New OleDbCommand(sqlquery, conexfac)
 
-            cmd2.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-            cmd2.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
-            cmd2.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
-            cmd2.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
-            cmd2.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
-            cmd2.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
-            cmd2.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
+            cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+            cmd.Parameters.AddWithValue("@razonsoc", VentaAFIP.TextBox11.Text)
+            cmd.Parameters.AddWithValue("@cuit", VentaAFIP.TextBox12.Text)
+            cmd.Parameters.AddWithValue("@tipoiva", VentaAFIP.ComboBox1.Text)
+            cmd.Parameters.AddWithValue("@domicilio", VentaAFIP.TextBox13.Text)
+            cmd.Parameters.AddWithValue("@ciudad", VentaAFIP.TextBox14.Text)
+            cmd.Parameters.AddWithValue("@provincia", VentaAFIP.TextBox15.Text)
 
             Dim fechamm As Date = CDate(VentaAFIP.txtFecha.Text)
-            cmd2.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
+            cmd.Parameters.AddWithValue("@mes", Format(fechamm, "MMMM"))
 
-            cmd2.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
-            cmd2.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+            cmd.Parameters.AddWithValue("@operacion", VentaAFIP.Label8.Text)
+            cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
 
-            cmd2.Parameters.AddWithValue("@total", VentaAFIP.lblTotal.Text)
-            cmd2.Parameters.AddWithValue("@neto", VentaAFIP.lblNeto.Text)
-            cmd2.Parameters.AddWithValue("@iva", VentaAFIP.lblIva.Text)
+            cmd.Parameters.AddWithValue("@total", VentaAFIP.lblTotal.Text)
+            cmd.Parameters.AddWithValue("@neto", VentaAFIP.lblNeto.Text)
+            cmd.Parameters.AddWithValue("@iva", VentaAFIP.lblIva.Text)
 
-            cmd2.Parameters.AddWithValue("@nro", Label24.Text)
-            cmd2.Parameters.AddWithValue("@cae", Label25.Text)
-            cmd2.Parameters.AddWithValue("@vto", Label32.Text)
-            cmd2.Parameters.AddWithValue("@tipocomp", "NotaCre C")
-            cmd2.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-            cmd2.Parameters.AddWithValue("@letletra", "C")
-            cmd2.Parameters.AddWithValue("@codigoqr", Label33.Text)
-            cmd2.Parameters.AddWithValue("@letranro", "C" + Label24.Text.PadLeft(8, "0"))
+            cmd.Parameters.AddWithValue("@nro", Label24.Text)
+            cmd.Parameters.AddWithValue("@cae", Label25.Text)
+            cmd.Parameters.AddWithValue("@vto", Label32.Text)
+            cmd.Parameters.AddWithValue("@tipocomp", "NotaCre C")
+            cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+            cmd.Parameters.AddWithValue("@letletra", "C")
+            cmd.Parameters.AddWithValue("@codigoqr", Label33.Text)
+            cmd.Parameters.AddWithValue("@letranro", "C" + Label24.Text.PadLeft(8, "0"))
 
-            Dim valor = CType(cmd2.ExecuteScalar(), Integer)
+            Dim valor = CType(cmd.ExecuteScalar(), Integer)
         Catch ex As Exception
             MsgBox("NO SE PUDO GENERAR LA NOTA CREDITO 'C' ELECTRONICA")
         Finally
@@ -961,35 +960,35 @@ Public Class CajaDiariaAFIP1
                 conexfac.Open()
                 Try
                     Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
-                    Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
+                    Dim cmd As New OleDbCommand(sqlquery, conexfac)
 
-                    cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                    cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                    cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                    cmd13.Parameters.AddWithValue("@dolar", 0)
-                    cmd13.Parameters.AddWithValue("@renglon", k + 1)
-                    cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
-                    cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
-                    cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
-                    cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
-                    cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
-                    cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
-                    cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
-                    cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
-                    cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
+                    cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd.Parameters.AddWithValue("@dolar", 0)
+                    cmd.Parameters.AddWithValue("@renglon", k + 1)
+                    cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
+                    cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
+                    cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
+                    cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
+                    cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
+                    cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
+                    cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
+                    cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
+                    cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
                     ' Cell 10 feeds tributo and cell 9 feeds tributototal. With positional binding,
                     ' the order of these calls, not the cell numbers, decides which column gets which
                     ' value.
-                    cmd13.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(k).Cells(10).Value)
-                    cmd13.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(k).Cells(9).Value)
-                    cmd13.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(k).Cells(11).Value)
-                    cmd13.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(k).Cells(12).Value)
-                    cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre A")
-                    cmd13.Parameters.AddWithValue("@estado", "Emitido")
-                    cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                    cmd13.Parameters.AddWithValue("@letranro", "A" + Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(k).Cells(10).Value)
+                    cmd.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(k).Cells(9).Value)
+                    cmd.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(k).Cells(11).Value)
+                    cmd.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(k).Cells(12).Value)
+                    cmd.Parameters.AddWithValue("@tipocomp", "NotaCre A")
+                    cmd.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd.Parameters.AddWithValue("@letranro", "A" + Label24.Text.PadLeft(8, "0"))
 
-                    Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                    Dim valor = CType(cmd.ExecuteScalar(), Integer)
                 Catch ex As Exception
                     MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA NOTA CREDITO 'A' ELECTRONICA")
                     Exit For
@@ -1008,34 +1007,34 @@ Public Class CajaDiariaAFIP1
                 conexfac.Open()
                 Try
                     Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tributo,tributototal,rubro,codbarra,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tributo,@tributototal,@rubro,@codbarra,@tipocomp,@estado,@codcli,@letranro)"
-                    Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
+                    Dim cmd As New OleDbCommand(sqlquery, conexfac)
 
 
-                    cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                    cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                    cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                    cmd13.Parameters.AddWithValue("@dolar", 0)
-                    cmd13.Parameters.AddWithValue("@renglon", k + 1)
-                    cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
-                    cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
-                    cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
-                    cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
-                    cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
-                    cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
-                    cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
-                    cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
-                    cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
+                    cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd.Parameters.AddWithValue("@dolar", 0)
+                    cmd.Parameters.AddWithValue("@renglon", k + 1)
+                    cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
+                    cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
+                    cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
+                    cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
+                    cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
+                    cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
+                    cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
+                    cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
+                    cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
 
-                    cmd13.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(k).Cells(10).Value)
-                    cmd13.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(k).Cells(9).Value)
-                    cmd13.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(k).Cells(11).Value)
-                    cmd13.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(k).Cells(12).Value)
-                    cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre B")
-                    cmd13.Parameters.AddWithValue("@estado", "Emitido")
-                    cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                    cmd13.Parameters.AddWithValue("@letranro", "B" + Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@tributo", VentaAFIP.DataGridView2.Rows(k).Cells(10).Value)
+                    cmd.Parameters.AddWithValue("@tributototal", VentaAFIP.DataGridView2.Rows(k).Cells(9).Value)
+                    cmd.Parameters.AddWithValue("@rubro", VentaAFIP.DataGridView2.Rows(k).Cells(11).Value)
+                    cmd.Parameters.AddWithValue("@codbarra", VentaAFIP.DataGridView2.Rows(k).Cells(12).Value)
+                    cmd.Parameters.AddWithValue("@tipocomp", "NotaCre B")
+                    cmd.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd.Parameters.AddWithValue("@letranro", "B" + Label24.Text.PadLeft(8, "0"))
 
-                    Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                    Dim valor = CType(cmd.ExecuteScalar(), Integer)
                 Catch ex As Exception
                     MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA NOTA CREDITO 'B' ELECTRONICA")
                     Exit For
@@ -1053,28 +1052,28 @@ Public Class CajaDiariaAFIP1
                 conexfac.Open()
                 Try
                     Dim sqlquery As String = "INSERT INTO articulos (nroletra,fecha,hora,dolar,renglon,codigo,descripcion,cantidad,unitario,total,iva,neto,tasaiva,totalneto,tipocomp,estado,codcli,letranro) VALUES (@nroletra,@fecha,@hora,@dolar,@renglon,@codigo,@descripcion,@cantidad,@unitario,@total,@iva,@neto,@tasaiva,@totalneto,@tipocomp,@estado,@codcli,@letranro)"
-                    Dim cmd13 As New OleDbCommand(sqlquery, conexfac)
+                    Dim cmd As New OleDbCommand(sqlquery, conexfac)
 
-                    cmd13.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
-                    cmd13.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
-                    cmd13.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
-                    cmd13.Parameters.AddWithValue("@dolar", 1)
-                    cmd13.Parameters.AddWithValue("@renglon", k + 1)
-                    cmd13.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
-                    cmd13.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
-                    cmd13.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
-                    cmd13.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
-                    cmd13.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
-                    cmd13.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
-                    cmd13.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
-                    cmd13.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
-                    cmd13.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
-                    cmd13.Parameters.AddWithValue("@tipocomp", "NotaCre C")
-                    cmd13.Parameters.AddWithValue("@estado", "Emitido")
-                    cmd13.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
-                    cmd13.Parameters.AddWithValue("@letranro", "C" + Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@nroletra", Label24.Text.PadLeft(8, "0"))
+                    cmd.Parameters.AddWithValue("@fecha", VentaAFIP.txtFecha.Text)
+                    cmd.Parameters.AddWithValue("@hora", DateTime.Now.ToString("HH:mm:ss"))
+                    cmd.Parameters.AddWithValue("@dolar", 1)
+                    cmd.Parameters.AddWithValue("@renglon", k + 1)
+                    cmd.Parameters.AddWithValue("@codigo", VentaAFIP.DataGridView2.Rows(k).Cells(0).Value)
+                    cmd.Parameters.AddWithValue("@descripcion", VentaAFIP.DataGridView2.Rows(k).Cells(1).Value)
+                    cmd.Parameters.AddWithValue("@cantidad", VentaAFIP.DataGridView2.Rows(k).Cells(2).Value)
+                    cmd.Parameters.AddWithValue("@unitario", VentaAFIP.DataGridView2.Rows(k).Cells(3).Value)
+                    cmd.Parameters.AddWithValue("@total", VentaAFIP.DataGridView2.Rows(k).Cells(4).Value)
+                    cmd.Parameters.AddWithValue("@iva", VentaAFIP.DataGridView2.Rows(k).Cells(5).Value)
+                    cmd.Parameters.AddWithValue("@neto", VentaAFIP.DataGridView2.Rows(k).Cells(6).Value)
+                    cmd.Parameters.AddWithValue("@tasaiva", VentaAFIP.DataGridView2.Rows(k).Cells(7).Value)
+                    cmd.Parameters.AddWithValue("@totalneto", VentaAFIP.DataGridView2.Rows(k).Cells(8).Value)
+                    cmd.Parameters.AddWithValue("@tipocomp", "NotaCre C")
+                    cmd.Parameters.AddWithValue("@estado", "Emitido")
+                    cmd.Parameters.AddWithValue("@codcli", VentaAFIP.TextBox10.Text)
+                    cmd.Parameters.AddWithValue("@letranro", "C" + Label24.Text.PadLeft(8, "0"))
 
-                    Dim valor = CType(cmd13.ExecuteScalar(), Integer)
+                    Dim valor = CType(cmd.ExecuteScalar(), Integer)
                 Catch ex As Exception
                     MsgBox("NO SE PUDO GUARDAR LOS ARTICULOS DE LA NOTA CREDITO 'C' ELECTRONICA")
                     Exit For

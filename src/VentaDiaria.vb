@@ -892,10 +892,10 @@ Partial Public Class VentaDiaria
             cmd.Parameters.AddWithValue("@estado", "Emitido")
             ' Converting the text uses the current culture, and text that is not a date throws.
             ' The Catch below then reports the sale as not saved.
-            Dim datea2 As Date
-            datea2 = txtFecha.Text
+            Dim fecha As Date
+            fecha = txtFecha.Text
             ' Stores the full month name in the language of the current culture.
-            cmd.Parameters.AddWithValue("@mes", Format(datea2, "MMMM"))
+            cmd.Parameters.AddWithValue("@mes", Format(fecha, "MMMM"))
             cmd.Parameters.AddWithValue("@operacion", Label8.Text)
             cmd.Parameters.AddWithValue("@nroletra", txtRemito.Text)
             cmd.Parameters.AddWithValue("@dolar", 0)
@@ -937,9 +937,9 @@ Partial Public Class VentaDiaria
             cmd.Parameters.AddWithValue("@provincia", TextBox15.Text)
             cmd.Parameters.AddWithValue("@tipocomp", "VentCtaCte")
             cmd.Parameters.AddWithValue("@estado", "Emitido")
-            Dim datea2 As Date
-            datea2 = txtFecha.Text
-            cmd.Parameters.AddWithValue("@mes", Format(datea2, "MMMM"))
+            Dim fecha As Date
+            fecha = txtFecha.Text
+            cmd.Parameters.AddWithValue("@mes", Format(fecha, "MMMM"))
             cmd.Parameters.AddWithValue("@operacion", Label8.Text)
             cmd.Parameters.AddWithValue("@nroletra", txtRemito.Text)
             cmd.Parameters.AddWithValue("@dolar", 0)
