@@ -12,7 +12,7 @@ Public Class CajaDiaria
                 ' The total is recalculated before focus moves, so arrow navigation keeps
                 ' lblImporte current.
                 SumarPagos()
-                ' Replace Enter with arrow down
+                ' Arrow down acts as Tab
                 e.Handled = True
                 System.Windows.Forms.SendKeys.Send("{TAB}")
             Case Keys.Up

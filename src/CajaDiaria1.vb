@@ -76,8 +76,8 @@ Public Class CajaDiaria1
     ''' </summary>
     Public Function SumarPagos()
         ' Writing "0" into an empty box raises that box's TextChanged, which calls SumarPagos
-        ' again; the second call finds "0" and does not write again, so recursion stops at one
-        ' level.
+        ' again; the nested call only fills the boxes still empty, so the recursion ends after at
+        ' most six levels.
         If txtContado.Text = "" Then txtContado.Text = "0" : txtContado.SelectAll()
         If txtTransferencia.Text = "" Then txtTransferencia.Text = "0" : txtTransferencia.SelectAll()
         If txtDebito.Text = "" Then txtDebito.Text = "0" : txtDebito.SelectAll()

@@ -5,7 +5,6 @@ Imports Sistema.Principal
 Imports System.Data
 Imports System.Data.OleDb
 Imports System.Text
-Imports Sistema.ClsPrincipal1
 
 
 Public Class CajaDiariaAFIP1
@@ -137,8 +136,8 @@ Public Class CajaDiariaAFIP1
     End Function
 
     ''' <summary>
-    ''' Same as CargaDatosAB, except for the comprobante index, which TiposIVA selection is kept,
-    ''' and no branch on the customer's condition.
+    ''' Same as CargaDatosAB, except that the comprobante index is always 18, whatever the
+    ''' customer's condition, and TipoIVACmb keeps the selection left by binding.
     ''' </summary>
     Public Function CargaDatosC()
         Try
@@ -486,8 +485,8 @@ Public Class CajaDiariaAFIP1
 
     End Function
     ''' <summary>
-    ''' Variant with no IVA array and no associated voucher. It saves the QR in the root codigoqr
-    ''' folder and shows the result in a message box.
+    ''' Variant with no IVA array and no associated voucher. It points the QR path at the root
+    ''' codigoqr folder and shows the result in a message box.
     ''' </summary>
     Public Function RegistrarNotaCreditoC()
         Try

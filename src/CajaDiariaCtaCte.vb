@@ -365,7 +365,7 @@ Public Class CajaDiariaCtaCte
         If e.KeyChar = ","c Then
             e.Handled = False
         End If
-        ' Enter is kept so the KeyDown handler can recalculate the total.
+        ' Enter is let through as well.
         If e.KeyChar = ChrW(Keys.Enter) Then
             e.Handled = False
         End If

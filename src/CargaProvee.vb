@@ -94,7 +94,7 @@ Public Class CargaProvee
         Dim dr As OleDbDataReader = cmd.ExecuteReader()
         If dr.Read() Then
             ' Val turns the maximum into a number (0 for an empty table), so a maximum of 41 becomes
-            ' 42. The next line pads it to "00000042". This number is stored as nroletra on the
+            ' 42, which the function pads to "00000042". This number is stored as nroletra on the
             ' header and its lines.
             resultado = Val(dr(0).ToString()) + 1
         End If
@@ -238,8 +238,8 @@ Public Class CargaProvee
         ' 21 this gives 100.00, and ivatotal is 21.00.
         totalsiniva = Format(totalconiva / ((iva / 100) + 1), "0.00")
         ivatotal = totalconiva - totalsiniva
-        ' Net unit price on the same formula: 60.50 at 21 gives 50.00, and ivaunitario on the line
-        ' below gives 10.50.
+        ' Net unit price on the same formula: 60.50 at 21 gives 50.00, and ivaunitario, two lines
+        ' below, gives 10.50.
         unitariosiniva = Format(precioconiva / ((iva / 100) + 1), "0.00")
         preciosiniva = cantidad * unitariosiniva
         ivaunitario = Format(precioconiva - (precioconiva / ((iva / 100) + 1)), "0.00")

@@ -255,7 +255,7 @@ Public Class Etiquetas
             conexeti.Close()
             Blanquear()
             TextBox1.Select()
-            ' Both grids are reloaded so they match the emptied table.
+            ' Both grids are reloaded; DataGridView2 then shows the emptied label table.
             DataGridView1.DataSource = CargoArticulos(txtVacio.Text)
             DataGridView2.DataSource = CargoEtiquetas(txtVacio.Text)
             Exit Sub

@@ -704,8 +704,8 @@ Partial Public Class FormularioVarios
     End Function
 
     ''' <summary>
-    ''' Saves the voucher in TextBox8 as a quote: its customer, its date and the type "Presup" (tipocomp
-    ''' holds 10 characters). The items are the stored ones, since the grid only shows them.
+    ''' Saves the voucher in TextBox8 as a quote: its customer, its date and the type "Presup".
+    ''' The items are the stored ones, since the grid only shows them.
     ''' </summary>
     Function GuardarPresupuesto()
         Try

@@ -293,8 +293,8 @@ Partial Public Class VentaDiaria
         SumarIva()
     End Function
     Function SumarNetoIva()
-        ' The rate is compared as text, so only "10,5" and "21" exactly as held in TextBox9 reach
-        ' a running total. Any other rate leaves these boxes unchanged.
+        ' The rate is compared as a number ("10,5" is read in the current culture), so only 10,5
+        ' and 21 reach a running total. Any other rate leaves these boxes unchanged.
         If iva = "10,5" Then
             If txtIva10.Text <> "" Then
                 iva10tot = txtIva10.Text

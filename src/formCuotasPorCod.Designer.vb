@@ -2,7 +2,7 @@
 Partial Class formCuotasPorCod
     Inherits System.Windows.Forms.Form
 
-    'Form esreemplaza a Dispose para limpiar la lista de componentes.
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try

@@ -15,7 +15,7 @@ Namespace My.Resources
     Friend Module Resources
 
         '''<summary>
-        '''  Busca un recurso adaptado de tipo System.Drawing.Bitmap (en blanco).
+        '''  Un System.Drawing.Bitmap en blanco de 32x32.
         '''</summary>
         Friend ReadOnly Property pdf() As System.Drawing.Bitmap
             Get
@@ -24,7 +24,7 @@ Namespace My.Resources
         End Property
 
         '''<summary>
-        '''  Busca un recurso adaptado de tipo System.Drawing.Bitmap (en blanco).
+        '''  Un System.Drawing.Bitmap en blanco de 32x32.
         '''</summary>
         Friend ReadOnly Property print() As System.Drawing.Bitmap
             Get
