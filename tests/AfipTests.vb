@@ -151,7 +151,7 @@ Public Class AfipTests
         Assert.Equal("YERBA 1KG", venta.DataGridView2.Rows(0).Cells(1).Value)
     End Sub
 
-    ' Between the two, Sistema is restarted (LoginClass's tickets are gone) while the stand-in keeps running.
+    ' Between the two, LoginClass's tickets are cleared, as when Sistema restarts, while the stand-in keeps running.
     <Fact>
     Public Sub FacturasBAUnConsumidorFinalConNumerosConsecutivos()
         Vender("1", "1")

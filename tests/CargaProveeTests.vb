@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Sistema
 
 ' CargaProvee (supplier deliveries) and buscaProveedor, driven as a user does. The confirmation of "Aceptar" is a real
@@ -18,9 +17,9 @@ Public Class CargaProveeTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Sistema.classVariables.Admin = Global.Sistema.My.MySettings.Default.Admin
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Close()
+        Sistema.classVariables.Admin = Sistema.My.MySettings.Default.Admin
+        For Each formulario As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            formulario.Close()
         Next
     End Sub
 
@@ -156,7 +155,7 @@ Public Class CargaProveeTests
         Cargar("1", "2", "125")
         Cargar("2", "3", "118,5")
         Aceptar("2")
-        Sistema.classVariables.Usuario = Global.Sistema.My.MySettings.Default.Usuario
+        Sistema.classVariables.Usuario = Sistema.My.MySettings.Default.Usuario
         Assert.True(C.IsDisposed)
         Dim a = Bases.Consultar("Articulos", "SELECT stock, costo, neto1, neto2 FROM articulos ORDER BY codigo")
         Assert.Equal({12.0, 125.0, 125.0, 125.0}, a.Rows(0).ItemArray.Select(Function(v) CDbl(v)))

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ' A payment on a customer's current account: buscaCtaCte, then CajaDiariaCtaCte, driven as a user does.
 Public Class CtaCteTests
@@ -19,8 +18,8 @@ Public Class CtaCteTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         F.Principal.Close()
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Close()
+        For Each formulario As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            formulario.Close()
         Next
     End Sub
 

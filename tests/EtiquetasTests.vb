@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Sistema
 
 ' Etiquetas as a user drives it. The confirmations are real MsgBox dialogs: Contestar answers the one with the given

@@ -13,7 +13,7 @@ Public Class OleDbTests
         Bases.Ejecutar("Clientes", "INSERT INTO clientes (razon_soc,cod_client,saldo) VALUES ('A','0007',0)")
         Dim con = Bases.OleDb("OleDbConnection", "Data Source=\\Servidor\AB.Net\Bases\Clientes.mdb")
         con.Open()
-        ' The SQL of FormularioVarios.2.vb, with the values in the order the code adds them.
+        ' The SQL of FormularioVarios.vb, with the values in the order the code adds them.
         Dim cmd = Bases.OleDb("OleDbCommand", "UPDATE clientes SET cod_client = @cod_client ,saldo = @saldo WHERE cod_client = @cod_client", con)
         cmd.Parameters.AddWithValue("@cod_client", "0008")
         cmd.Parameters.AddWithValue("@saldo", "1.250,50")
@@ -31,7 +31,7 @@ Public Class OleDbTests
         Bases.Ejecutar("Varios", "INSERT INTO varios (id) VALUES (5),(41),(7)")
         Dim con = Bases.OleDb("OleDbConnection", "Data Source=\\Servidor\VET.NET\Bases\Varios.mdb")
         con.Open()
-        ' As FormularioVarios.2.vb reads the next voucher number.
+        ' As FormularioVarios.vb reads the next voucher number.
         Dim dr = Bases.OleDb("OleDbCommand", "SELECT MAX(ID)FROM varios", con).ExecuteReader()
         Assert.True(dr.Read())
         Assert.Equal("00000042", (dr.Item(0).ToString() + 1).ToString().PadLeft(8, "0"))

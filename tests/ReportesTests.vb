@@ -5,7 +5,7 @@ Imports Sistema
 
 Public Class ReportesTests
 
-    ' Opens the report form as Principal's button does.
+    ' Opens a new instance of the report form, found by its class name.
     Private Shared Function Abrir(nombre As String) As Form
         Dim f As Form = Activator.CreateInstance(GetType(Principal).Assembly.GetType("Sistema." & nombre))
         f.Show()

@@ -4,8 +4,8 @@ Imports System.Net.Sockets
 Imports System.Reflection
 
 ' Shared by the AFIP and WhatsApp tests: the stand-in server (stubs/Servidor, copied beside the tests) on a free
-' port with Sistema's settings pointed at it, the test certificate where the code looks for it, the message boxes
-' the code shows, and the printouts (PDFs of the CUPS PDF printer, read with pdftotext).
+' port with Sistema's settings pointed at it, and the test certificate where the code looks for it; and, for
+' every test, the message boxes the code shows (Mensajes).
 Public Class ServidorAfip
     Implements IDisposable
 

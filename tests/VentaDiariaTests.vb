@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 ' VentaDiaria, its checkouts CajaDiaria and CajaDiaria1, and the dialogs it opens, driven as a user does.
 Public Class VentaDiariaTests
     Implements IDisposable
@@ -22,8 +19,8 @@ Public Class VentaDiariaTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         F.Principal.Close()
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Close()
+        For Each formulario As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            formulario.Close()
         Next
     End Sub
 
@@ -87,7 +84,7 @@ Public Class VentaDiariaTests
         Assert.Equal(2, Bases.Consultar("Remitos", "SELECT * FROM articulos WHERE nroletra = '00000001'").Rows.Count)
         Dim caja = Bases.Consultar("CajaDiaria", "SELECT total, contado, nrocomp, usuario FROM varios").Rows(0)
         Assert.Equal({"352,5", "352,5", "00000001", "ADMIN"}, caja.ItemArray.Select(Function(x) x.ToString).ToArray())
-        Assert.Equal({"8", "4"}, Bases.Consultar("Articulos", "SELECT stock FROM articulos ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(f) f(0).ToString).ToArray())
+        Assert.Equal({"8", "4"}, Bases.Consultar("Articulos", "SELECT stock FROM articulos ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
         Assert.Equal(2, Bases.Consultar("Historial", "SELECT * FROM varios WHERE tipocomp = 'VentaCdo'").Rows.Count)
         Assert.True(V.IsDisposed)
     End Sub
