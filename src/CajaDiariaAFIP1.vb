@@ -1184,8 +1184,8 @@ Public Class CajaDiariaAFIP1
         Dim fechaQR As String
         fechaQR = String.Concat(anio, "-", mes, "-", dia)
         ' CREAMOS UN OBJETO DE TIPO QR_DATOS_MODEL
-        Dim m = New QR_DATOS_MODEL()
-        With m
+        Dim datoqr = New QR_DATOS_MODEL()
+        With datoqr
             Dim pv = CType(ptos_venta_cm.SelectedItem, WSFE.PtoVenta)
 
             Dim tc = CType(TiposComprobantesCMB.SelectedItem, WSFE.CbteTipo)
@@ -1209,7 +1209,7 @@ Public Class CajaDiariaAFIP1
         End With
 
         ' SERIALIZAMOS EL OBJETO QR_DATOS_MODEL A TIPO JSON
-        Dim jsonTexto As String = Newtonsoft.Json.JsonConvert.SerializeObject(m)
+        Dim jsonTexto As String = Newtonsoft.Json.JsonConvert.SerializeObject(datoqr)
         ' PASAMOS EL JSON A BASE64
         Dim base64 As String = Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(jsonTexto))
         ' SETEAMOS EL JSON A BASE 64 AL INSERTAR AL LINK

@@ -24,11 +24,9 @@ Public Class formCuota
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
         Dim SaveFileDialog As New SaveFileDialog()
-        Dim fecha As Date
         SaveFileDialog.Title = "Exportar Reporte"
         SaveFileDialog.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         SaveFileDialog.FilterIndex = 1
-        fecha = DateTime.Now.ToString
         ' txtCuota is hidden, so the suggested name holds only text set on it in code.
         SaveFileDialog.FileName = "Cuota " & txtCuota.Text
 

@@ -22,11 +22,9 @@ Public Class formCuotasPorCod
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
         Dim SaveFileDialog As New SaveFileDialog()
-        Dim fecha As Date
         SaveFileDialog.Title = "Exportar Reporte"
         SaveFileDialog.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         SaveFileDialog.FilterIndex = 1
-        fecha = DateTime.Now.ToString
         SaveFileDialog.FileName = "Cuota Pdf"
 
         If (SaveFileDialog.ShowDialog() = DialogResult.OK) Then

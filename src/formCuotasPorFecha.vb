@@ -19,7 +19,6 @@ Public Class formCuotasPorFecha
         mySaveFile.Title = "Exportar Reporte"
         mySaveFile.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         mySaveFile.FilterIndex = 1
-        Dim hoy As Date = DateTime.Now.ToString()
         mySaveFile.FileName = "Cuota Pdf"
         If mySaveFile.ShowDialog() = DialogResult.OK Then
             Dim mimeType As String = Nothing

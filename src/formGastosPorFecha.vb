@@ -26,13 +26,11 @@ Public Class formGastosPorFecha
     End Sub
 
     Private Sub BtnPdf_Click(sender As Object, e As EventArgs) Handles btnPdf.Click
-        Dim fecha As Date
         Dim saveFileDialog As New SaveFileDialog()
 
         saveFileDialog.Title = "Exportar Reporte"
         saveFileDialog.Filter = "Adobe Acrobat (*.pdf)|*.pdf"
         saveFileDialog.FilterIndex = 1
-        fecha = Date.Now.ToString
         saveFileDialog.FileName = "Cuota Pdf"
 
         If saveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
